@@ -1,0 +1,55 @@
+Partial Class mdiOpeningForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picCalIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdFindFirst As System.Windows.Forms.Button
+    Friend WithEvents cmdFindPrev As System.Windows.Forms.Button
+    Friend WithEvents cmdFindNext As System.Windows.Forms.Button
+    Friend WithEvents cmdFindLast As System.Windows.Forms.Button
+    Friend WithEvents lblFindNav As System.Windows.Forms.Label
+    Friend WithEvents cmdRecNum As System.Windows.Forms.Button
+    Friend WithEvents cmdEnableDataControl As System.Windows.Forms.Button
+    Friend WithEvents dlgPrintDialog As System.Windows.Forms.PrintDialog
+    Friend WithEvents dlgPageSetupDialog As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents dlgPrintPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents lblNoOfReactants As System.Windows.Forms.Label
+    Friend WithEvents lblNoOfProducts As System.Windows.Forms.Label
+    Friend WithEvents PrintForm1 As BrariRen.Windows.Forms.PrintForm
+    Friend WithEvents rtbPrintLayout As System.Windows.Forms.RichTextBox
+    Friend WithEvents PrintRichTextBox1 As BrariRen.Windows.Forms.PrintRichTextBox
+    Friend WithEvents rtbHeader As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbFooter As System.Windows.Forms.RichTextBox
+    Friend WithEvents dlgTMGPrintPreview As BrariRen.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PrintPreviewDialog1 As BrariRen.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents ilstGeneralImages2 As System.Windows.Forms.ImageList
+    Friend WithEvents txtPgeNumberFormated As System.Windows.Forms.TextBox
+    Friend WithEvents mnsGalridexMainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnsFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileOpenDatabase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileNewDatabase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileCloseDatabase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileExportRecords As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSystemDefaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileCurrentDBDefaults As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSetConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileReadConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSaveConfiguration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnsFileSep2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnsFilePageSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFilePrintPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFilePrintHeader As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSep3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnsFileNameList1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileNameList2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileNameList3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileNameList4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFileSep4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnsFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsEditUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsEditRedo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsEditSep0 As System.Windows.Forms.ToolStripSeparator
+End Class

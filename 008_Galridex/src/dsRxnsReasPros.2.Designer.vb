@@ -1,0 +1,518 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class dsRxnsReasPros
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class ReactantsDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReactantsRow)
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactantsRowDeleting As ReactantsRowChangeEventHandler
+
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactantsRowDeleted As ReactantsRowChangeEventHandler
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddReactantsRow(ByVal row As ReactantsRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddReactantsRow(ByVal Bind_Solvent As Short, ByVal Bind_to_Reactant As Short, ByVal Dens_Conc_Wt As Short, ByVal Density As String, ByVal Density_of_Solution As String, ByVal Emp_Formula As String, ByVal Emp_FormulaRTF As String, ByVal Equivalents As String, ByVal grams As Single, ByVal Include_Reactant_Volume As Short, ByVal Include_Solvent_Volume As Short, ByVal milliliters As Single, ByVal millimoles As Single, ByVal Mole_Weight As Double, ByVal Reactant_Name As String, ByVal Reactant_Number As Short, ByVal parentReactionsRowByReactionsReactants As ReactionsRow, ByVal Solvent_Density As String, ByVal Solvent_Factor As Single, ByVal Solvent_Name As String, ByVal Solvent_Vol As String, ByVal Solvent_VolWt_of_Sol As Short, ByVal VolWt_of_Solution As Single, ByVal Reaction_PrimaryKey As Long, ByVal Include_Reactant_Weight As Short, ByVal Include_Solvent_Weight As Short) As ReactantsRow
+            Dim rowReactantsRow As ReactantsRow = CType(Me.NewRow,ReactantsRow)
+            Dim columnValuesArray() As Object = New Object() {Bind_Solvent, Bind_to_Reactant, Dens_Conc_Wt, Density, Density_of_Solution, Emp_Formula, Emp_FormulaRTF, Equivalents, grams, Include_Reactant_Volume, Include_Solvent_Volume, milliliters, millimoles, Mole_Weight, Reactant_Name, Reactant_Number, Nothing, Solvent_Density, Solvent_Factor, Solvent_Name, Solvent_Vol, Solvent_VolWt_of_Sol, VolWt_of_Solution, Nothing, Reaction_PrimaryKey, Include_Reactant_Weight, Include_Solvent_Weight}
+            If (Not (parentReactionsRowByReactionsReactants) Is Nothing) Then
+                columnValuesArray(16) = parentReactionsRowByReactionsReactants(24)
+            End If
+            rowReactantsRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowReactantsRow)
+            Return rowReactantsRow
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindByPrimaryKey(ByVal PrimaryKey As Long) As ReactantsRow
+            Return CType(Me.Rows.Find(New Object() {PrimaryKey}),ReactantsRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ReactantsDataTable = CType(MyBase.Clone,ReactantsDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ReactantsDataTable()
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnBind_Solvent = MyBase.Columns("Bind Solvent")
+            Me.columnBind_to_Reactant = MyBase.Columns("Bind to Reactant")
+            Me.columnDens_Conc_Wt = MyBase.Columns("Dens Conc Wt")
+            Me.columnDensity = MyBase.Columns("Density")
+            Me.columnDensity_of_Solution = MyBase.Columns("Density of Solution")
+            Me.columnEmp_Formula = MyBase.Columns("Emp Formula")
+            Me.columnEmp_FormulaRTF = MyBase.Columns("Emp FormulaRTF")
+            Me.columnEquivalents = MyBase.Columns("Equivalents")
+            Me.columngrams = MyBase.Columns("grams")
+            Me.columnInclude_Reactant_Volume = MyBase.Columns("Include Reactant Volume")
+            Me.columnInclude_Solvent_Volume = MyBase.Columns("Include Solvent Volume")
+            Me.columnmilliliters = MyBase.Columns("milliliters")
+            Me.columnmillimoles = MyBase.Columns("millimoles")
+            Me.columnMole_Weight = MyBase.Columns("Mole Weight")
+            Me.columnReactant_Name = MyBase.Columns("Reactant Name")
+            Me.columnReactant_Number = MyBase.Columns("Reactant Number")
+            Me.columnReaction_Name = MyBase.Columns("Reaction Name")
+            Me.columnSolvent_Density = MyBase.Columns("Solvent Density")
+            Me.columnSolvent_Factor = MyBase.Columns("Solvent Factor")
+            Me.columnSolvent_Name = MyBase.Columns("Solvent Name")
+            Me.columnSolvent_Vol = MyBase.Columns("Solvent Vol")
+            Me.columnSolvent_VolWt_of_Sol = MyBase.Columns("Solvent VolWt of Sol")
+            Me.columnVolWt_of_Solution = MyBase.Columns("VolWt of Solution")
+            Me.columnPrimaryKey = MyBase.Columns("PrimaryKey")
+            Me.columnReaction_PrimaryKey = MyBase.Columns("Reaction PrimaryKey")
+            Me.columnInclude_Reactant_Weight = MyBase.Columns("Include Reactant Weight")
+            Me.columnInclude_Solvent_Weight = MyBase.Columns("Include Solvent Weight")
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnBind_Solvent = New Global.System.Data.DataColumn("Bind Solvent", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBind_Solvent)
+            Me.columnBind_to_Reactant = New Global.System.Data.DataColumn("Bind to Reactant", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBind_to_Reactant)
+            Me.columnDens_Conc_Wt = New Global.System.Data.DataColumn("Dens Conc Wt", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDens_Conc_Wt)
+            Me.columnDensity = New Global.System.Data.DataColumn("Density", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDensity)
+            Me.columnDensity_of_Solution = New Global.System.Data.DataColumn("Density of Solution", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDensity_of_Solution)
+            Me.columnEmp_Formula = New Global.System.Data.DataColumn("Emp Formula", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEmp_Formula)
+            Me.columnEmp_FormulaRTF = New Global.System.Data.DataColumn("Emp FormulaRTF", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEmp_FormulaRTF)
+            Me.columnEquivalents = New Global.System.Data.DataColumn("Equivalents", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEquivalents)
+            Me.columngrams = New Global.System.Data.DataColumn("grams", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columngrams)
+            Me.columnInclude_Reactant_Volume = New Global.System.Data.DataColumn("Include Reactant Volume", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInclude_Reactant_Volume)
+            Me.columnInclude_Solvent_Volume = New Global.System.Data.DataColumn("Include Solvent Volume", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInclude_Solvent_Volume)
+            Me.columnmilliliters = New Global.System.Data.DataColumn("milliliters", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnmilliliters)
+            Me.columnmillimoles = New Global.System.Data.DataColumn("millimoles", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnmillimoles)
+            Me.columnMole_Weight = New Global.System.Data.DataColumn("Mole Weight", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMole_Weight)
+            Me.columnReactant_Name = New Global.System.Data.DataColumn("Reactant Name", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReactant_Name)
+            Me.columnReactant_Number = New Global.System.Data.DataColumn("Reactant Number", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReactant_Number)
+            Me.columnReaction_Name = New Global.System.Data.DataColumn("Reaction Name", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReaction_Name)
+            Me.columnSolvent_Density = New Global.System.Data.DataColumn("Solvent Density", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSolvent_Density)
+            Me.columnSolvent_Factor = New Global.System.Data.DataColumn("Solvent Factor", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSolvent_Factor)
+            Me.columnSolvent_Name = New Global.System.Data.DataColumn("Solvent Name", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSolvent_Name)
+            Me.columnSolvent_Vol = New Global.System.Data.DataColumn("Solvent Vol", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSolvent_Vol)
+            Me.columnSolvent_VolWt_of_Sol = New Global.System.Data.DataColumn("Solvent VolWt of Sol", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSolvent_VolWt_of_Sol)
+            Me.columnVolWt_of_Solution = New Global.System.Data.DataColumn("VolWt of Solution", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnVolWt_of_Solution)
+            Me.columnPrimaryKey = New Global.System.Data.DataColumn("PrimaryKey", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrimaryKey)
+            Me.columnReaction_PrimaryKey = New Global.System.Data.DataColumn("Reaction PrimaryKey", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReaction_PrimaryKey)
+            Me.columnInclude_Reactant_Weight = New Global.System.Data.DataColumn("Include Reactant Weight", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInclude_Reactant_Weight)
+            Me.columnInclude_Solvent_Weight = New Global.System.Data.DataColumn("Include Solvent Weight", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInclude_Solvent_Weight)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnPrimaryKey}, true))
+            Me.columnPrimaryKey.AutoIncrement = true
+            Me.columnPrimaryKey.AutoIncrementSeed = 1
+            Me.columnPrimaryKey.AllowDBNull = false
+            Me.columnPrimaryKey.Unique = true
+            Me.columnReaction_PrimaryKey.AllowDBNull = false
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewReactantsRow() As ReactantsRow
+            Return CType(Me.NewRow,ReactantsRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ReactantsRow(builder)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ReactantsRow)
+        End Function
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.ReactantsRowChangedEvent) Is Nothing) Then
+                RaiseEvent ReactantsRowChanged(Me, New ReactantsRowChangeEvent(CType(e.Row,ReactantsRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.ReactantsRowChangingEvent) Is Nothing) Then
+                RaiseEvent ReactantsRowChanging(Me, New ReactantsRowChangeEvent(CType(e.Row,ReactantsRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.ReactantsRowDeletedEvent) Is Nothing) Then
+                RaiseEvent ReactantsRowDeleted(Me, New ReactantsRowChangeEvent(CType(e.Row,ReactantsRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me.ReactantsRowDeletingEvent) Is Nothing) Then
+                RaiseEvent ReactantsRowDeleting(Me, New ReactantsRowChangeEvent(CType(e.Row,ReactantsRow), e.Action))
+            End If
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveReactantsRow(ByVal row As ReactantsRow)
+            Me.Rows.Remove(row)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As dsRxnsReasPros = New dsRxnsReasPros()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "ReactantsDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class ReactionsDataTable
+        Inherits Global.System.Data.TypedTableBase(Of ReactionsRow)
+        
+        Private columnDate As Global.System.Data.DataColumn
+        
+        Private columnDensity_SigFig As Global.System.Data.DataColumn
+        
+        Private columnExperimental As Global.System.Data.DataColumn
+        
+        Private columnExperimentalRTF As Global.System.Data.DataColumn
+        
+        Private columnFind_No As Global.System.Data.DataColumn
+        
+        Private columnFormat_String2 As Global.System.Data.DataColumn
+        
+        Private columnGraphic As Global.System.Data.DataColumn
+        
+        Private columnGraphic_Picture As Global.System.Data.DataColumn
+        
+        Private columnHeightForExpGraphic As Global.System.Data.DataColumn
+        
+        Private columnInput_Grams As Global.System.Data.DataColumn
+        
+        Private columnInput_mLs_not_Grms As Global.System.Data.DataColumn
+        
+        Private columnInputGrams_Index As Global.System.Data.DataColumn
+        
+        Private columnMoles_Label As Global.System.Data.DataColumn
+        
+        Private columnNo_of_Products As Global.System.Data.DataColumn
+        
+        Private columnNo_of_Reactants As Global.System.Data.DataColumn
+        
+        Private columnNotebook_Number As Global.System.Data.DataColumn
+        
+        Private columnPage_Number As Global.System.Data.DataColumn
+        
+        Private columnPrintPageBreakAfterExperimental As Global.System.Data.DataColumn
+        
+        Private columnPrintPageBreakAfterGraphic As Global.System.Data.DataColumn
+        
+        Private columnPrintPageBreakAfterGraphic_Picture As Global.System.Data.DataColumn
+        
+        Private columnPrintPageBreakAfterProducts As Global.System.Data.DataColumn
+        
+        Private columnPrintPageBreakAfterReactants As Global.System.Data.DataColumn
+        
+        Private columnProject_Number As Global.System.Data.DataColumn
+        
+        Private columnReactant_SigFig As Global.System.Data.DataColumn
+        
+        Private columnReaction_Name As Global.System.Data.DataColumn
+        
+        Private columnReaction_No As Global.System.Data.DataColumn
+        
+        Private columnSolvent_SigFig As Global.System.Data.DataColumn
+        
+        Private columnSubject As Global.System.Data.DataColumn
+        
+        Private columnVolume_Label As Global.System.Data.DataColumn
+        
+        Private columnWeight_Label As Global.System.Data.DataColumn
+        
+        Private columnPrimaryKey As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Reactions"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property DateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Density_SigFigColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDensity_SigFig
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ExperimentalColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnExperimental
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ExperimentalRTFColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnExperimentalRTF
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Find_NoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFind_No
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Format_String2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFormat_String2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property GraphicColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGraphic
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Graphic_PictureColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGraphic_Picture
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property HeightForExpGraphicColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHeightForExpGraphic
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Input_GramsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInput_Grams
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Input_mLs_not_GrmsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInput_mLs_not_Grms
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property InputGrams_IndexColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInputGrams_Index
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Moles_LabelColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMoles_Label
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property No_of_ProductsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNo_of_Products
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property No_of_ReactantsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNo_of_Reactants
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactionsRowChanging As ReactionsRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactionsRowChanged As ReactionsRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactionsRowDeleting As ReactionsRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event ReactionsRowDeleted As ReactionsRowChangeEventHandler
+        
+    End Class
+    
+End Class

@@ -1,0 +1,573 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class dsSearch
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class ReactionsRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableReactions As ReactionsDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property HeightForExpGraphic() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.HeightForExpGraphicColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'HeightForExpGraphic' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.HeightForExpGraphicColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Input_Grams() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Input_GramsColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Input Grams' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Input_GramsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Input_mLs_not_Grms() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Input_mLs_not_GrmsColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Input mLs not Grms' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Input_mLs_not_GrmsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property InputGrams_Index() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.InputGrams_IndexColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'InputGrams Index' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.InputGrams_IndexColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Moles_Label() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Moles_LabelColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Moles Label' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Moles_LabelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property No_of_Products() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.No_of_ProductsColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'No of Products' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.No_of_ProductsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property No_of_Reactants() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.No_of_ReactantsColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'No of Reactants' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.No_of_ReactantsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Notebook_Number() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Notebook_NumberColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Notebook Number' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Notebook_NumberColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Page_Number() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Page_NumberColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Page Number' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Page_NumberColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrimaryKey() As Long
+            Get
+                Return CType(Me(Me.tableReactions.PrimaryKeyColumn),Long)
+            End Get
+            Set
+                Me(Me.tableReactions.PrimaryKeyColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrintPageBreakAfterExperimental() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.PrintPageBreakAfterExperimentalColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrintPageBreakAfterExperimental' in table 'Reactions' is DBN"& _ 
+                            "ull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.PrintPageBreakAfterExperimentalColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrintPageBreakAfterGraphic() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.PrintPageBreakAfterGraphicColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrintPageBreakAfterGraphic' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.PrintPageBreakAfterGraphicColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrintPageBreakAfterGraphic_Picture() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.PrintPageBreakAfterGraphic_PictureColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrintPageBreakAfterGraphic_Picture' in table 'Reactions' is DB"& _ 
+                            "Null.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.PrintPageBreakAfterGraphic_PictureColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrintPageBreakAfterProducts() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.PrintPageBreakAfterProductsColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrintPageBreakAfterProducts' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.PrintPageBreakAfterProductsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PrintPageBreakAfterReactants() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.PrintPageBreakAfterReactantsColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrintPageBreakAfterReactants' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.PrintPageBreakAfterReactantsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Project_Number() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Project_NumberColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Project Number' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Project_NumberColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Reactant_SigFig() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Reactant_SigFigColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Reactant SigFig' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Reactant_SigFigColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Reaction_Name() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Reaction_NameColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Reaction Name' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Reaction_NameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Reaction_No() As Long
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Reaction_NoColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Reaction No' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Reaction_NoColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Solvent_SigFig() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Solvent_SigFigColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Solvent SigFig' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Solvent_SigFigColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Subject() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.SubjectColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Subject' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.SubjectColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Volume_Label() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Volume_LabelColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Volume Label' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Volume_LabelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Weight_Label() As Short
+            Get
+                Try 
+                    Return CType(Me(Me.tableReactions.Weight_LabelColumn),Short)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Weight Label' in table 'Reactions' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableReactions.Weight_LabelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is_DateNull() As Boolean
+            Return Me.IsNull(Me.tableReactions._DateColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set_DateNull()
+            Me(Me.tableReactions._DateColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsDensity_SigFigNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Density_SigFigColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetDensity_SigFigNull()
+            Me(Me.tableReactions.Density_SigFigColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsExperimentalNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.ExperimentalColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetExperimentalNull()
+            Me(Me.tableReactions.ExperimentalColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsExperimentalRTFNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.ExperimentalRTFColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetExperimentalRTFNull()
+            Me(Me.tableReactions.ExperimentalRTFColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFind_NoNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Find_NoColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFind_NoNull()
+            Me(Me.tableReactions.Find_NoColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsFormat_String2Null() As Boolean
+            Return Me.IsNull(Me.tableReactions.Format_String2Column)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetFormat_String2Null()
+            Me(Me.tableReactions.Format_String2Column) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsGraphicNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.GraphicColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetGraphicNull()
+            Me(Me.tableReactions.GraphicColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsGraphic_PictureNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Graphic_PictureColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetGraphic_PictureNull()
+            Me(Me.tableReactions.Graphic_PictureColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsHeightForExpGraphicNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.HeightForExpGraphicColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetHeightForExpGraphicNull()
+            Me(Me.tableReactions.HeightForExpGraphicColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsInput_GramsNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Input_GramsColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetInput_GramsNull()
+            Me(Me.tableReactions.Input_GramsColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsInput_mLs_not_GrmsNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Input_mLs_not_GrmsColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetInput_mLs_not_GrmsNull()
+            Me(Me.tableReactions.Input_mLs_not_GrmsColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsInputGrams_IndexNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.InputGrams_IndexColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetInputGrams_IndexNull()
+            Me(Me.tableReactions.InputGrams_IndexColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsMoles_LabelNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Moles_LabelColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetMoles_LabelNull()
+            Me(Me.tableReactions.Moles_LabelColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNo_of_ProductsNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.No_of_ProductsColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNo_of_ProductsNull()
+            Me(Me.tableReactions.No_of_ProductsColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNo_of_ReactantsNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.No_of_ReactantsColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNo_of_ReactantsNull()
+            Me(Me.tableReactions.No_of_ReactantsColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsNotebook_NumberNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Notebook_NumberColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetNotebook_NumberNull()
+            Me(Me.tableReactions.Notebook_NumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPage_NumberNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.Page_NumberColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPage_NumberNull()
+            Me(Me.tableReactions.Page_NumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsPrintPageBreakAfterExperimentalNull() As Boolean
+            Return Me.IsNull(Me.tableReactions.PrintPageBreakAfterExperimentalColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetPrintPageBreakAfterExperimentalNull()
+            Me(Me.tableReactions.PrintPageBreakAfterExperimentalColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+    End Class
+    
+End Class

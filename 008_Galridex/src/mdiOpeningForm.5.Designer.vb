@@ -1,0 +1,49 @@
+Partial Class mdiOpeningForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnsMaterialsAddToList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsMaterialsUseList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsMaterialsViewListAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewAddReactantsPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewAddProductsPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewExperimental As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewReaction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewGraphic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewSep1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnsViewRemoveReactantsPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsViewRemoveProductsPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabels As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsDensConcWt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsWeight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsVolume As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsMoles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolutionSolvent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolventVolumeWeight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsDensConcWt_Density As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsDensConcWt_Concentration As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsDensConcWt_WeightPercent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsWeight_Grams As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsWeight_Kilograms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsWeight_Pounds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsVolume_Milliliters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsVolume_Liters As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsVolume_Gallons As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsMoles_Millimoles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsMoles_Moles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolutionSolvent_Solution As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolutionSolvent_Solvent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolventVolumeWeight_Volume As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsLabelsSolventVolumeWeight_Weight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsFormat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsSpellCheck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsSpellCheckOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsSpellCheckDictionaries As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsWindowArrangeIcons As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsWindowCascade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsWindowTileChildrenVertically As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsWindowTileChildrenHorizontally As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnsHelp As System.Windows.Forms.ToolStripMenuItem
+End Class
