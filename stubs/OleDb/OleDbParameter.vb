@@ -1,0 +1,47 @@
+' Stand-in for System.Data.OleDb.OleDbParameter: a value handed on to SQLite by the OleDbCommand
+' stand-in; SourceColumn/SourceVersion let DataAdapter.Update fill it from each row.
+Imports System.Data
+Imports System.Data.Common
+
+Namespace Global.System.Data.OleDb
+
+    Friend Class OleDbParameter
+        Inherits DbParameter
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal name As String, ByVal dataType As OleDbType, ByVal size As Integer, ByVal srcColumn As String)
+            ParameterName = name
+            OleDbType = dataType
+            Me.Size = size
+            SourceColumn = srcColumn
+        End Sub
+
+        Public Property OleDbType() As OleDbType = OleDbType.VarWChar
+
+        Public Overrides Property DbType() As DbType = DbType.Object
+
+        Public Overrides Property Direction() As ParameterDirection = ParameterDirection.Input
+
+        Public Overrides Property IsNullable() As Boolean
+
+        Public Overrides Property ParameterName() As String = ""
+
+        Public Overrides Property Size() As Integer
+
+        Public Overrides Property SourceColumn() As String = ""
+
+        Public Overrides Property SourceColumnNullMapping() As Boolean
+
+        Public Overrides Property SourceVersion() As DataRowVersion = DataRowVersion.Current
+
+        Public Overrides Property Value() As Object
+
+        Public Overrides Sub ResetDbType()
+            DbType = DbType.Object
+        End Sub
+
+    End Class
+
+End Namespace
