@@ -73,7 +73,7 @@ Namespace BrariRen.Windows.Forms
                     line = NewLine(aligns(Math.Min(pos, text.Length)))
                     x = 0
                 ElseIf ch = vbTab Then
-                    x = NextTabStop(x, tabs(pos), box)
+                    x = NextTabStop(x, tabs(pos))
                     AddFragment(line, "", fonts(pos), colors(pos), x, g)
                     pos += 1
                 Else
@@ -160,7 +160,7 @@ Namespace BrariRen.Windows.Forms
             Return HeightOf(font, g) * font.FontFamily.GetCellAscent(font.Style) / font.FontFamily.GetLineSpacing(font.Style)
         End Function
 
-        Private Shared Function NextTabStop(ByVal x As Single, ByVal stops() As Integer, ByVal box As TextBoxBase) As Single
+        Private Shared Function NextTabStop(ByVal x As Single, ByVal stops() As Integer) As Single
             ' The box's tab stops are in its pixels; they are taken at 96 per inch to 1/100 inch.
             If stops IsNot Nothing Then
                 For Each s As Integer In stops
