@@ -18,6 +18,16 @@ Namespace Global.System.Data.OleDb
             SourceColumn = srcColumn
         End Sub
 
+        Public Sub New(ByVal parameterName As String, ByVal dbType As OleDbType, ByVal size As Integer, ByVal direction As ParameterDirection,
+                       ByVal isNullable As Boolean, ByVal precision As Byte, ByVal scale As Byte, ByVal srcColumn As String,
+                       ByVal srcVersion As DataRowVersion, ByVal value As Object)
+            Me.New(parameterName, dbType, size, srcColumn)
+            Me.Direction = direction
+            Me.IsNullable = isNullable
+            SourceVersion = srcVersion
+            Me.Value = value
+        End Sub
+
         Public Property OleDbType() As OleDbType = OleDbType.VarWChar
 
         Public Overrides Property DbType() As DbType = DbType.Object
