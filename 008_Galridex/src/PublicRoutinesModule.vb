@@ -197,7 +197,7 @@ Partial Module PublicRoutinesModule
         SplashScreenClass.CopyrightString = "1996, 2008"
         SplashScreenClass.UserName = ConfigurationValuesToSave.UserName
         SplashScreenClass.SerialNumber = ConfigurationValuesToSave.SerialNumber
-        SplashScreenClass.AppIcon = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\RXNREA5.BMP")
+        SplashScreenClass.AppIcon = System.Drawing.Image.FromFile(IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "RXNREA5.BMP"))
         SplashScreenClass.AppFormIcon = MainForm.Icon
 
     End Sub

@@ -10,24 +10,24 @@ Partial Public Class mdiOpeningForm
   ''' does nothing when the Reactions table is empty, so all the indexing below can assume at least
   ''' one row.
   ''' </summary>
-  Public Sub DsRxnsReasPros1_Reactions_PositionChanged(Optional OnRestore As Boolean = False)
-    If DsRxnReaPro_SQL_504_Dataset1.Reactions.Count = 0 Then Exit Sub
+  Public Sub DsRxnsReasProsSQL_Reactions_PositionChanged(Optional OnRestore As Boolean = False, Optional FromBackupFiles As Boolean = False)
+    If DataSetSQL_Reactions.Reactions.Count = 0 Then Exit Sub
     Try
       ChangingPosition = True
       Cursor.Current = Cursors.WaitCursor
       If MoveThroughSearch = False Then RepositionCursor(Me)
       ' The binding position is used directly as the row index into the Reactions table
       ' throughout, so every lookup relies on the binding order matching the table order.
-      Dim iCurrRxnDSPosition As Integer = Me.BindingContext(DsRxnReaPro_SQL_504_Dataset1, "Reactions").Position
+      Dim iCurrRxnDSPosition As Integer = ReactionsBindingSource1.Position
       ' Position is zero-based and the label is one-based. For example, position 0 of 12 rows
       ' shows "1 of  12".
-      lblNavLocation.Text = CStr(iCurrRxnDSPosition + 1) & " of  " & CStr(Me.BindingContext(DsRxnReaPro_SQL_504_Dataset1, "Reactions").Count)
+      lblNavLocation.Text = CStr(iCurrRxnDSPosition + 1) & " of  " & CStr(ReactionsBindingSource1.Count)
       If ExportRecordsForm IsNot Nothing Then ExportRecordsForm.lblNavLocation.Text = lblNavLocation.Text
       Dim iRxnFindNo As Integer
       Try
         ' If this lookup fails, iRxnFindNo stays 0, and 0 is what gets passed to
         ' FindSearchNavLabel.
-        iRxnFindNo = DsRxnReaPro_SQL_504_Dataset1.Reactions.Item(iCurrRxnDSPosition).Find_No
+        iRxnFindNo = DataSetSQL_Reactions.Reactions.Item(iCurrRxnDSPosition).Find_No
       Catch ex As Exception
       End Try
       lblFindNav.Text = FindSearchNavLabel(iRxnFindNo, False, 0)
@@ -41,9 +41,9 @@ Partial Public Class mdiOpeningForm
       Try
         ' The experimental text is reread from the row only when no record update is in progress,
         ' or when the add came from the update dialog. Otherwise the in-memory text is kept.
-        If UpdatingRecord = False Or AddNewFromUpdateDataDialogBox = True Then
-          ReactionData.Experimental = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Experimental
-          ReactionData.ExperimentalRTF = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).ExperimentalRTF
+        If (UpdatingRecord = False Or AddNewFromUpdateDataDialogBox = True) And Not FromBackupFiles Then
+          ReactionData.Experimental = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Experimental
+          ReactionData.ExperimentalRTF = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).ExperimentalRTF
         End If
       Catch ex As StrongTypingException
         'Experimental is NULL
@@ -57,7 +57,7 @@ Partial Public Class mdiOpeningForm
 
       'Rxn OverView
       Try
-        ReactionData.WeightLabel = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Weight_Label
+        ReactionData.WeightLabel = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Weight_Label
       Catch ex As StrongTypingException
         ReactionData.WeightLabel = WeightLabelTypes.grams
       End Try
@@ -75,7 +75,7 @@ Partial Public Class mdiOpeningForm
           WeightFactor = 454
       End Select
       Try
-        ReactionData.VolumeLabel = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Volume_Label
+        ReactionData.VolumeLabel = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Volume_Label
       Catch ex As StrongTypingException
         ReactionData.VolumeLabel = VolumeLabelTypes.milliliters
       End Try
@@ -91,44 +91,44 @@ Partial Public Class mdiOpeningForm
       End Select
 
       Try
-        ReactionData.MolesLabel = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Moles_Label
+        ReactionData.MolesLabel = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Moles_Label
       Catch ex As StrongTypingException
         ReactionData.MolesLabel = MolesLabelTypes.millimoles
       End Try
       Try
         ' A stored zero is treated the same as a null and falls back to the default
         ' significant-figure setting.
-        If DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Reactant_SigFig = 0 Then
+        If DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Reactant_SigFig = 0 Then
           ReactionData.ReactantSigFig = SigFig.Weight_Moles
         Else
-          ReactionData.ReactantSigFig = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Reactant_SigFig
+          ReactionData.ReactantSigFig = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Reactant_SigFig
         End If
       Catch ex As StrongTypingException
         ReactionData.ReactantSigFig = SigFig.Weight_Moles
       End Try
 
       Try
-        If DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Solvent_SigFig = 0 Then
+        If DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Solvent_SigFig = 0 Then
           ReactionData.SolventSigFig = SigFig.SolventVolWts
         Else
-          ReactionData.SolventSigFig = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Solvent_SigFig
+          ReactionData.SolventSigFig = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Solvent_SigFig
         End If
       Catch ex As StrongTypingException
         ReactionData.SolventSigFig = SigFig.SolventVolWts
       End Try
 
       Try
-        If DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Density_SigFig = 0 Then
+        If DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Density_SigFig = 0 Then
           ReactionData.DensitySigFig = SigFig.ReaVolumes_SolutionAmts
         Else
-          ReactionData.DensitySigFig = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Density_SigFig
+          ReactionData.DensitySigFig = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Density_SigFig
         End If
       Catch ex As StrongTypingException
         ReactionData.DensitySigFig = SigFig.ReaVolumes_SolutionAmts
       End Try
 
       Try
-        BaseValue.Amount = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Input_Grams
+        BaseValue.Amount = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Input_Grams
       Catch ex As StrongTypingException
         BaseValue.Amount = 0
       Catch ex As Exception
@@ -137,20 +137,20 @@ Partial Public Class mdiOpeningForm
       Try
         ' The stored index is zero-based and BaseValue.Index is one-based, so a stored 0 becomes
         ' 1. A null gives the same 1.
-        BaseValue.Index = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).InputGrams_Index + 1
+        BaseValue.Index = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).InputGrams_Index + 1
       Catch ex As StrongTypingException
         BaseValue.Index = 1 'Since this is an integer it cannot have a null value. Set it to the default value
       End Try
       Try
         ' Any failure here, not only a null, falls back to a weight-based input.
-        BaseValue.BaseValueVolNotWeight = Convert.ToBoolean(DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Input_mLs_not_Grms)
+        BaseValue.BaseValueVolNotWeight = Convert.ToBoolean(DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Input_mLs_not_Grms)
       Catch ex As Exception
         BaseValue.BaseValueVolNotWeight = False
       End Try
       Dim DsRxnGraphBytes() As Byte
       Try
-        If Not IsDBNull(DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Graphic) Then
-          DsRxnGraphBytes = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Graphic
+        If Not IsDBNull(DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Graphic) Then
+          DsRxnGraphBytes = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Graphic
           If DsRxnGraphBytes IsNot Nothing Then
             ' A blob of 12 bytes or fewer is handled exactly like a missing image.
             If DsRxnGraphBytes.Length > 12 Then
@@ -183,8 +183,8 @@ Partial Public Class mdiOpeningForm
       Try
         ' This follows the same rules as the structure graphic, but for the picture column and
         ' GraphicPicForm.
-        If Not IsDBNull(DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Graphic_Picture) Then
-          DsRxnGraphBytes = DsRxnReaPro_SQL_504_Dataset1.Reactions(iCurrRxnDSPosition).Graphic_Picture
+        If Not IsDBNull(DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Graphic_Picture) Then
+          DsRxnGraphBytes = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Graphic_Picture
           If DsRxnGraphBytes IsNot Nothing Then
             If DsRxnGraphBytes.Length > 12 Then
               GraphicPicByteBlob = DsRxnGraphBytes
@@ -211,6 +211,8 @@ Partial Public Class mdiOpeningForm
           ClearPictureBox(picStructure)
         End If
       End If
+      ' Reactants and products read back from the crash-backup files are kept, not reloaded from the rows.
+      If Not FromBackupFiles Then
       'Reactants
       Dim aReactantsRows() As DsRxnReaPro_SQL_504_Dataset.ReactantsRow _
         = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).GetReactantsRows
@@ -595,6 +597,7 @@ Partial Public Class mdiOpeningForm
                                                                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
       ReactionData.NoOfProducts = Products.Count
       SetReactantsProducts(Products)
+      End If
 
       If ExperimentalForm IsNot Nothing Then
         If ExperimentalFormVisible Then
