@@ -468,7 +468,7 @@ Partial Public Class mdiOpeningForm
 
     End Sub
 
-    Public Sub cmdToggleFormat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdToggleFormat.Click
+    Public Sub cmdToggleFormat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdToggleFormat.Click, mnsEditToggleExponential.Click
         Dim ETextBox As ExpandTextBox.ExpandTextBox
         Dim TxtBox As System.Windows.Forms.TextBox
 

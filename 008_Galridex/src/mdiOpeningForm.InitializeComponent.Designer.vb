@@ -887,7 +887,7 @@ Partial Class mdiOpeningForm
         'mnsEditSignificantFigures
         '
         Me.mnsEditSignificantFigures.Name = "mnsEditSignificantFigures"
-        Me.mnsEditSignificantFigures.Text = "Si&gnificant Figures..."
+        Me.mnsEditSignificantFigures.Text = "&Significant Figures..."
         '
         'mnsEditInsertCurrentDate
         '
@@ -897,7 +897,8 @@ Partial Class mdiOpeningForm
         'mnsEditToggleExponential
         '
         Me.mnsEditToggleExponential.Name = "mnsEditToggleExponential"
-        Me.mnsEditToggleExponential.Text = "Toggle E&xponential"
+        Me.mnsEditToggleExponential.Text = "To&ggle Exponential ON"
+        Me.mnsEditToggleExponential.Visible = False
         '
         'mnsEditSolver
         '
@@ -2391,18 +2392,19 @@ Partial Class mdiOpeningForm
         '
         'cmdToggleFormat
         '
+        Me.cmdToggleFormat.Enabled = False
         Me.cmdToggleFormat.Location = New System.Drawing.Point(1046, 4)
         Me.cmdToggleFormat.Name = "cmdToggleFormat"
-        Me.cmdToggleFormat.Size = New System.Drawing.Size(56, 22)
+        Me.cmdToggleFormat.Size = New System.Drawing.Size(140, 22)
         Me.cmdToggleFormat.TabIndex = 31
-        Me.cmdToggleFormat.Text = "Format"
+        Me.cmdToggleFormat.Text = "To&ggle Exponential ON"
         Me.cmdToggleFormat.UseVisualStyleBackColor = True
         '
         'pgbProgressBar
         '
         Me.pgbProgressBar.Location = New System.Drawing.Point(1008, 34)
         Me.pgbProgressBar.Name = "pgbProgressBar"
-        Me.pgbProgressBar.Size = New System.Drawing.Size(94, 18)
+        Me.pgbProgressBar.Size = New System.Drawing.Size(140, 18)
         Me.pgbProgressBar.TabIndex = 32
         Me.pgbProgressBar.Visible = False
         '
