@@ -582,6 +582,12 @@ Partial Public Class SetConfigurationForm
         MolControl.ShowAAForm()  'call MolControl's ShowAAForm procedure
     End Sub
 
+    Private Sub cmdAmbiguousAtoms_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The Ambiguous Atoms form opens on the pairs as they are now set.
+        MolControl.UseDefaultAAPairs = False
+        MolControl.ShowAAForm()
+    End Sub
+
     'code in this section launches the Spell Checking options when user clicks on the
     'Spell Checking Options button
     Private Sub cmdSpellCheckingOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpellCheckingOptions.Click
