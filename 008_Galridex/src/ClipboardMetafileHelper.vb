@@ -7,15 +7,9 @@ Imports System.Drawing.Imaging
 ''' </summary>
 Public Class ClipboardMetafileHelper
 
-    ''' <summary>
-    ''' Places the metafile on the clipboard as an enhanced metafile, with a bitmap of it beside it
-    ''' for programs that take only bitmaps. The data stays after the program ends.
-    ''' </summary>
+    ''' <summary>Places the metafile on the clipboard as an enhanced metafile.</summary>
     Public Shared Function PutEnhMetafileOnClipboard(ByVal hWnd As IntPtr, ByVal mf As Metafile) As Boolean
-        Dim Data As New DataObject
-        Data.SetData(DataFormats.EnhancedMetafile, mf)
-        Data.SetData(DataFormats.Bitmap, New Bitmap(mf))
-        Clipboard.SetDataObject(Data, True)
+        Clipboard.SetDataObject(New DataObject(DataFormats.EnhancedMetafile, mf), True)
         Return True
     End Function
 

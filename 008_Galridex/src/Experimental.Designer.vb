@@ -95,26 +95,22 @@ Partial Class Experimental
         '
         'mnsEditToggleSubscript
         '
-        Me.mnsEditToggleSubscript.MergeAction = System.Windows.Forms.MergeAction.Replace
         Me.mnsEditToggleSubscript.Name = "mnsEditToggleSubscript"
         Me.mnsEditToggleSubscript.Text = "&Toggle Subscript"
         '
         'mnsEditToggleSuperscript
         '
-        Me.mnsEditToggleSuperscript.MergeAction = System.Windows.Forms.MergeAction.Replace
         Me.mnsEditToggleSuperscript.Name = "mnsEditToggleSuperscript"
         Me.mnsEditToggleSuperscript.Text = "Toggle Su&perscript"
         '
         'mnsEditFind
         '
-        Me.mnsEditFind.MergeAction = System.Windows.Forms.MergeAction.Replace
         Me.mnsEditFind.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
         Me.mnsEditFind.Name = "mnsEditFind"
         Me.mnsEditFind.Text = "&Find..."
         '
         'mnsEditReplace
         '
-        Me.mnsEditReplace.MergeAction = System.Windows.Forms.MergeAction.Replace
         Me.mnsEditReplace.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
         Me.mnsEditReplace.Name = "mnsEditReplace"
         Me.mnsEditReplace.Text = "R&eplace..."

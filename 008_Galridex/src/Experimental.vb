@@ -307,7 +307,13 @@ Public Class Experimental
         Dim Rows As Integer = CInt(Val(InputBox("Number of rows:", "Insert Table", "2")))
         Dim Columns As Integer = CInt(Val(InputBox("Number of columns:", "Insert Table", "2")))
         If Rows < 1 OrElse Columns < 1 Then Exit Sub
-        txConExp.Tables.Add(Rows, Columns)
+        ' An RTF table of empty cells, each an inch wide, at the input position.
+        Dim TableRow As String = "\trowd"
+        For Column As Integer = 1 To Columns
+            TableRow &= "\cellx" & CStr(Column * 1440)
+        Next
+        TableRow &= String.Concat(Enumerable.Repeat("\pard\intbl\cell", Columns)) & "\row"
+        txConExp.SelectedRtf = "{\rtf1\ansi " & String.Concat(Enumerable.Repeat(TableRow, Rows)) & "\pard}"
         ExperimentalChanged()
     End Sub
 

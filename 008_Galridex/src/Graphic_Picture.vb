@@ -91,7 +91,8 @@ Public Class Graphic_Picture
         If TypeOf Picture Is Metafile Then
             ClipboardMetafileHelper.PutEnhMetafileOnClipboard(GraphicPicForm.Handle, CType(Picture.Clone(), Metafile))
         Else
-            Clipboard.SetDataObject(Picture, True)
+            ' Stored under its type, which the clipboard of Mono keeps as well as that of Windows.
+            Clipboard.SetDataObject(New DataObject(Picture.Clone()), True)
         End If
     End Sub
 
@@ -110,8 +111,11 @@ Public Class Graphic_Picture
         If Data Is Nothing Then Exit Sub
         Dim Picture As Image = Nothing
         If Data.GetDataPresent(DataFormats.EnhancedMetafile) Then Picture = TryCast(Data.GetData(DataFormats.EnhancedMetafile), Image)
-        If Picture Is Nothing AndAlso Data.GetDataPresent(DataFormats.Bitmap) Then Picture = TryCast(Data.GetData(DataFormats.Bitmap), Image)
+        If Picture Is Nothing Then Picture = TryCast(Data.GetData(DataFormats.Bitmap), Image)
+        If Picture Is Nothing Then Picture = TryCast(Data.GetData(GetType(Bitmap)), Image)
         If Picture Is Nothing Then Exit Sub
+        ' A copy, so that clearing the page later leaves the clipboard's picture whole.
+        Picture = CType(Picture.Clone(), Image)
         ClearPictureBox(GraphicPicForm.picStructure)
         GraphicPicForm.picStructure.Image = Picture
         GraphicPicByteBlob = SaveStructureToDB(GraphicPicForm.picStructure)
