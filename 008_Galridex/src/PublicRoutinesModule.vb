@@ -224,7 +224,7 @@ Partial Module PublicRoutinesModule
     End Sub
 
     Public OverWrite As OverWriteType
-    Private OverWriteForm As New OverWriteQuestion()
+    Private OverWriteForm As New MaterialsList.OverWriteQuestion()
 
     Private tbbPageSetupButton As ToolBarButton
     Private tbbPrintDialogButton As ToolBarButton
