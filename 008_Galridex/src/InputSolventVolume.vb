@@ -27,7 +27,7 @@ Public Class InputSolventVolume
         BindToReactantText(CInt(nudBindToReactant.Value))
     End Sub
 
-    Private Sub opYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opYes.CheckedChanged
+    Private Sub opYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opYes.CheckedChanged, opNo.CheckedChanged
         nudBindToReactant.Enabled = opYes.Checked
         lblBindToReactant.Visible = opYes.Checked
     End Sub
