@@ -41,7 +41,7 @@ Public Class ProductClass
         Private m_MolFormulaRTF As String
         Private m_Equivalence As String
         Private m_MolesAmount As Single
-        Private m_WeightAmount As Single
+        Private m_WeightAmount As String
         Private m_Yield As Single
         Private m_TheoYield As Single
         Private m_ManualMWInput As Boolean = False
@@ -109,11 +109,11 @@ Public Class ProductClass
             End Set
         End Property
 
-        Public Property WeightAmount() As Single
+        Public Property WeightAmount() As String
             Get
                 Return m_WeightAmount
             End Get
-            Set(ByVal Value As Single)
+            Set(ByVal Value As String)
                 m_WeightAmount = Value
             End Set
         End Property
