@@ -342,11 +342,11 @@ Partial Class mdiOpeningForm
         Me.lblFindNav = New System.Windows.Forms.Label()
         Me.cmdFindNext = New System.Windows.Forms.Button()
         Me.cmdFindLast = New System.Windows.Forms.Button()
-        Me.lblzFind_SearchListDescrition = New System.Windows.Forms.Label()
         Me.cmdUseList = New System.Windows.Forms.Button()
         Me.cmdAddList = New System.Windows.Forms.Button()
         Me.cmdSearchList = New System.Windows.Forms.Button()
         Me.cmdToggleFormat = New System.Windows.Forms.Button()
+        Me.lblzFind_SearchListDescrition = New System.Windows.Forms.Label()
         Me.pgbProgressBar = New System.Windows.Forms.ProgressBar()
         Me.txtDate = New System.Windows.Forms.TextBox()
         Me.txtPageNumber = New System.Windows.Forms.TextBox()
@@ -591,7 +591,7 @@ Partial Class mdiOpeningForm
         Me.mnsGalridexMainMenu.Location = New System.Drawing.Point(0, 0)
         Me.mnsGalridexMainMenu.MdiWindowListItem = Me.mnsWindow
         Me.mnsGalridexMainMenu.Name = "mnsGalridexMainMenu"
-        Me.mnsGalridexMainMenu.Size = New System.Drawing.Size(1112, 24)
+        Me.mnsGalridexMainMenu.Size = New System.Drawing.Size(880, 24)
         Me.mnsGalridexMainMenu.TabIndex = 0
         '
         'mnsFile
@@ -1875,7 +1875,7 @@ Partial Class mdiOpeningForm
         Me.tlbsPages.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbDropReactantPg1, Me.tsbDropProductPg1, Me.tbsButtonExperimental, Me.tbsButtonReaction, Me.tbsButtonGraphic})
         Me.tlbsPages.Location = New System.Drawing.Point(0, 24)
         Me.tlbsPages.Name = "tlbsPages"
-        Me.tlbsPages.Size = New System.Drawing.Size(1112, 25)
+        Me.tlbsPages.Size = New System.Drawing.Size(880, 25)
         Me.tlbsPages.TabIndex = 1
         '
         'tsbDropReactantPg1
@@ -2070,11 +2070,11 @@ Partial Class mdiOpeningForm
         Me.pnlDataControl.Controls.Add(Me.lblFindNav)
         Me.pnlDataControl.Controls.Add(Me.cmdFindNext)
         Me.pnlDataControl.Controls.Add(Me.cmdFindLast)
-        Me.pnlDataControl.Controls.Add(Me.lblzFind_SearchListDescrition)
         Me.pnlDataControl.Controls.Add(Me.cmdUseList)
         Me.pnlDataControl.Controls.Add(Me.cmdAddList)
         Me.pnlDataControl.Controls.Add(Me.cmdSearchList)
         Me.pnlDataControl.Controls.Add(Me.cmdToggleFormat)
+        Me.pnlDataControl.Controls.Add(Me.lblzFind_SearchListDescrition)
         Me.pnlDataControl.Controls.Add(Me.pgbProgressBar)
         Me.pnlDataControl.Controls.Add(Me.txtDate)
         Me.pnlDataControl.Controls.Add(Me.txtPageNumber)
@@ -2089,7 +2089,7 @@ Partial Class mdiOpeningForm
         Me.pnlDataControl.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlDataControl.Location = New System.Drawing.Point(0, 49)
         Me.pnlDataControl.Name = "pnlDataControl"
-        Me.pnlDataControl.Size = New System.Drawing.Size(1112, 58)
+        Me.pnlDataControl.Size = New System.Drawing.Size(880, 86)
         Me.pnlDataControl.TabIndex = 2
         '
         'pnlCommonData
@@ -2104,9 +2104,9 @@ Partial Class mdiOpeningForm
         Me.pnlCommonData.Controls.Add(Me.etbSubject)
         Me.pnlCommonData.Controls.Add(Me.cmdEnableDataControl)
         Me.pnlCommonData.Dock = System.Windows.Forms.DockStyle.Top
-        Me.pnlCommonData.Location = New System.Drawing.Point(0, 107)
+        Me.pnlCommonData.Location = New System.Drawing.Point(0, 135)
         Me.pnlCommonData.Name = "pnlCommonData"
-        Me.pnlCommonData.Size = New System.Drawing.Size(1112, 32)
+        Me.pnlCommonData.Size = New System.Drawing.Size(880, 32)
         Me.pnlCommonData.TabIndex = 3
         '
         'lblzRecordName
@@ -2126,14 +2126,14 @@ Partial Class mdiOpeningForm
         Me.etbRxnName.Location = New System.Drawing.Point(84, 5)
         Me.etbRxnName.MaxLength = 30
         Me.etbRxnName.Name = "etbRxnName"
-        Me.etbRxnName.Size = New System.Drawing.Size(240, 20)
+        Me.etbRxnName.Size = New System.Drawing.Size(200, 20)
         Me.etbRxnName.TabIndex = 1
         Me.etbRxnName.TextProp = ""
         '
         'lblzDate
         '
         Me.lblzDate.AutoSize = False
-        Me.lblzDate.Location = New System.Drawing.Point(332, 8)
+        Me.lblzDate.Location = New System.Drawing.Point(290, 8)
         Me.lblzDate.Name = "lblzDate"
         Me.lblzDate.Size = New System.Drawing.Size(34, 16)
         Me.lblzDate.TabIndex = 2
@@ -2141,9 +2141,9 @@ Partial Class mdiOpeningForm
         '
         'txtDateFormated
         '
-        Me.txtDateFormated.Location = New System.Drawing.Point(368, 5)
+        Me.txtDateFormated.Location = New System.Drawing.Point(326, 5)
         Me.txtDateFormated.Name = "txtDateFormated"
-        Me.txtDateFormated.Size = New System.Drawing.Size(80, 20)
+        Me.txtDateFormated.Size = New System.Drawing.Size(76, 20)
         Me.txtDateFormated.TabIndex = 3
         '
         'picCalIcon
@@ -2151,7 +2151,7 @@ Partial Class mdiOpeningForm
         Me.picCalIcon.Image = CType(resources.GetObject("picCalIcon.Image"), System.Drawing.Image)
         Me.picCalIcon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
         Me.picCalIcon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.picCalIcon.Location = New System.Drawing.Point(452, 6)
+        Me.picCalIcon.Location = New System.Drawing.Point(406, 6)
         Me.picCalIcon.Name = "picCalIcon"
         Me.picCalIcon.Size = New System.Drawing.Size(18, 18)
         Me.picCalIcon.TabIndex = 4
@@ -2159,7 +2159,7 @@ Partial Class mdiOpeningForm
         'lblToday
         '
         Me.lblToday.AutoSize = False
-        Me.lblToday.Location = New System.Drawing.Point(474, 8)
+        Me.lblToday.Location = New System.Drawing.Point(428, 8)
         Me.lblToday.Name = "lblToday"
         Me.lblToday.Size = New System.Drawing.Size(40, 16)
         Me.lblToday.TabIndex = 5
@@ -2168,33 +2168,33 @@ Partial Class mdiOpeningForm
         'lblAddEditMode
         '
         Me.lblAddEditMode.AutoSize = False
-        Me.lblAddEditMode.Location = New System.Drawing.Point(520, 8)
+        Me.lblAddEditMode.Location = New System.Drawing.Point(472, 8)
         Me.lblAddEditMode.Name = "lblAddEditMode"
-        Me.lblAddEditMode.Size = New System.Drawing.Size(70, 16)
+        Me.lblAddEditMode.Size = New System.Drawing.Size(64, 16)
         Me.lblAddEditMode.TabIndex = 6
         Me.lblAddEditMode.Text = "Edit Mode"
         '
         'lblNoOfReactants
         '
         Me.lblNoOfReactants.AutoSize = False
-        Me.lblNoOfReactants.Location = New System.Drawing.Point(596, 8)
+        Me.lblNoOfReactants.Location = New System.Drawing.Point(540, 8)
         Me.lblNoOfReactants.Name = "lblNoOfReactants"
-        Me.lblNoOfReactants.Size = New System.Drawing.Size(90, 16)
+        Me.lblNoOfReactants.Size = New System.Drawing.Size(80, 16)
         Me.lblNoOfReactants.TabIndex = 7
         Me.lblNoOfReactants.Text = "Reactants: 0"
         '
         'lblNoOfProducts
         '
         Me.lblNoOfProducts.AutoSize = False
-        Me.lblNoOfProducts.Location = New System.Drawing.Point(690, 8)
+        Me.lblNoOfProducts.Location = New System.Drawing.Point(624, 8)
         Me.lblNoOfProducts.Name = "lblNoOfProducts"
-        Me.lblNoOfProducts.Size = New System.Drawing.Size(90, 16)
+        Me.lblNoOfProducts.Size = New System.Drawing.Size(80, 16)
         Me.lblNoOfProducts.TabIndex = 8
         Me.lblNoOfProducts.Text = "Products: 0"
         '
         'cmdOK
         '
-        Me.cmdOK.Location = New System.Drawing.Point(786, 4)
+        Me.cmdOK.Location = New System.Drawing.Point(708, 4)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(40, 22)
         Me.cmdOK.TabIndex = 9
@@ -2224,14 +2224,14 @@ Partial Class mdiOpeningForm
         Me.lblNavLocation.AutoSize = False
         Me.lblNavLocation.Location = New System.Drawing.Point(62, 36)
         Me.lblNavLocation.Name = "lblNavLocation"
-        Me.lblNavLocation.Size = New System.Drawing.Size(80, 16)
+        Me.lblNavLocation.Size = New System.Drawing.Size(70, 16)
         Me.lblNavLocation.TabIndex = 12
         Me.lblNavLocation.Text = "0 of  0"
         Me.lblNavLocation.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'cmdMoveNext
         '
-        Me.cmdMoveNext.Location = New System.Drawing.Point(144, 32)
+        Me.cmdMoveNext.Location = New System.Drawing.Point(134, 32)
         Me.cmdMoveNext.Name = "cmdMoveNext"
         Me.cmdMoveNext.Size = New System.Drawing.Size(28, 22)
         Me.cmdMoveNext.TabIndex = 13
@@ -2240,7 +2240,7 @@ Partial Class mdiOpeningForm
         '
         'cmdMoveLast
         '
-        Me.cmdMoveLast.Location = New System.Drawing.Point(172, 32)
+        Me.cmdMoveLast.Location = New System.Drawing.Point(162, 32)
         Me.cmdMoveLast.Name = "cmdMoveLast"
         Me.cmdMoveLast.Size = New System.Drawing.Size(28, 22)
         Me.cmdMoveLast.TabIndex = 14
@@ -2249,7 +2249,7 @@ Partial Class mdiOpeningForm
         '
         'cmdRecNum
         '
-        Me.cmdRecNum.Location = New System.Drawing.Point(202, 32)
+        Me.cmdRecNum.Location = New System.Drawing.Point(190, 32)
         Me.cmdRecNum.Name = "cmdRecNum"
         Me.cmdRecNum.Size = New System.Drawing.Size(28, 22)
         Me.cmdRecNum.TabIndex = 15
@@ -2258,59 +2258,59 @@ Partial Class mdiOpeningForm
         '
         'cmdAddNew
         '
-        Me.cmdAddNew.Location = New System.Drawing.Point(236, 32)
+        Me.cmdAddNew.Location = New System.Drawing.Point(224, 32)
         Me.cmdAddNew.Name = "cmdAddNew"
-        Me.cmdAddNew.Size = New System.Drawing.Size(64, 22)
+        Me.cmdAddNew.Size = New System.Drawing.Size(60, 22)
         Me.cmdAddNew.TabIndex = 16
         Me.cmdAddNew.Text = "Add New"
         Me.cmdAddNew.UseVisualStyleBackColor = True
         '
         'cmdUpdate
         '
-        Me.cmdUpdate.Location = New System.Drawing.Point(302, 32)
+        Me.cmdUpdate.Location = New System.Drawing.Point(286, 32)
         Me.cmdUpdate.Name = "cmdUpdate"
-        Me.cmdUpdate.Size = New System.Drawing.Size(64, 22)
+        Me.cmdUpdate.Size = New System.Drawing.Size(60, 22)
         Me.cmdUpdate.TabIndex = 17
         Me.cmdUpdate.Text = "Update"
         Me.cmdUpdate.UseVisualStyleBackColor = True
         '
         'cmdRestore
         '
-        Me.cmdRestore.Location = New System.Drawing.Point(368, 32)
+        Me.cmdRestore.Location = New System.Drawing.Point(348, 32)
         Me.cmdRestore.Name = "cmdRestore"
-        Me.cmdRestore.Size = New System.Drawing.Size(64, 22)
+        Me.cmdRestore.Size = New System.Drawing.Size(60, 22)
         Me.cmdRestore.TabIndex = 18
         Me.cmdRestore.Text = "Restore"
         Me.cmdRestore.UseVisualStyleBackColor = True
         '
         'cmdDelete
         '
-        Me.cmdDelete.Location = New System.Drawing.Point(434, 32)
+        Me.cmdDelete.Location = New System.Drawing.Point(410, 32)
         Me.cmdDelete.Name = "cmdDelete"
-        Me.cmdDelete.Size = New System.Drawing.Size(64, 22)
+        Me.cmdDelete.Size = New System.Drawing.Size(60, 22)
         Me.cmdDelete.TabIndex = 19
         Me.cmdDelete.Text = "Delete"
         Me.cmdDelete.UseVisualStyleBackColor = True
         '
         'cmdFind
         '
-        Me.cmdFind.Location = New System.Drawing.Point(504, 32)
+        Me.cmdFind.Location = New System.Drawing.Point(476, 32)
         Me.cmdFind.Name = "cmdFind"
-        Me.cmdFind.Size = New System.Drawing.Size(44, 22)
+        Me.cmdFind.Size = New System.Drawing.Size(40, 22)
         Me.cmdFind.TabIndex = 20
         Me.cmdFind.Text = "Find"
         Me.cmdFind.UseVisualStyleBackColor = True
         '
         'txtTextToFind
         '
-        Me.txtTextToFind.Location = New System.Drawing.Point(550, 33)
+        Me.txtTextToFind.Location = New System.Drawing.Point(518, 33)
         Me.txtTextToFind.Name = "txtTextToFind"
-        Me.txtTextToFind.Size = New System.Drawing.Size(90, 20)
+        Me.txtTextToFind.Size = New System.Drawing.Size(80, 20)
         Me.txtTextToFind.TabIndex = 21
         '
         'cmdFindFirst
         '
-        Me.cmdFindFirst.Location = New System.Drawing.Point(644, 32)
+        Me.cmdFindFirst.Location = New System.Drawing.Point(602, 32)
         Me.cmdFindFirst.Name = "cmdFindFirst"
         Me.cmdFindFirst.Size = New System.Drawing.Size(28, 22)
         Me.cmdFindFirst.TabIndex = 22
@@ -2319,7 +2319,7 @@ Partial Class mdiOpeningForm
         '
         'cmdFindPrev
         '
-        Me.cmdFindPrev.Location = New System.Drawing.Point(672, 32)
+        Me.cmdFindPrev.Location = New System.Drawing.Point(630, 32)
         Me.cmdFindPrev.Name = "cmdFindPrev"
         Me.cmdFindPrev.Size = New System.Drawing.Size(28, 22)
         Me.cmdFindPrev.TabIndex = 23
@@ -2329,16 +2329,16 @@ Partial Class mdiOpeningForm
         'lblFindNav
         '
         Me.lblFindNav.AutoSize = False
-        Me.lblFindNav.Location = New System.Drawing.Point(702, 36)
+        Me.lblFindNav.Location = New System.Drawing.Point(660, 36)
         Me.lblFindNav.Name = "lblFindNav"
-        Me.lblFindNav.Size = New System.Drawing.Size(80, 16)
+        Me.lblFindNav.Size = New System.Drawing.Size(70, 16)
         Me.lblFindNav.TabIndex = 24
         Me.lblFindNav.Text = "Search List"
         Me.lblFindNav.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'cmdFindNext
         '
-        Me.cmdFindNext.Location = New System.Drawing.Point(784, 32)
+        Me.cmdFindNext.Location = New System.Drawing.Point(732, 32)
         Me.cmdFindNext.Name = "cmdFindNext"
         Me.cmdFindNext.Size = New System.Drawing.Size(28, 22)
         Me.cmdFindNext.TabIndex = 25
@@ -2347,62 +2347,62 @@ Partial Class mdiOpeningForm
         '
         'cmdFindLast
         '
-        Me.cmdFindLast.Location = New System.Drawing.Point(812, 32)
+        Me.cmdFindLast.Location = New System.Drawing.Point(760, 32)
         Me.cmdFindLast.Name = "cmdFindLast"
         Me.cmdFindLast.Size = New System.Drawing.Size(28, 22)
         Me.cmdFindLast.TabIndex = 26
         Me.cmdFindLast.Text = ">|"
         Me.cmdFindLast.UseVisualStyleBackColor = True
         '
-        'lblzFind_SearchListDescrition
-        '
-        Me.lblzFind_SearchListDescrition.AutoSize = False
-        Me.lblzFind_SearchListDescrition.Location = New System.Drawing.Point(844, 36)
-        Me.lblzFind_SearchListDescrition.Name = "lblzFind_SearchListDescrition"
-        Me.lblzFind_SearchListDescrition.Size = New System.Drawing.Size(160, 16)
-        Me.lblzFind_SearchListDescrition.TabIndex = 27
-        Me.lblzFind_SearchListDescrition.Text = ""
-        '
         'cmdUseList
         '
-        Me.cmdUseList.Location = New System.Drawing.Point(832, 4)
+        Me.cmdUseList.Location = New System.Drawing.Point(4, 59)
         Me.cmdUseList.Name = "cmdUseList"
         Me.cmdUseList.Size = New System.Drawing.Size(64, 22)
-        Me.cmdUseList.TabIndex = 28
+        Me.cmdUseList.TabIndex = 27
         Me.cmdUseList.Text = "Use List"
         Me.cmdUseList.UseVisualStyleBackColor = True
         '
         'cmdAddList
         '
-        Me.cmdAddList.Location = New System.Drawing.Point(898, 4)
+        Me.cmdAddList.Location = New System.Drawing.Point(70, 59)
         Me.cmdAddList.Name = "cmdAddList"
         Me.cmdAddList.Size = New System.Drawing.Size(70, 22)
-        Me.cmdAddList.TabIndex = 29
+        Me.cmdAddList.TabIndex = 28
         Me.cmdAddList.Text = "Add to List"
         Me.cmdAddList.UseVisualStyleBackColor = True
         '
         'cmdSearchList
         '
-        Me.cmdSearchList.Location = New System.Drawing.Point(970, 4)
+        Me.cmdSearchList.Location = New System.Drawing.Point(142, 59)
         Me.cmdSearchList.Name = "cmdSearchList"
         Me.cmdSearchList.Size = New System.Drawing.Size(74, 22)
-        Me.cmdSearchList.TabIndex = 30
+        Me.cmdSearchList.TabIndex = 29
         Me.cmdSearchList.Text = "Search List"
         Me.cmdSearchList.UseVisualStyleBackColor = True
         '
         'cmdToggleFormat
         '
         Me.cmdToggleFormat.Enabled = False
-        Me.cmdToggleFormat.Location = New System.Drawing.Point(1046, 4)
+        Me.cmdToggleFormat.Location = New System.Drawing.Point(218, 59)
         Me.cmdToggleFormat.Name = "cmdToggleFormat"
         Me.cmdToggleFormat.Size = New System.Drawing.Size(140, 22)
-        Me.cmdToggleFormat.TabIndex = 31
+        Me.cmdToggleFormat.TabIndex = 30
         Me.cmdToggleFormat.Text = "To&ggle Exponential ON"
         Me.cmdToggleFormat.UseVisualStyleBackColor = True
         '
+        'lblzFind_SearchListDescrition
+        '
+        Me.lblzFind_SearchListDescrition.AutoSize = False
+        Me.lblzFind_SearchListDescrition.Location = New System.Drawing.Point(364, 63)
+        Me.lblzFind_SearchListDescrition.Name = "lblzFind_SearchListDescrition"
+        Me.lblzFind_SearchListDescrition.Size = New System.Drawing.Size(250, 16)
+        Me.lblzFind_SearchListDescrition.TabIndex = 31
+        Me.lblzFind_SearchListDescrition.Text = ""
+        '
         'pgbProgressBar
         '
-        Me.pgbProgressBar.Location = New System.Drawing.Point(1008, 34)
+        Me.pgbProgressBar.Location = New System.Drawing.Point(620, 61)
         Me.pgbProgressBar.Name = "pgbProgressBar"
         Me.pgbProgressBar.Size = New System.Drawing.Size(140, 18)
         Me.pgbProgressBar.TabIndex = 32
@@ -2580,16 +2580,16 @@ Partial Class mdiOpeningForm
         Me.etbSubject.DataBindings.Add(New System.Windows.Forms.Binding("TextProp", Me.ReactionsBindingSource1, "Subject", True))
         Me.etbSubject.Location = New System.Drawing.Point(570, 5)
         Me.etbSubject.Name = "etbSubject"
-        Me.etbSubject.Size = New System.Drawing.Size(400, 20)
+        Me.etbSubject.Size = New System.Drawing.Size(250, 20)
         Me.etbSubject.TabIndex = 50
         Me.etbSubject.TextProp = ""
         '
         'cmdEnableDataControl
         '
         Me.cmdEnableDataControl.Enabled = False
-        Me.cmdEnableDataControl.Location = New System.Drawing.Point(976, 4)
+        Me.cmdEnableDataControl.Location = New System.Drawing.Point(826, 4)
         Me.cmdEnableDataControl.Name = "cmdEnableDataControl"
-        Me.cmdEnableDataControl.Size = New System.Drawing.Size(60, 22)
+        Me.cmdEnableDataControl.Size = New System.Drawing.Size(50, 22)
         Me.cmdEnableDataControl.TabIndex = 51
         Me.cmdEnableDataControl.Text = "Enable"
         Me.cmdEnableDataControl.UseVisualStyleBackColor = True
@@ -2641,7 +2641,7 @@ Partial Class mdiOpeningForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1112, 700)
+        Me.ClientSize = New System.Drawing.Size(880, 600)
         Me.Controls.Add(Me.txConTemp)
         Me.Controls.Add(Me.wspAxWSpell1)
         Me.Controls.Add(Me.rtbPrintLayout)
