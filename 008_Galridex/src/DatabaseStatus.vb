@@ -9,6 +9,7 @@ Public Class DatabaseStatus
         If ReactionData.CurrentDatabaseName = "No Database Selected" Then Exit Sub
         Try
             ' Reread, since an export or an upgrade may have added events since the open.
+            DataTableAdapterSQL_Status.Connection.ConnectionString = GlobalConnectionString
             DataTableAdapterSQL_Status.Fill(DataSetSQL_Status.Status)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
