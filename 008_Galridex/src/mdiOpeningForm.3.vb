@@ -65,6 +65,8 @@ Partial Public Class mdiOpeningForm
             If ReactionData.CurrentDatabaseName <> "No Database Selected" Then
                 ReactionData.FileOpenedFromConfigFile = True
                 FindDB_FileType(ReactionData.CurrentDatabaseName)
+                ' The open moves to the last record through the binding source, so it is bound first.
+                ReactionsBindingSource1.DataSource = DataSetSQL_Reactions.Reactions
                 OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
             End If
 
