@@ -275,7 +275,7 @@ Partial Module PublicRoutinesModule
             .IsAddToReactant_ProductVisible = True
             .ImportDBNameInitialDirectory = CurrentDBDirectory
 
-            Dim ReaProMatListData As New MaterialsListClass.ReaProMatListStructure
+            Dim ReaProMatListData As New MaterialsList.MaterialsListClass.ReaProMatListStructure
             SetUpReaProMatListData(ReaProMatListData)
             .ShowForm(ReaProMatListData, AddToList)
             If .UpdateMatListData Then
