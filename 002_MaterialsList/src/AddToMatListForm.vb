@@ -62,7 +62,7 @@ Public Class AddToMatListForm
 
         Dim SelectedItemIndex = GlobalMatListForm.lstMatList.SelectedIndex
         AddToMatListGlobal = False
-        Hide()
+        Close()     ' Under Mono only Close (not Hide) ends a dialog with its owner enabled again; a closed dialog is only hidden.
 
     End Sub
 

@@ -99,6 +99,8 @@ Public Class MatListForm
             lblMoleWt.DataBindings.Add("Text", FilteredMatListDataView, "Mole Weight")
 
             stbMolFormula.DataBindings.Add("RTF", FilteredMatListDataView, "Emp FormulaRTF")
+            ' Mono's RichTextBox raises no TextChanged when its Rtf is set, so the bound formula is taken here.
+            EmpFormulaRTFProp = stbMolFormula.RTF : AddHandler stbMolFormula.DataBindings("RTF").BindingManagerBase.PositionChanged, Sub() EmpFormulaRTFProp = stbMolFormula.RTF
 
 
             lblDensConcWt.DataBindings.Add("Text", FilteredMatListDataView, "Density")

@@ -245,7 +245,7 @@ Public Class MaterialsListClass
             ' reactant/product label controls, and shows the copy checkbox. Setting False restores
             ' none of these, and setting those flags afterwards overrides what this set.
             m_UseCalcacoPropertiesSet = Value
-            CalcacoPropertiesSet = Value
+            NorsatraPropertiesSet = Value
             If Value Then
                 m_MoveOK_ButtonDown = True
                 Move_OK_ButtonDown = True

@@ -407,9 +407,11 @@ Module PublicRoutinesModule
 
         ' Fill and display the Dataset tables with data within
 
+        AllowGridsToAddRows(False)
         DochemDA.Fill(DS_GalridexDataset, "Reactions")
         ReactantsDA.Fill(DS_GalridexDataset, "Reactants")
         ProductsDA.Fill(DS_GalridexDataset, "Products")
+        AllowGridsToAddRows(True)
 
         Application.DoEvents()
         ' On the first open the grids are not yet bound, so this call can leave the labels
@@ -439,7 +441,22 @@ Module PublicRoutinesModule
         ' Clear empties every table in the shared dataset, not only TableName; without it the rows
         ' are appended to what is already there.
         If ClearDataset Then DS_GalridexDataset.Clear()
+        AllowGridsToAddRows(False)
         DA_SQL.Fill(DS_GalridexDataset)
+        AllowGridsToAddRows(True)
+
+    End Sub
+
+    ' Mono: a grid bound to an empty table makes its new-record row current, and so adds a pending row to the
+    ' table, when a fill resets the table; the grids therefore take no new rows while the tables fill. After it,
+    ' an empty bound grid's current row is its new-record row, as on Windows, which the record labels read.
+    Private Sub AllowGridsToAddRows(ByVal Allow As Boolean)
+        For Each Grid As DataGridView In New DataGridView() {MainForm.dbgReactionsGrid, MainForm.dbgReactantsGrid, MainForm.dbgProductsGrid}
+            Grid.AllowUserToAddRows = Allow
+            If Allow AndAlso Grid.DataSource IsNot Nothing AndAlso Grid.CurrentCell Is Nothing AndAlso Grid.RowCount > 0 Then
+                Grid.CurrentCell = Grid.Rows(0).Cells(0)
+            End If
+        Next
 
     End Sub
 

@@ -1,0 +1,164 @@
+Imports System.Reflection
+Imports System.Threading
+
+' WinForms under Mono keeps one message queue per thread, so the tests run one at a time and the
+' program's windows live on one thread of their own (GalridexTestSupport.OnUiThread).
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts 008 for its tests as the user does (Sub Main's main window, the trial splash answered
+''' "Continue Unregistered"), gives the SQL Server stand-in a data folder of its own holding
+''' databases made from the new-database template, and answers the program's modal dialogs.
+''' </summary>
+Friend Module GalridexTestSupport
+
+    Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "BackEndTests_" & Guid.NewGuid().ToString("N"))
+    ''' <summary>The texts of the message boxes answered so far.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private m_UiThread As Thread
+    Private m_UiControl As Control
+    Private m_MainWindow As Galridex.mdiOpeningForm
+    Private ReadOnly m_FilesMade As New List(Of String)
+
+    ''' <summary>Runs the action on the program's thread and waits for it; its exception is rethrown here.</summary>
+    Public Sub OnUiThread(ByVal action As Action)
+        If m_UiThread Is Nothing Then
+            Dim Ready As New ManualResetEvent(False)
+            m_UiThread = New Thread(Sub()
+                                        m_UiControl = New Control()
+                                        m_UiControl.CreateControl()
+                                        Ready.Set()
+                                        Application.Run()
+                                    End Sub)
+            m_UiThread.IsBackground = True
+            m_UiThread.SetApartmentState(ApartmentState.STA)
+            m_UiThread.Start()
+            Ready.WaitOne()
+        End If
+        Dim Failure As Exception = Nothing
+        m_UiControl.Invoke(New MethodInvoker(Sub()
+                                                 Try
+                                                     action()
+                                                 Catch ex As Exception
+                                                     Failure = ex
+                                                 End Try
+                                             End Sub))
+        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action on the program's thread while a timer answers each modal dialog it opens:
+    ''' the first answer that returns True for a dialog handles it; the trial splash is answered
+    ''' "Continue Unregistered" and any other message box with its OK (else its first) button.
+    ''' </summary>
+    Public Sub Answering(ByVal action As Action, ByVal ParamArray answers() As Func(Of Form, Boolean))
+        OnUiThread(Sub()
+                       Using AnswerTimer As New System.Windows.Forms.Timer()
+                           AnswerTimer.Interval = 50
+                           AddHandler AnswerTimer.Tick, Sub() AnswerOpenDialogs(answers)
+                           AnswerTimer.Start()
+                           Try
+                               action()
+                           Finally
+                               AnswerTimer.Stop()
+                           End Try
+                       End Using
+                   End Sub)
+    End Sub
+
+    Private Sub AnswerOpenDialogs(ByVal answers() As Func(Of Form, Boolean))
+        For Each Dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not (Dialog.Modal AndAlso Dialog.Visible) Then Continue For
+            If answers.Any(Function(answer) answer(Dialog)) Then Continue For
+            If Dialog.Name = "SplashForm" Then
+                ClickButton(Dialog, "Continue Unregistered")
+            ElseIf IsMessageBox(Dialog) Then
+                Messages.Add(MessageText(Dialog))
+                If Not ClickButton(Dialog, "OK") Then ClickButton(Dialog, Buttons(Dialog).First().Text)
+            End If
+        Next
+    End Sub
+
+    Public Function IsMessageBox(ByVal Dialog As Form) As Boolean
+        Return Dialog.GetType().Name = "MessageBoxForm"
+    End Function
+
+    ''' <summary>The text of a message box (Mono keeps it in a private field of its form).</summary>
+    Public Function MessageText(ByVal Dialog As Form) As String
+        Dim TextField As FieldInfo = Dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(TextField Is Nothing, Dialog.Text, CStr(TextField.GetValue(Dialog)))
+    End Function
+
+    ''' <summary>An answer that clicks the button with this text in a message box whose text holds the given words.</summary>
+    Public Function MessageAnswer(ByVal words As String, ByVal buttonText As String) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Not IsMessageBox(Dialog) OrElse Not MessageText(Dialog).Contains(words) Then Return False
+                   Messages.Add(MessageText(Dialog))
+                   Return ClickButton(Dialog, buttonText)
+               End Function
+    End Function
+
+    Public Function Buttons(ByVal Parent As Control) As List(Of ButtonBase)
+        Dim Found As New List(Of ButtonBase)
+        For Each Child As Control In Parent.Controls
+            If TypeOf Child Is ButtonBase Then Found.Add(CType(Child, ButtonBase))
+            Found.AddRange(Buttons(Child))
+        Next
+        Return Found
+    End Function
+
+    Public Function ClickButton(ByVal Dialog As Form, ByVal buttonText As String) As Boolean
+        Dim Target As ButtonBase = Buttons(Dialog).FirstOrDefault(Function(b) b.Text.Replace("&", "") = buttonText OrElse b.Name = buttonText)
+        If Target Is Nothing Then Return False
+        If TypeOf Target Is Button Then CType(Target, Button).PerformClick() Else Target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {EventArgs.Empty})
+        Return True
+    End Function
+
+    ''' <summary>The main window, started once the way Sub Main starts it, with no configuration file and no database.</summary>
+    Public Function MainWindow() As Galridex.mdiOpeningForm
+        If m_MainWindow Is Nothing Then
+            Directory.CreateDirectory(DataFolder)
+            Environment.SetEnvironmentVariable("GALRIDEX_SQL_DATA", DataFolder)
+            Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory
+            For Each FileName As String In New String() {"RXNREA5.BMP", "GalridexDB_Ver5_04New.mdf", "GalridexDB_Ver5_04New_log.ldf"}
+                Dim Target As String = Path.Combine(Application.StartupPath, FileName)
+                If Not File.Exists(Target) Then
+                    File.Copy(Path.Combine(ProgramFolder, FileName), Target)
+                    m_FilesMade.Add(Target)
+                End If
+            Next
+            For Each FileName As String In New String() {"GalridexConfiguration.xml", "Reactants_Backup.txt", "Products_Backup.txt", "Experimental_Backup.txt", "ExperimentalRTF_Backup.txt"}
+                If Not File.Exists(Path.Combine(Application.StartupPath, FileName)) Then m_FilesMade.Add(Path.Combine(Application.StartupPath, FileName))
+            Next
+            AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf CleanUp
+            Answering(Sub()
+                          m_MainWindow = New Galridex.mdiOpeningForm()
+                          m_MainWindow.Show()
+                      End Sub)
+        End If
+        Return m_MainWindow
+    End Function
+
+    ''' <summary>Attaches a new database made from the template (places its file in the stand-in's data folder).</summary>
+    Public Function NewDatabase(ByVal name As String) As String
+        Directory.CreateDirectory(DataFolder)
+        Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory
+        File.Copy(Path.Combine(ProgramFolder, "GalridexDB_Ver5_04New.mdf"), Path.Combine(DataFolder, name & ".mdf"), True)
+        Return name
+    End Function
+
+    Private Sub CleanUp(ByVal sender As Object, ByVal e As EventArgs)
+        For Each MadeFile As String In m_FilesMade
+            Try
+                File.Delete(MadeFile)
+            Catch
+            End Try
+        Next
+        Try
+            Directory.Delete(DataFolder, True)
+        Catch
+        End Try
+    End Sub
+
+End Module
