@@ -131,3 +131,9 @@ INSERT INTO Status ([Event], [Event Date], [Start Update], [Update Record No], V
     VALUES ('001: DB Created', strftime('%Y-%m-%d %H:%M:%S', 'now', 'localtime'), '!!!', -1, '5.04');
 INSERT INTO HeaderFooter (PrimaryKey, HeaderFooterDescription, HeaderText, HeaderTextRTF, FooterText, FooterTextRTF)
     VALUES (1, 'Default', '', '', '', '');
+-- A new database holds one record named "Enter Name", which the first save overwrites without asking
+-- (UpdateDatabase); the main window always shows a current record.
+INSERT INTO Reactions (PrimaryKey, [Reaction Name], [Reaction No], [Input Grams], [InputGrams Index], [Input mLs not Grms],
+    [No of Reactants], [No of Products], [Reactant SigFig], [Solvent SigFig], [Density SigFig], [Weight Label], [Volume Label],
+    [Moles Label], [Find No], Experimental, ExperimentalRTF, [Notebook Number], Subject, [Project Number])
+    VALUES (1, 'Enter Name', 1, '', 0, 0, 0, 0, 3, 3, 3, 0, 0, 0, 0, '', '', ' ', ' ', ' ');
