@@ -422,7 +422,8 @@ Partial Public Class mdiOpeningForm
         'Adding the /CurrentDBDirectory variable beacuse an option to add this had to be added
         'to the command line for the /compact option.  If there is a space in the current file directory
         'the MDB/ACCDB files will not compact and repair correctly.  
-        Shell("DatabaseRepair.exe /" & CurrentDBDirectory, AppWinStyle.NormalFocus, False, -1)
+        ' Mono's Shell looks for a bare name on the PATH only; Windows looks in the program's folder first.
+        Shell(IO.Path.Combine(Application.StartupPath, "DatabaseRepair.exe") & " /" & CurrentDBDirectory, AppWinStyle.NormalFocus, False, -1)
     End Sub
 #End Region
 #End Region
