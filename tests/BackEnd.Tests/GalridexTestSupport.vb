@@ -1,9 +1,8 @@
 Imports System.Reflection
-Imports System.Threading
 
-' WinForms under Mono keeps one message queue per thread, so the tests run one at a time and the
-' program's windows live on one thread of their own (GalridexTestSupport.OnUiThread).
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+' WinForms under Mono keeps one message queue per thread, so the tests run one at a time on one
+' thread, which owns every window they make.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
 
 ''' <summary>
 ''' Starts 008 for its tests as the user does (Sub Main's main window, the trial splash answered
@@ -16,35 +15,15 @@ Friend Module GalridexTestSupport
     ''' <summary>The texts of the message boxes answered so far.</summary>
     Public ReadOnly Messages As New List(Of String)
 
-    Private m_UiThread As Thread
-    Private m_UiControl As Control
     Private m_MainWindow As Galridex.mdiOpeningForm
     Private ReadOnly m_FilesMade As New List(Of String)
 
-    ''' <summary>Runs the action on the program's thread and waits for it; its exception is rethrown here.</summary>
+    ''' <summary>
+    ''' Runs the action on the program's thread. With one test thread (MaxParallelThreads 1) every
+    ''' test runs on the same thread, which owns the program's windows, so this is a plain call.
+    ''' </summary>
     Public Sub OnUiThread(ByVal action As Action)
-        If m_UiThread Is Nothing Then
-            Dim Ready As New ManualResetEvent(False)
-            m_UiThread = New Thread(Sub()
-                                        m_UiControl = New Control()
-                                        m_UiControl.CreateControl()
-                                        Ready.Set()
-                                        Application.Run()
-                                    End Sub)
-            m_UiThread.IsBackground = True
-            m_UiThread.SetApartmentState(ApartmentState.STA)
-            m_UiThread.Start()
-            Ready.WaitOne()
-        End If
-        Dim Failure As Exception = Nothing
-        m_UiControl.Invoke(New MethodInvoker(Sub()
-                                                 Try
-                                                     action()
-                                                 Catch ex As Exception
-                                                     Failure = ex
-                                                 End Try
-                                             End Sub))
-        If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
+        action()
     End Sub
 
     ''' <summary>

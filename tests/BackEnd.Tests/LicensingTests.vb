@@ -72,6 +72,8 @@ Public Class LicensingTests
             Assert.False(splash.Registered)
             Assert.False(dialog.Visible)
         End Using
+        ' The flag is shared with the program's own start, which ends the process while it is set.
+        splash.TooManyTries = False
     End Sub
 
     <Fact>

@@ -4,6 +4,7 @@ Public Class MainWindowTests
     Public Sub Start_ShowsTrialSplashThenMainWindowWithMenus()
         Dim Window As Galridex.mdiOpeningForm = MainWindow()
         OnUiThread(Sub()
+                       Assert.False(Window.InvokeRequired)
                        Assert.True(Window.Visible)
                        Assert.True(Window.IsMdiContainer)
                        Assert.Equal("No Database Selected", Galridex.PublicVariablesModule.ReactionData.CurrentDatabaseName)
