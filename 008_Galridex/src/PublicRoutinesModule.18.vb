@@ -404,8 +404,8 @@ Partial Module PublicRoutinesModule
 		Dim classType As Type = rea.GetType
 		Dim classTypeRead As Type = prop.GetType
 
-		Dim fieldInfo() As System.Runtime.InteropServices._PropertyInfo = classType.GetProperties()
-		Dim fieldInfoRAP() As System.Runtime.InteropServices._PropertyInfo = classTypeRead.GetProperties()
+		Dim fieldInfo() As System.Reflection.PropertyInfo = classType.GetProperties()
+		Dim fieldInfoRAP() As System.Reflection.PropertyInfo = classTypeRead.GetProperties()
 		' The reactants file starts with the reactant count, base amount, volume flag, base index
 		' and reaction name. Each value is followed by the "= = = = = =" separator line.
 		outstring.AppendLine(CStr(Reactants.Count))
@@ -431,7 +431,7 @@ Partial Module PublicRoutinesModule
 
 			' For each reactant, every public property is written as three lines: name, value,
 			' separator.
-			For Each p As System.Runtime.InteropServices._PropertyInfo In fieldInfo
+			For Each p As System.Reflection.PropertyInfo In fieldInfo
 				outstring.AppendLine(p.Name)
 				outstring.AppendLine(CStr(p.GetValue(rea, Nothing)))
 				outstring.AppendLine("= = = = = =")
@@ -445,7 +445,7 @@ Partial Module PublicRoutinesModule
 		outstringPro.AppendLine("= = = = = =")
 		For Each prop In Products
 
-			For Each p As System.Runtime.InteropServices._PropertyInfo In fieldInfoRAP
+			For Each p As System.Reflection.PropertyInfo In fieldInfoRAP
 				outstringPro.AppendLine(p.Name)
 				outstringPro.AppendLine(CStr(p.GetValue(prop, Nothing)))
 				outstringPro.AppendLine("= = = = = =")
