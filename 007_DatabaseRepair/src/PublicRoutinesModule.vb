@@ -448,15 +448,18 @@ Module PublicRoutinesModule
     End Sub
 
     ' Mono: a grid bound to an empty table makes its new-record row current, and so adds a pending row to the
-    ' table, when a fill resets the table; the grids therefore take no new rows while the tables fill. After it,
-    ' an empty bound grid's current row is its new-record row, as on Windows, which the record labels read.
+    ' table, when a fill resets the table; the grids therefore take no new rows while the tables fill. Their
+    ' labels, counted meanwhile without the new-record row, are counted again after it (each on its own, since
+    ' an empty grid has no current row there).
     Private Sub AllowGridsToAddRows(ByVal Allow As Boolean)
-        For Each Grid As DataGridView In New DataGridView() {MainForm.dbgReactionsGrid, MainForm.dbgReactantsGrid, MainForm.dbgProductsGrid}
-            Grid.AllowUserToAddRows = Allow
-            If Allow AndAlso Grid.DataSource IsNot Nothing AndAlso Grid.CurrentCell Is Nothing AndAlso Grid.RowCount > 0 Then
-                Grid.CurrentCell = Grid.Rows(0).Cells(0)
-            End If
-        Next
+        MainForm.dbgReactionsGrid.AllowUserToAddRows = Allow
+        MainForm.dbgReactantsGrid.AllowUserToAddRows = Allow
+        MainForm.dbgProductsGrid.AllowUserToAddRows = Allow
+        If Allow Then
+            RefreshNumberOfRecordsLabels(TableType.Reactions)
+            RefreshNumberOfRecordsLabels(TableType.Reactants)
+            RefreshNumberOfRecordsLabels(TableType.Products)
+        End If
 
     End Sub
 

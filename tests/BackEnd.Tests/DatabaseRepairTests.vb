@@ -190,6 +190,7 @@ Public Class DatabaseRepairTests
                        Assert.Equal(1, form.Dataset_RxnReacPro1.Tables("Reactants").Rows.Count)
                        Assert.Equal("Orphan", form.dbgReactantsGrid.Rows(0).Cells("ReactantNameDataGridViewTextBoxColumn").Value)
                        Assert.Equal("Record 1 of 1", form.lblNoOfReactantRecords.Text)
+                       Assert.Equal(1, form.dbgProductsGrid.RowCount)   ' only the new-record row: no pending row was added
 
                        DeleteRow(form.dbgReactantsGrid, 0)
                        form.cmdUpdate.PerformClick()
