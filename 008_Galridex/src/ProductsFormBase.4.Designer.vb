@@ -1135,7 +1135,7 @@ Partial Public Class ProductsFormBase
         '
         Me.mnsEditCopyProduct.Image = CType(resources.GetObject("mnsEditCopyProduct.Image"), System.Drawing.Image)
         Me.mnsEditCopyProduct.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditCopyProduct.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditCopyProduct.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditCopyProduct.MergeIndex = 10
         Me.mnsEditCopyProduct.Name = "mnsEditCopyProduct"
         Me.mnsEditCopyProduct.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
@@ -1145,7 +1145,7 @@ Partial Public Class ProductsFormBase
         'mnsEditPasteProduct
         '
         Me.mnsEditPasteProduct.Image = CType(resources.GetObject("mnsEditPasteProduct.Image"), System.Drawing.Image)
-        Me.mnsEditPasteProduct.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditPasteProduct.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditPasteProduct.MergeIndex = 11
         Me.mnsEditPasteProduct.Name = "mnsEditPasteProduct"
         Me.mnsEditPasteProduct.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
@@ -1154,7 +1154,7 @@ Partial Public Class ProductsFormBase
         '
         'mnsEditSep3
         '
-        Me.mnsEditSep3.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditSep3.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditSep3.MergeIndex = 17
         Me.mnsEditSep3.Name = "mnsEditSep3"
         Me.mnsEditSep3.Size = New System.Drawing.Size(241, 6)
@@ -1163,7 +1163,7 @@ Partial Public Class ProductsFormBase
         '
         Me.mnsEditSolver.Image = CType(resources.GetObject("mnsEditSolver.Image"), System.Drawing.Image)
         Me.mnsEditSolver.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditSolver.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditSolver.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditSolver.MergeIndex = 40
         Me.mnsEditSolver.Name = "mnsEditSolver"
         Me.mnsEditSolver.ShortcutKeys = System.Windows.Forms.Keys.F7
@@ -1174,7 +1174,7 @@ Partial Public Class ProductsFormBase
         '
         Me.mnsEditClearProduct.Image = CType(resources.GetObject("mnsEditClearProduct.Image"), System.Drawing.Image)
         Me.mnsEditClearProduct.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditClearProduct.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditClearProduct.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditClearProduct.MergeIndex = 41
         Me.mnsEditClearProduct.Name = "mnsEditClearProduct"
         Me.mnsEditClearProduct.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
@@ -1187,7 +1187,7 @@ Partial Public Class ProductsFormBase
         Me.mnsEditInsertProduct.Image = CType(resources.GetObject("mnsEditInsertProduct.Image"), System.Drawing.Image)
         Me.mnsEditInsertProduct.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnsEditInsertProduct.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditInsertProduct.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditInsertProduct.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditInsertProduct.MergeIndex = 42
         Me.mnsEditInsertProduct.Name = "mnsEditInsertProduct"
         Me.mnsEditInsertProduct.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
@@ -1197,7 +1197,7 @@ Partial Public Class ProductsFormBase
         '
         'mnsEditManualMWInput
         '
-        Me.mnsEditManualMWInput.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditManualMWInput.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditManualMWInput.MergeIndex = 44
         Me.mnsEditManualMWInput.Name = "mnsEditManualMWInput"
         Me.mnsEditManualMWInput.Size = New System.Drawing.Size(244, 22)
@@ -1208,7 +1208,7 @@ Partial Public Class ProductsFormBase
         Me.mnsEditToggelSubscript.Image = CType(resources.GetObject("mnsEditToggelSubscript.Image"), System.Drawing.Image)
         Me.mnsEditToggelSubscript.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnsEditToggelSubscript.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditToggelSubscript.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditToggelSubscript.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditToggelSubscript.MergeIndex = 52
         Me.mnsEditToggelSubscript.Name = "mnsEditToggelSubscript"
         Me.mnsEditToggelSubscript.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _

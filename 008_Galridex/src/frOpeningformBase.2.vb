@@ -5,6 +5,7 @@ Partial Public Class frOpeningformBase
 
     Private Sub frOpeningformBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ClickableLabelColor = lblGramsLabel.ForeColor
+        ReaProFormClosing = False ' a page closed before this one opened must not stop its first calculation
         ManualInputMWColor = Color.Red
         Try
 

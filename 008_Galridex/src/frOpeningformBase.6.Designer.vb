@@ -1684,7 +1684,7 @@ Partial Class frOpeningformBase
         '
         Me.mnsEditCopyReactant.Image = CType(resources.GetObject("mnsEditCopyReactant.Image"), System.Drawing.Image)
         Me.mnsEditCopyReactant.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditCopyReactant.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditCopyReactant.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditCopyReactant.MergeIndex = 10
         Me.mnsEditCopyReactant.Name = "mnsEditCopyReactant"
         Me.mnsEditCopyReactant.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
@@ -1694,7 +1694,7 @@ Partial Class frOpeningformBase
         'mnsEditPasteReactant
         '
         Me.mnsEditPasteReactant.Image = CType(resources.GetObject("mnsEditPasteReactant.Image"), System.Drawing.Image)
-        Me.mnsEditPasteReactant.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditPasteReactant.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditPasteReactant.MergeIndex = 11
         Me.mnsEditPasteReactant.Name = "mnsEditPasteReactant"
         Me.mnsEditPasteReactant.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Y), System.Windows.Forms.Keys)
@@ -1703,7 +1703,7 @@ Partial Class frOpeningformBase
         '
         'mnsEditSep3
         '
-        Me.mnsEditSep3.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditSep3.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditSep3.MergeIndex = 12
         Me.mnsEditSep3.Name = "mnsEditSep3"
         Me.mnsEditSep3.Size = New System.Drawing.Size(245, 6)
@@ -1712,7 +1712,7 @@ Partial Class frOpeningformBase
         '
         Me.mnsEditSolver.Image = CType(resources.GetObject("mnsEditSolver.Image"), System.Drawing.Image)
         Me.mnsEditSolver.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditSolver.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditSolver.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditSolver.MergeIndex = 40
         Me.mnsEditSolver.Name = "mnsEditSolver"
         Me.mnsEditSolver.ShortcutKeys = System.Windows.Forms.Keys.F7
@@ -1723,7 +1723,7 @@ Partial Class frOpeningformBase
         '
         Me.mnsEditClearReactant.Image = CType(resources.GetObject("mnsEditClearReactant.Image"), System.Drawing.Image)
         Me.mnsEditClearReactant.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditClearReactant.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditClearReactant.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditClearReactant.MergeIndex = 41
         Me.mnsEditClearReactant.Name = "mnsEditClearReactant"
         Me.mnsEditClearReactant.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
@@ -1736,7 +1736,7 @@ Partial Class frOpeningformBase
         Me.mnsEditInsertReactant.Image = CType(resources.GetObject("mnsEditInsertReactant.Image"), System.Drawing.Image)
         Me.mnsEditInsertReactant.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnsEditInsertReactant.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditInsertReactant.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditInsertReactant.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditInsertReactant.MergeIndex = 42
         Me.mnsEditInsertReactant.Name = "mnsEditInsertReactant"
         Me.mnsEditInsertReactant.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
@@ -1746,7 +1746,7 @@ Partial Class frOpeningformBase
         '
         'mnsEditInputSolventVolume
         '
-        Me.mnsEditInputSolventVolume.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditInputSolventVolume.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditInputSolventVolume.MergeIndex = 43
         Me.mnsEditInputSolventVolume.Name = "mnsEditInputSolventVolume"
         Me.mnsEditInputSolventVolume.Size = New System.Drawing.Size(248, 22)
@@ -1754,7 +1754,7 @@ Partial Class frOpeningformBase
         '
         'mnsEditManualMWInput
         '
-        Me.mnsEditManualMWInput.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditManualMWInput.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditManualMWInput.MergeIndex = 44
         Me.mnsEditManualMWInput.Name = "mnsEditManualMWInput"
         Me.mnsEditManualMWInput.Size = New System.Drawing.Size(248, 22)
@@ -1762,7 +1762,7 @@ Partial Class frOpeningformBase
         '
         'ToolStripSeparator1
         '
-        Me.ToolStripSeparator1.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.ToolStripSeparator1.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.ToolStripSeparator1.MergeIndex = 49
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(245, 6)
@@ -1772,7 +1772,7 @@ Partial Class frOpeningformBase
         Me.mnsEditToggelSubscript.Image = CType(resources.GetObject("mnsEditToggelSubscript.Image"), System.Drawing.Image)
         Me.mnsEditToggelSubscript.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnsEditToggelSubscript.ImageTransparentColor = System.Drawing.Color.White
-        Me.mnsEditToggelSubscript.MergeAction = System.Windows.Forms.MergeAction.Replace
+        Me.mnsEditToggelSubscript.MergeAction = System.Windows.Forms.MergeAction.Insert
         Me.mnsEditToggelSubscript.MergeIndex = 52
         Me.mnsEditToggelSubscript.Name = "mnsEditToggelSubscript"
         Me.mnsEditToggelSubscript.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
