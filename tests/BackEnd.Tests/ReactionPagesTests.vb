@@ -131,6 +131,33 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
+    Public Sub J33_TodayFillsTheRecordDate()
+        Dim Window As mdiOpeningForm = MainWindow()
+        NewReaction("RpJ33")
+        Answering(Sub()
+                      ClickLabel(Window.lblToday)
+                      Assert.Equal(CStr(Today), Window.txtDateFormated.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J45_WeightLabelClickChangesTheUnitAndTheShownWeights()
+        Dim Page As frOpeningformBase = NewReaction("RpJ45")
+        Answering(Sub()
+                      Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbBaseValue, "7.811")
+                      Row(Page.stbEmpFormula2, "Br2") : Row(Page.etbEquiv2, "1.1")
+                      Page.cmdOK.PerformClick()
+                      ClickLabel(Page.lblGramsLabel)
+                      Page.cmdOK.PerformClick()
+                      Assert.Equal("kilograms", Page.lblGramsLabel.Text)
+                      Assert.Equal("0.01758", Page.lblGrams2.Text) ' 17.58 g
+                      ClickLabel(Page.lblMmolesLabel)
+                      Assert.Equal("moles", Page.lblMmolesLabel.Text)
+                      Assert.Equal("0.1100", Page.lblMoles2.Text) ' 110 mmol
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RoundToSigFig_KeepsTheGivenSignificantFigures()
         OnUiThread(Sub()
                        Assert.Equal("0.0123", RoundToSigFig(0.0123456, 3))
