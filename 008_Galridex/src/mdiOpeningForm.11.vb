@@ -127,6 +127,11 @@ Partial Public Class mdiOpeningForm
     ''' Shows the records of the last find, as Show Record List shows all records.
     ''' </summary>
     Private Sub mnsDataConShowFindListTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnsDataConShowFindListTable.Click
+        ' A list read from a file has no table (Tools > Read Find Search List sets ReadListFromFile).
+        If ReadListFromFile Then
+            ReadFromFileShowListTableMessage(0)
+            Exit Sub
+        End If
         Dim ShowFindList As New RecordsList
         ShowFindList.DataSourceName = "Find List"
         ShowFindList.SourceDataset = SearchDataset

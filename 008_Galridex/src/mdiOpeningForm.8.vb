@@ -394,6 +394,7 @@ ExitFind:
                 End If
             Else
                 SearchDataset.Clear()
+                ReadListFromFile = False    ' the find list is now a search's (its table can be shown)
             End If
 
             Try

@@ -144,6 +144,7 @@ Namespace Global.System.Data.SqlClient
                 Builder("FailIfMissing") = "True"
                 Inner.ConnectionString = Builder.ConnectionString
             End If
+            SqlLike.Register()
             Try
                 Inner.Open()
                 ' A file that is not a database fails here, as SQL Server fails to attach it.
