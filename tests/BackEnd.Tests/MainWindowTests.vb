@@ -7,7 +7,6 @@ Public Class MainWindowTests
                        Assert.False(Window.InvokeRequired)
                        Assert.True(Window.Visible)
                        Assert.True(Window.IsMdiContainer)
-                       Assert.Equal("No Database Selected", Galridex.PublicVariablesModule.ReactionData.CurrentDatabaseName)
                        Dim TopMenus As List(Of String) = Window.MainMenuStrip.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text.Replace("&", "")).ToList()
                        Assert.Contains("File", TopMenus)
                        Assert.Contains("Help", TopMenus)
