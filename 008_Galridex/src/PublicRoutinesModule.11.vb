@@ -669,6 +669,8 @@ L1:
         SigFig.ReaVolumes_SolutionAmts = ConfigurationValuesToSave.DensSigFig
         SigFig.SolventVolWts = ConfigurationValuesToSave.SolSigFig
         SigFig.SetMWto2Places = ConfigurationValuesToSave.SetMWto2Places
+        ' Until a record loads, the reaction takes these defaults (Set Configuration shows them).
+        ReactionData.ReactantSigFig = SigFig.Weight_Moles : ReactionData.DensitySigFig = SigFig.ReaVolumes_SolutionAmts : ReactionData.SolventSigFig = SigFig.SolventVolWts
         'Spell checker configuration
         ConfigurationValuesToSave.IgnoreCapitalizedWords = SetConfig.IgnoreCapitalizedWords
         ConfigurationValuesToSave.IgnoreAllCapsWords = SetConfig.IgnoreAllCapsWords

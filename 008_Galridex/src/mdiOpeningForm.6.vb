@@ -32,9 +32,9 @@ Partial Public Class mdiOpeningForm
         SCForm.ShowDialog()
     End Sub
     Public Sub PreSetConfigValuesToApp(ByVal SectionName As String)
-        ' The section is always set to the current database name, whatever SectionName was passed
-        ' in.
-        SetConfig.SectionName = ReactionData.CurrentDatabaseName
+        ' The section passed in is applied: "User Defaults", the current database's name, or the
+        ' section of a configuration file just read.
+        SetConfig.SectionName = SectionName
         If ExperimentalForm.Visible Then ExperimentalForm.Close()
         If GraphicPicForm.Visible Then GraphicPicForm.Close()
         If GraphicStrForm.Visible Then GraphicStrForm.Close()
@@ -50,7 +50,7 @@ Partial Public Class mdiOpeningForm
             ProductPages.Item(cp).Close()
         Next
 
-        SetConfigValuesToApp(ReactionData.CurrentDatabaseName)
+        SetConfigValuesToApp(SectionName)
         etbRxnName.Focus()
 
     End Sub
@@ -432,10 +432,17 @@ Partial Public Class mdiOpeningForm
 #Region "Routine used to process edit events sent to the selected control"
 #Region "Undo/Redo, Decrease/Increase Font Size, Replace Script, SubScript, BOLD, Italics"
     Private Sub mnsEditUndo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnsEditUndo.Click
-        SendKeys.Send("^Z")
+        ' Mono's SendKeys reaches no control here: the text box being edited, or the one inside the
+        ' control being edited, takes the Ctrl+Z itself.
+        Dim Edited As Control = TryCast(CurrentControl.ControlObject, Control)
+        Dim Box As TextBoxBase = If(TypeOf Edited Is TextBoxBase, CType(Edited, TextBoxBase), Edited?.Controls.OfType(Of TextBoxBase)().FirstOrDefault())
+        Try
+            If Box IsNot Nothing Then Box.Undo()
+        Catch ex As NullReferenceException      ' Mono's RichTextBox loses its undo steps on an RTF load
+        End Try
     End Sub
     Private Sub mnsEditRedo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnsEditRedo.Click
-        SendKeys.Send("^Z")
+        mnsEditUndo_Click(sender, e)    ' Ctrl+Z, as Undo
     End Sub
 #End Region
 #End Region
