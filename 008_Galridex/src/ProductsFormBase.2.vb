@@ -541,7 +541,7 @@ Partial Public Class ProductsFormBase
         ' The flag makes stbEmpFormula_LeaveGeneral skip its own MainForm.cmdOK_Click, so the main
         ' OK routine runs only once, on the line after the formula leave routine.
         OKButtonRoutineFirst = True
-        If CurrentControl.ControlType = GalridexControlTypes.ScriptTextBox Then
+        If CurrentControl.ControlType = GalridexControlTypes.ScriptTextBox And CurrentControl.ControlParentForm Is Me Then
             stbEmpFormula_LeaveGeneral(CurrentControl.ControlObject, e)
         End If
         MainForm.cmdOK_Click(sender, e)

@@ -86,13 +86,13 @@ Partial Module PublicRoutinesModule
         ' concentration rows are rescaled in ChangeVolumeLabels instead.
         If BaseValue.BaseValueVolNotWeight Then
             If DensConcWtPerSetTo(BaseValue.Index) = DensConcWtLabelClass.DensConcWtPerLabelTypes.weight_percent Then
-                BaseValue.Amount = RoundToSigFig(CSng(Val(BaseValue.Amount)) * WtFactor, 7)
+                BaseValue.Amount = RoundToSigFig(CSng(Val(BaseValue.Amount)) * WtFactor, 6)
                 ReactantPages(0).etbBaseValue.Text = BaseValue.Amount
                 CType(ReactantPages.VolumeWtAmountLabel(BaseValue.Index), Label).Text = BaseValue.Amount
             End If
 
         Else
-            BaseValue.Amount = RoundToSigFig(CSng(Val(BaseValue.Amount) * WtFactor), 7)
+            BaseValue.Amount = RoundToSigFig(CSng(Val(BaseValue.Amount) * WtFactor), 6)
             ReactantPages(0).etbBaseValue.Text = BaseValue.Amount
             CType(ReactantPages.WeightAmountLabel(BaseValue.Index), Label).Text = BaseValue.Amount
         End If

@@ -228,6 +228,10 @@ Public Class ReactionPagesTests
                   InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
         ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
         OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
+        ' The new record takes the default configuration's significant figures (another test may have saved others).
+        OnUiThread(Sub()
+                       SigFig.Weight_Moles = 4 : SigFig.ReaVolumes_SolutionAmts = 4 : SigFig.SolventVolWts = 2
+                   End Sub)
         Answering(Sub()
                       MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
                       MainWindow().etbRxnName.Text = name
@@ -256,6 +260,273 @@ Public Class ReactionPagesTests
                    Dialog.Controls.OfType(Of TextBox)().First().Text = value
                    Return ClickButton(Dialog, "OK")
                End Function
+    End Function
+
+    ' ==== J33 calendar, J34, J39-J43, J46, J47 (second helper) ====
+
+    <Fact>
+    Public Sub J33_CalendarPutsTheChosenDateInTheRecordDate_CancelKeepsIt()
+        Dim Window As mdiOpeningForm = MainWindow()
+        NewReaction("RpCal")
+        Dim Chosen As New Date(2021, 3, 14)
+        Answering(Sub() ClickLabel(Window.picCalIcon),
+                  FormAnswer("Calendar", Sub(Dialog)
+                                             CType(Dialog, Calendar).calDate.SetDate(Chosen)
+                                             ClickButton(Dialog, "OK")
+                                         End Sub))
+        Assert.Equal(Chosen.ToShortDateString(), Window.txtDateFormated.Text)
+        Answering(Sub() ClickLabel(Window.picCalIcon),
+                  FormAnswer("Calendar", Sub(Dialog)
+                                             CType(Dialog, Calendar).calDate.SetDate(Chosen.AddDays(1))
+                                             ClickButton(Dialog, "Cancel")
+                                         End Sub))
+        Assert.Equal(Chosen.ToShortDateString(), Window.txtDateFormated.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J34_ExpandBox_EditedTextComesBackIntoTheField()
+        Dim Window As mdiOpeningForm = MainWindow()
+        Dim Page As frOpeningformBase = NewReaction("RpJ34")
+        Answering(Sub()
+                      Window.etbSubject.Text = String.Join(" ", Enumerable.Repeat("Grignard addition", 12))
+                      Assert.True(Window.etbSubject.DataIndicatorVisible)
+                      EnterBox(Window.etbSubject)
+                      Window.mnsEditExpandBox.PerformClick()
+                      Dim Expander As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Name = "BoxExpanderForm")
+                      Expander.Controls("txtBoxValue").Text = "Grignard addition to 4-anisaldehyde"
+                      ClickButton(Expander, "OK")
+                      Assert.Equal("Grignard addition to 4-anisaldehyde", Window.etbSubject.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J39_ClickingAnotherRowsWeightMovesTheBaseValueThere()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ39")
+        Answering(Sub()
+                      ClickLabel(Page.lblGrams2)
+                      Assert.Equal(2, BaseValue.Index)
+                      Assert.Equal("17.58", Page.etbBaseValue.Text)
+                      Row(Page.etbBaseValue, "31.96")
+                      Page.cmdOK.PerformClick()
+                      Assert.Equal("200.0", Page.lblMoles2.Text)
+                      Assert.Equal("14.20", Page.lblGrams1.Text) ' 200/1.1 mmol of benzene
+                  End Sub, FormAnswer("BaseValueSolverInput", Sub(Dialog) ClickButton(Dialog, "Move Base Value")))
+    End Sub
+
+    <Fact>
+    Public Sub J40_ReactantSolver_SetsAWeightByAdjustingItsEquivalents()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40")
+        Dim Statement As String = Nothing
+        Answering(Sub()
+                      EnterBox(Page.etbName2)
+                      Page.mnsEditSolver.PerformClick()
+                      Assert.Equal("2.00000", Page.etbEquiv2.Text) ' the Solver proposes six figures
+                      Assert.Equal("31.96", Page.lblGrams2.Text)
+                      Assert.Equal("200.0", Page.lblMoles2.Text)
+                  End Sub, FormAnswer("Solver", Sub(Dialog)
+                                                    CType(Dialog, Solver).txtInputValue.Text = "31.962"
+                                                    Statement = CType(Dialog, Solver).lbSolverStatement.Text
+                                                    ClickButton(Dialog, "OK")
+                                                End Sub),
+                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+        Assert.Contains("by adjusting equivalents of Reactant 2", Statement)
+    End Sub
+
+    <Fact>
+    Public Sub J41_SolventAmountBoundToAReactantFollowsItsWeight()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ41")
+        ' The OK pass recomputes bound solvents only for the record's saved reactants (ReactionData.NoOfReactants).
+        Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
+        Answering(Sub()
+                      ClickLabel(Page.lblSolventVolWt1)
+                      Assert.Equal("50", Page.lblSolventVolWt1.Text)
+                      Row(Page.etbBaseValue, "15.622")
+                      Page.cmdOK.PerformClick()
+                      Assert.Equal("100", Page.lblSolventVolWt1.Text) ' solvent amounts: two figures
+                  End Sub, FormAnswer("InputSolventVolume", Sub(Dialog)
+                                                                Dim Input As InputSolventVolume = CType(Dialog, InputSolventVolume)
+                                                                Input.txtInputSolvent.Text = "50"
+                                                                Input.opYes.Checked = True
+                                                                Input.BindToReactantNumber = 1
+                                                                ClickButton(Dialog, "OK")
+                                                            End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub J42_ManualMolecularWeightMarksTheRowMIAndIsUsed()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ42")
+        Answering(Sub()
+                      ClickLabel(Page.elbMWtRea2.Controls("lblLabel"))
+                      Assert.Equal("MI", Page.lblMF2.Text)
+                      Page.cmdOK.PerformClick()
+                      Assert.Equal("100", Page.elbMWtRea2.Text)
+                      Assert.Equal("11.00", Page.lblGrams2.Text) ' 110 mmol x 100
+                  End Sub, FormAnswer("ManualMWtInput", Sub(Dialog)
+                                                            CType(Dialog, ManualMWtInput).txtMWtInput.Text = "100"
+                                                            ClickButton(Dialog, "OK")
+                                                        End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub J43_ProductGramsGivePercentYieldOfTheTheoreticalYield()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ43")
+        Dim Product As ProductsFormBase = ProductPages(0)
+        Answering(Sub()
+                      Row(Product.stbEmpFormula1, "C6H5Br") : Row(Product.etbEquiv1, "1")
+                      Product.txtGramsYield1.Text = "12.56"
+                      LeaveBox(Product.txtGramsYield1)
+                      Product.cmdOK.PerformClick()
+                      Assert.Equal("15.70", Product.lblTheoYield1.Text) ' 100 mmol x 157.01
+                      Assert.Equal("79.99", Product.lblYield1.Text) ' 12.56 / 15.701
+                      Assert.Equal("79.99", Product.lblMoles1.Text) ' 12.56 g / 157.01
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J46_ToggleExponentialSwitchesTheCurrentBoxBothWays()
+        Dim Window As mdiOpeningForm = MainWindow()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ46")
+        Answering(Sub()
+                      EnterBox(Page.etbEquiv2)
+                      Window.cmdToggleFormat.PerformClick()
+                      Assert.Equal("1.1E+00", Page.etbEquiv2.Text)
+                      Assert.Equal("To&ggle Exponential OFF", Window.cmdToggleFormat.Text)
+                      Window.mnsEditToggleExponential.PerformClick()
+                      Assert.Equal("1.1", Page.etbEquiv2.Text)
+                      ProductPages(0).txtGramsYield1.Text = "12.56"
+                      EnterBox(ProductPages(0).txtGramsYield1)
+                      Window.cmdToggleFormat.PerformClick()
+                      Assert.Equal("1.256E+01", ProductPages(0).txtGramsYield1.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J47_SignificantFiguresRoundTheComputedAmounts()
+        Dim Window As mdiOpeningForm = MainWindow()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ47")
+        Answering(Sub()
+                      Window.mnsEditSignificantFigures.PerformClick()
+                      Dim Figures As SignificantFigures = Application.OpenForms.OfType(Of SignificantFigures)().Single()
+                      Figures.nudWeightMoles.Value = 3
+                      ClickButton(Figures, "OK")
+                      Assert.Equal("17.6", Page.lblGrams2.Text)
+                      Assert.Equal("110", Page.lblMoles2.Text)
+                      Window.mnsEditSignificantFigures.PerformClick()
+                      Figures = Application.OpenForms.OfType(Of SignificantFigures)().Single()
+                      Figures.nudWeightMoles.Value = 4 ' back, for the tests after
+                      ClickButton(Figures, "OK")
+                      Assert.Equal("17.58", Page.lblGrams2.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J39_BaseValueQuestion_CancelKeepsTheBase_VolumeNeedsADensity()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ39b")
+        Answering(Sub()
+                      ClickLabel(Page.lblGrams2)
+                      Assert.Equal(1, BaseValue.Index)
+                      Assert.Equal("7.811", Page.etbBaseValue.Text)
+                      ClickLabel(Page.lblVolWt2)
+                      Assert.Equal(1, BaseValue.Index)
+                  End Sub, FormAnswer("BaseValueSolverInput", Sub(Dialog) ClickButton(Dialog, "Cancel")))
+        Assert.Contains("A Density, Molar Concentration, or Weight Percent is required before a value can be set in this box.", Messages)
+    End Sub
+
+    <Fact>
+    Public Sub J39_J40_MolesLabelExplainsThenTheSolverSetsMolesByAdjustingEquivalents()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpInd")
+        Answering(Sub()
+                      ClickLabel(Page.lblMoles2)
+                      Assert.Equal("2.00000", Page.etbEquiv2.Text) ' 200 mmol / 100 mmol of the base
+                      Assert.Equal("200.0", Page.lblMoles2.Text)
+                      Assert.Equal("31.96", Page.lblGrams2.Text)
+                  End Sub, FormAnswer("IndirectInputBoxMsg", Sub(Dialog) ClickButton(Dialog, "OK")),
+                  FormAnswer("Solver", Sub(Dialog)
+                                           CType(Dialog, Solver).txtInputValue.Text = "200"
+                                           ClickButton(Dialog, "OK")
+                                       End Sub),
+                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+    End Sub
+
+    <Fact>
+    Public Sub J40_ProductSolver_SetsTheTheoreticalYieldByAdjustingTheBaseWeight()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40p")
+        Dim Product As ProductsFormBase = ProductPages(0)
+        Answering(Sub()
+                      Row(Product.stbEmpFormula1, "C6H5Br") : Row(Product.etbEquiv1, "1")
+                      Product.cmdOK.PerformClick()
+                      EnterBox(Product.etbName1)
+                      Product.mnsEditSolver.PerformClick()
+                      Assert.Equal("15.6220", Page.etbBaseValue.Text) ' 31.402 g x 78.11 / 157.01
+                      Assert.Equal("31.40", Product.lblTheoYield1.Text)
+                      Assert.Equal("200.0", Page.lblMoles1.Text)
+                  End Sub, FormAnswer("Solver", Sub(Dialog)
+                                                    CType(Dialog, Solver).txtInputValue.Text = "31.402"
+                                                    ClickButton(Dialog, "OK")
+                                                End Sub),
+                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+    End Sub
+
+    <Fact>
+    Public Sub J45_KilogramsAndBackKeepTheBaseAmount()
+        Dim Window As mdiOpeningForm = MainWindow()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpKg")
+        Answering(Sub()
+                      Window.mnsLabelsWeight_Kilograms.PerformClick()
+                      Assert.Equal("0.00781100", Page.etbBaseValue.Text)
+                      Assert.Equal("0.00781100", Page.lblGrams1.Text)
+                      Window.mnsLabelsWeight_Grams.PerformClick()
+                      Assert.Equal("7.81100", Page.etbBaseValue.Text)
+                      Assert.Equal("17.58", Page.lblGrams2.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J45_VolumeLabelClickShowsLitres()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpVol")
+        Answering(Sub()
+                      Row(Page.etbDens2, "3.1")
+                      Page.cmdOK.PerformClick()
+                      ClickLabel(Page.lblReaVol2)
+                      Page.cmdOK.PerformClick()
+                      Assert.Equal("liters", Page.lblReaVol2.Text)
+                      Assert.Equal("0.005671", Page.lblVolWt2.Text) ' 5.671 mL
+                  End Sub)
+    End Sub
+
+    Private Shared ReadOnly Showing As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' As FormAnswer, for a dialog the program keeps and shows again (SolverAdjustedValueForm):
+    ''' answered once each time it is shown.
+    ''' </summary>
+    Private Shared Function EachShowAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Dialog.Name <> formName Then Return False
+                   If Showing.Add(Dialog) Then
+                       Dim Hidden As EventHandler = Nothing
+                       Hidden = Sub()
+                                    If Dialog.Visible Then Return
+                                    RemoveHandler Dialog.VisibleChanged, Hidden
+                                    Showing.Remove(Dialog)
+                                End Sub
+                       AddHandler Dialog.VisibleChanged, Hidden
+                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
+                   End If
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>A new record with benzene (7.811 g, the base) and 1.1 equivalents of bromine, computed.</summary>
+    Private Shared Function BenzeneAndBromine(ByVal name As String) As frOpeningformBase
+        Dim Page As frOpeningformBase = NewReaction(name)
+        Answering(Sub()
+                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1")
+                      Row(Page.etbBaseValue, "7.811")
+                      Row(Page.etbName2, "Bromine") : Row(Page.stbEmpFormula2, "Br2") : Row(Page.etbEquiv2, "1.1")
+                      Page.cmdOK.PerformClick()
+                  End Sub)
+        Return Page
     End Function
 
 End Class
