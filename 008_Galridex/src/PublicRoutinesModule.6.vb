@@ -274,7 +274,7 @@ Partial Module PublicRoutinesModule
                 If ConfigurationValuesToSave.InsertionsAsText = True Then
                     ExperimentalForm.mnsInsertFieldsAsText.Checked = True
                 Else
-                    ExperimentalForm.mnsInsertFieldsAsText.Checked = True
+                    ExperimentalForm.mnsInsertFieldsAsText.Checked = False
                 End If
             Else
                 ' Without a valid material both the experimental form's and the main form's Insert

@@ -97,7 +97,12 @@ Partial Public Class mdiOpeningForm
 
         Dim SymTxt As String = CType(sender, ToolStripMenuItem).Text
 
-        SendKeys.Send(SymTxt)
+        ' Mono's SendKeys sends key codes only, and these symbols have none: the symbol goes in as the
+        ' selected text of the control being edited, as typing it there would.
+        Try
+            CurrentControl.ControlObject.SelectedText = SymTxt
+        Catch ex As Exception
+        End Try
 
     End Sub
 

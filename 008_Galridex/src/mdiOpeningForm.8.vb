@@ -62,7 +62,7 @@ Partial Public Class mdiOpeningForm
     End Sub
 
     Private Sub mnsSpellCheckOptions_Click(sender As System.Object, e As System.EventArgs) Handles mnsSpellCheckOptions.Click
-        wspAxWSpell1.ShowOptionsDialog()
+        mnSpellCheckOptions_Click(sender, e)    ' the options dialog that keeps its choices in the configuration
     End Sub
 
     Private Sub mnsSpellCheckDictionaries_Click(sender As System.Object, e As System.EventArgs) Handles mnsSpellCheckDictionaries.Click

@@ -1,0 +1,338 @@
+Imports Galridex
+
+' 008's experimental page, symbols, spelling, picture pages, clipboard copies, clearing and the Edit menu (issue 17).
+' Each test opens its own database through File > Open Database and adds a record to it.
+Public Class ExperimentalJobsTests
+
+    <Fact>
+    Public Sub ExperimentalPage_TextAndLiveFieldsAreSavedWithTheRecordAndShownAgain()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpPage") : AddRecord("ExpPage")
+        Answering(Sub()
+                      W.etbSubject.Text = "Aldol condensation"
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Focus()
+                      ExperimentalForm.txConExp.Selection.Text = "Stirred overnight: "
+                      ExperimentalForm.mnsInsertSubject.PerformClick()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        OpenDatabase("ExpPage")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       Assert.True(ExperimentalForm.Visible AndAlso ExperimentalForm.MdiParent Is W)
+                       Assert.Equal("Stirred overnight: Aldol condensation", ExperimentalForm.txConExp.Text.TrimEnd())
+                       Assert.Equal("Subject", ExperimentalForm.txConExp.TextFields.Cast(Of TXTextControl.TextField)().Single().Name.Replace("&", ""))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InsertedFields_FollowTheRecord_OrGoInAsTextWithFieldsAsText()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpFields") : AddRecord("ExpFields")
+        OnUiThread(Sub()
+                       W.etbProjectNumber.Focus()
+                       W.etbProjectNumber.Text = "P-7"
+                       W.mnsViewExperimental.PerformClick()
+                       ExperimentalForm.txConExp.Focus()
+                       ExperimentalForm.mnsInsertProjectNumber.PerformClick()
+                       W.etbProjectNumber.Focus()
+                       W.etbProjectNumber.Text = "P-8"
+                       ExperimentalForm.txConExp.Focus()
+                       ExperimentalForm.mnsInsertUpdateFields.PerformClick()
+                       Assert.Equal("P-8", ExperimentalForm.txConExp.Text.Trim())
+                       Assert.Equal("P-8", ReactionData.Experimental.Trim())
+
+                       ExperimentalForm.mnsInsertFieldsAsText.PerformClick()
+                       Assert.True(ReactionData.FieldsAsText)
+                       ExperimentalForm.txConExp.Selection.Text = " / "
+                       ExperimentalForm.mnsInsertProjectNumber.PerformClick()
+                       ExperimentalForm.mnsInsertFieldsAsText.PerformClick()
+                       Assert.Equal("P-8 / P-8", ExperimentalForm.txConExp.Text.Trim())
+                       Assert.Equal(1, ExperimentalForm.txConExp.TextFields.Count)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExperimentalMenus_FindReplaceAndFieldsHelp()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpMenus") : AddRecord("ExpMenus")
+        Dim HelpText As String = Nothing
+        Answering(Sub()
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Focus()
+                      ExperimentalForm.txConExp.Selection.Text = "Heat, then heat again."
+                      ExperimentalForm.mnsEditFind.PerformClick()
+                      Assert.Equal(0, ExperimentalForm.txConExp.SelectionStart)
+                      Assert.Equal(4, ExperimentalForm.txConExp.SelectionLength)
+                      ExperimentalForm.mnsEditReplace.PerformClick()
+                      Assert.Equal("Warm, then Warm again.", ExperimentalForm.txConExp.Text.TrimEnd())
+                      ExperimentalForm.mnsInsertFieldsHelp.PerformClick()
+                  End Sub,
+                  InputAnswer("Find what:", "heat"), InputAnswer("Replace with:", "Warm"),
+                  Function(Dialog) Dialog.Name = "FieldsHelp" AndAlso ClickLater(Dialog, "cmdClose") AndAlso Record(HelpText, Dialog.Controls("lblFieldsHelpDiscription").Text))
+        Assert.Contains("2 replaced.", Messages)
+        Assert.Contains("[sub], [subject]", HelpText)
+    End Sub
+
+    <Fact>
+    Public Sub InsertSymbol_TypesItIntoThePageBeingEdited()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpSymbol") : AddRecord("ExpSymbol")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       ExperimentalForm.txConExp.Focus()
+                       ExperimentalForm.txConExp.Selection.Text = "20 "
+                       W.mnsInsertMiscDegrees.PerformClick()
+                       W.mnsInsertGreekAlpha.PerformClick()
+                       Settle()
+                       Assert.Equal("20 " & W.mnsInsertMiscDegrees.Text & W.mnsInsertGreekAlpha.Text, ExperimentalForm.txConExp.Text.TrimEnd())
+                       Assert.Equal(ExperimentalForm.txConExp.Text, ReactionData.Experimental)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpellCheck_OffersTheUnknownWordAndChangesIt()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpSpell") : AddRecord("ExpSpell")
+        Dim Offered As String = Nothing
+        Answering(Sub()
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Focus()
+                      ExperimentalForm.txConExp.Selection.Text = "The reaktion was stirred."
+                      ExperimentalForm.mnsSpellCheckExperimental.PerformClick()
+                  End Sub, FormAnswer("Check Spelling", Sub(Dialog)
+                                                            Offered = Dialog.Controls.OfType(Of Label)().First().Text
+                                                            Dialog.Controls.OfType(Of TextBox)().First().Text = "reaction"
+                                                            ClickLater(Dialog, "Change")
+                                                        End Sub))
+        Assert.Equal("Not in dictionary: reaktion", Offered)
+        OnUiThread(Sub() Assert.Equal("The reaction was stirred.", ReactionData.Experimental.TrimEnd()))
+    End Sub
+
+    <Fact>
+    Public Sub SpellCheckOptions_AreKeptInTheConfiguration()
+        Dim W As mdiOpeningForm = MainWindow()
+        Try
+            Answering(Sub() W.mnsSpellCheckOptions.PerformClick(),
+                      FormAnswer("Spelling Options", Sub(Dialog)
+                                                         Dialog.Controls.OfType(Of CheckBox)().Single(Function(c) c.Text = "Catch Doubled Words").Checked = False
+                                                         ClickLater(Dialog, "OK")
+                                                     End Sub))
+            OnUiThread(Sub()
+                           Assert.False(W.wspAxWSpell1.CatchDoubledWords)
+                           Assert.False(ConfigurationValuesToSave.CatchDoubledWords)
+                       End Sub)
+        Finally
+            OnUiThread(Sub()
+                           W.wspAxWSpell1.CatchDoubledWords = True
+                           ConfigurationValuesToSave.CatchDoubledWords = True
+                       End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SpellCheckDictionaries_AddedWordIsNoLongerOffered()
+        Dim W As mdiOpeningForm = MainWindow()
+        Dim UserWords As String = AxWSPELLLib.AxWSpell.UserDictionaryFile
+        Dim Before As String = If(File.Exists(UserWords), File.ReadAllText(UserWords), Nothing)
+        Try
+            Dim Offered As Boolean = False
+            Answering(Sub()
+                          W.mnsSpellCheckDictionaries.PerformClick()
+                          Dim Box As New TextBox With {.Text = "Galridexol"}
+                          W.wspAxWSpell1.TextControlHWnd = Box.Handle.ToInt32()
+                          W.wspAxWSpell1.Start()
+                      End Sub, FormAnswer("User Dictionary", Sub(Dialog)
+                                                                 Dialog.Controls.OfType(Of TextBox)().First().Text = "Galridexol"
+                                                                 ClickButton(Dialog, "Add")
+                                                                 ClickLater(Dialog, "Close")
+                                                             End Sub),
+                      FormAnswer("Check Spelling", Sub(Dialog)
+                                                       Offered = True
+                                                       ClickLater(Dialog, "Cancel")
+                                                   End Sub))
+            Assert.False(Offered)
+        Finally
+            If Before Is Nothing Then File.Delete(UserWords) Else File.WriteAllText(UserWords, Before)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReactionGraphic_PastedPictureIsSavedWithTheRecordAndShownAgain()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpScheme") : AddRecord("ExpScheme")
+        Answering(Sub()
+                      W.mnsViewReaction.PerformClick()
+                      Clipboard.SetDataObject(New DataObject(New Bitmap(40, 30)), True)
+                      GraphicStrForm.mnsEditPastePicture.PerformClick()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        OpenDatabase("ExpScheme")
+        OnUiThread(Sub()
+                       W.mnsViewReaction.PerformClick()
+                       Assert.Equal(New Size(40, 30), GraphicStrForm.picStructure.Image.Size)
+                       GraphicStrForm.mnsEditCutPicture.PerformClick()
+                       Assert.Null(GraphicStrForm.picStructure.Image)
+                       Assert.Null(GraphicByteBlob)
+                       Assert.Equal(New Size(40, 30), CType(Clipboard.GetDataObject().GetData(GetType(Bitmap)), Bitmap).Size)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PicturePage_PastedPictureIsSavedWithTheRecordAndDeleteClearsIt()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpPicture") : AddRecord("ExpPicture")
+        Answering(Sub()
+                      W.mnsViewGraphic.PerformClick()
+                      Clipboard.SetDataObject(New DataObject(New Bitmap(25, 35)), True)
+                      GraphicPicForm.mnsEditPastePicture.PerformClick()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        OpenDatabase("ExpPicture")
+        OnUiThread(Sub()
+                       W.mnsViewGraphic.PerformClick()
+                       Assert.Equal(New Size(25, 35), GraphicPicForm.picStructure.Image.Size)
+                       GraphicPicForm.mnsEditDeletePicture.PerformClick()
+                       Assert.Null(GraphicPicForm.picStructure.Image)
+                       Assert.Null(GraphicPicByteBlob)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CopyRecordParts_PutThemOnTheClipboard_AndProductPastesIntoSubject()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpCopy") : AddRecord("ExpCopy")
+        Answering(Sub()
+                      W.mnsViewAddProductsPage.PerformClick()
+                      ProductPages.Item(0).etbName1.Text = "Aspirin"
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Focus()
+                      ExperimentalForm.txConExp.Selection.Text = "Filtered and dried."
+                      W.mnsViewReaction.PerformClick()
+                      Clipboard.SetDataObject(New DataObject(New Bitmap(20, 10)), True)
+                      GraphicStrForm.mnsEditPastePicture.PerformClick()
+
+                      W.mnsEditCopyExperimentalText.PerformClick()
+                      Assert.Contains("Filtered and dried.", Clipboard.GetText())
+                      W.mnsEditCopyAllProsSimple.PerformClick()
+                      Assert.Contains("Aspirin", Clipboard.GetText())
+                      W.mnsEditCopyReaction.PerformClick()
+                      Assert.Equal(New Size(20, 10), CType(Clipboard.GetDataObject().GetData(GetType(Bitmap)), Bitmap).Size)
+
+                      W.etbSubject.Text = ""
+                      W.mnsEditPasteProdInSubject.PerformClick()
+                      Assert.Equal("Aspirin", W.etbSubject.Text)
+                  End Sub, InputAnswer("Which Product#?", "1"))
+    End Sub
+
+    <Fact>
+    Public Sub ClearAllPages_EmptiesEveryPage_AndClearAllDataStartsANewRecord()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpClear") : AddRecord("ExpClear")
+        OnUiThread(Sub()
+                       W.mnsViewAddProductsPage.PerformClick()
+                       ProductPages.Item(0).etbName1.Text = "Aspirin"
+                       W.mnsViewExperimental.PerformClick()
+                       ExperimentalForm.txConExp.Focus()
+                       ExperimentalForm.txConExp.Selection.Text = "Filtered and dried."
+                       W.mnsViewGraphic.PerformClick()
+                       Clipboard.SetDataObject(New DataObject(New Bitmap(20, 10)), True)
+                       GraphicPicForm.mnsEditPastePicture.PerformClick()
+
+                       W.mnsEditClearAllPages.PerformClick()
+                       Assert.Equal("", ProductPages.Item(0).etbName1.Text)
+                       Assert.Equal("", ExperimentalForm.txConExp.Text.Trim())
+                       Assert.Null(GraphicPicForm.picStructure.Image)
+                       Assert.Null(GraphicPicByteBlob)
+                       Assert.True(DataChanged)
+
+                       W.mnsEditClearAllData.PerformClick()
+                       Assert.True(ReactionNameChanged)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditMenu_SelectAllCopyCutPasteUndoInTheBoxBeingEdited()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpEdit") : AddRecord("ExpEdit")
+        OnUiThread(Sub()
+                       W.etbSubject.Focus()
+                       W.etbSubject.Text = "Aldol"
+                       W.mnsSelectAll.PerformClick()
+                       Assert.Equal(5, W.etbSubject.SelectionLength)
+                       W.mnsEditCopy.PerformClick()
+                       Assert.Equal("Aldol", Clipboard.GetText())
+                       W.mnsEditCut.PerformClick()
+                       Assert.Equal("", W.etbSubject.Text)
+                       W.mnsEditPaste.PerformClick()
+                       Assert.Equal("Aldol", W.etbSubject.Text)
+
+                       W.mnsEditUndo.PerformClick()
+                       Assert.Equal("", W.etbSubject.Text)
+                   End Sub)
+    End Sub
+
+    Private Shared Function Record(ByRef target As String, ByVal value As String) As Boolean
+        target = value
+        Return True
+    End Function
+
+    Private Shared Sub Shoot(ByVal file As String)
+        For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+        Diagnostics.Process.Start("import", "-window root " & file).WaitForExit()
+    End Sub
+
+    Private Shared Sub Settle()
+        For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
+    End Sub
+
+    ''' <summary>An answer that handles the form with this caption (Mono's own dialogs have no Name).</summary>
+    Private Shared Function FormAnswer(ByVal caption As String, ByVal handle As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Dialog.Text <> caption OrElse "answered".Equals(Dialog.Tag) Then Return False
+                   Dialog.Tag = "answered"
+                   handle(Dialog)
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>Opens the database through File > Open Database, attaching it first when new.</summary>
+    Private Shared Sub OpenDatabase(ByVal name As String)
+        MainWindow()
+        If Not File.Exists(Path.Combine(DataFolder, name & ".mdf")) Then NewDatabase(name)
+        Answering(Sub()
+                      ' Xvfb has no window manager to activate the window, which ends the program's loading state.
+                      GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty})
+                      MainWindow().mnsFileOpenDatabase.PerformClick()
+                  End Sub,
+                  Function(Dialog) Dialog.Name = "OpenSQL_DB_Message" AndAlso ClickLater(Dialog, "cmdOK"),
+                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
+    End Sub
+
+    ''' <summary>Adds a record with this name (Add New, clearing the data, then Update).</summary>
+    Private Shared Sub AddRecord(ByVal name As String)
+        Answering(Sub()
+                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
+                      MainWindow().etbRxnName.Text = name
+                      MainWindow().cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Clear All Data", "Yes"), MessageAnswer("Update Database", "Yes"))
+    End Sub
+
+    ''' <summary>Clicks the button after the answering timer's tick, for a button that opens dialogs of its own.</summary>
+    Private Shared Function ClickLater(ByVal Dialog As Form, ByVal buttonText As String) As Boolean
+        If "clicked".Equals(Dialog.Tag) Then Return True
+        Dialog.Tag = "clicked"
+        Dialog.BeginInvoke(New MethodInvoker(Sub() ClickButton(Dialog, buttonText)))
+        Return True
+    End Function
+
+    ''' <summary>An answer for an InputBox whose prompt holds the words: types the value and clicks OK.</summary>
+    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
+                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
+                   Return ClickButton(Dialog, "OK")
+               End Function
+    End Function
+
+End Class
