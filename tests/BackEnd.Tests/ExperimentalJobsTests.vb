@@ -214,8 +214,12 @@ Public Class ExperimentalJobsTests
 
                       W.mnsEditCopyExperimentalText.PerformClick()
                       Assert.Contains("Filtered and dried.", Clipboard.GetText())
+                      W.mnsEditCopyExperimentalTextAndGraphics.PerformClick()
+                      Assert.Contains("Filtered and dried.", Clipboard.GetText())
                       W.mnsEditCopyAllProsSimple.PerformClick()
                       Assert.Contains("Aspirin", Clipboard.GetText())
+                      W.mnsEditCopyAllPros.PerformClick()
+                      Assert.StartsWith("Products" & vbTab & "MW", Clipboard.GetText())     ' the formatted table (rows need a formula)
                       W.mnsEditCopyReaction.PerformClick()
                       Assert.Equal(New Size(20, 10), CType(Clipboard.GetDataObject().GetData(GetType(Bitmap)), Bitmap).Size)
 
@@ -276,11 +280,6 @@ Public Class ExperimentalJobsTests
         target = value
         Return True
     End Function
-
-    Private Shared Sub Shoot(ByVal file As String)
-        For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-        Diagnostics.Process.Start("import", "-window root " & file).WaitForExit()
-    End Sub
 
     Private Shared Sub Settle()
         For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
