@@ -1,0 +1,257 @@
+Imports System.ComponentModel
+Imports Galridex
+
+' 008's Tools calculators: solution by dilution, solution from scratch, elemental analysis, total volume/weight
+' and green chemistry (issue 18, jobs J60-J63).
+Public Class ToolsJobsTests
+
+    <Fact>
+    Public Sub J60_SolutionByDilution_CarriesTheReactantInAndGivesStockAndSolventVolumes()
+        Dim Page As frOpeningformBase = HydrochloricAcid("TjJ60")
+        Dim Carried, Result As String
+        Answering(Sub() MainWindow().mnsToolsSolutionByDilutionToolStripMenuItem.PerformClick(),
+                  FormAnswer("SolutionbyDilutionForm", Sub(D)
+                                                           Dim F As SolutionbyDilutionForm = CType(D, SolutionbyDilutionForm)
+                                                           Carried = F.stbEmpFormula1.Text.Trim & "|" & F.elbMWtRea1.Text & "|" & F.txtSolutionDensity.Text & "|" & F.txtStockSolutionWtPer.Text
+                                                           F.txtTargetMolarity.Text = "1" : F.txtTargetVolume.Text = "100"
+                                                           F.cmdCalculate.PerformClick()
+                                                           Result = Format(Val(F.txtStockSolutionMolarity.Text), "0.00") & "|" & F.lblStockSolutionVolume.Text & "|" & F.lblSolventVolume.Text
+                                                           F.cmdClose.PerformClick()
+                                                       End Sub))
+        Assert.Equal("HCl|36.46|1.19|37", Carried)
+        Assert.Equal("12.08|8.281|91.72", Result) ' 37 % x 1.19 g/mL x 10 / 36.46; 1 M x 100 mL / 12.08 M
+    End Sub
+
+    <Fact>
+    Public Sub J61_SolutionFromScratch_GivesSoluteAndSolventWeights()
+        HydrochloricAcid("TjJ61")
+        Dim Result As String
+        Answering(Sub() MainWindow().mnsToolsSolutionToolStripMenuItem.PerformClick(),
+                  FormAnswer("SolutionFromScratchForm", Sub(D)
+                                                            Dim F As SolutionFromScratchForm = CType(D, SolutionFromScratchForm)
+                                                            F.txtSolutionVolume.Text = "100"
+                                                            F.cmdCalculate.PerformClick()
+                                                            Result = F.lblSoluteWeight.Text & "|" & F.lblSolventWeight.Text & "|" & F.lblError.Text
+                                                            F.cmdClose.PerformClick()
+                                                        End Sub))
+        Assert.Equal("44.03|74.97|", Result) ' 12.08 M x 0.1 L x 36.46 g/mol; 1.19 g/mL x 100 mL - 44.03 g
+    End Sub
+
+    <Fact>
+    Public Sub J62_ElementalAnalysis_GivesEachElementsAtomsAndWeightPercent()
+        Dim Page As frOpeningformBase = NewReaction("TjJ62")
+        Dim Title, Rows As String
+        Answering(Sub()
+                      Row(Page.etbName1, "Glucose") : Row(Page.stbEmpFormula1, "C6H12O6")
+                      EnterBox(Page.etbName1)
+                      MainWindow().mnsToolsElementalAnalysis.PerformClick()
+                  End Sub, FormAnswer("ElementalAnalysis", Sub(D)
+                                                               Dim F As ElementalAnalysis = CType(D, ElementalAnalysis)
+                                                               Title = F.Text & "|" & F.lblName.Text & "|" & F.lblMolWeight.Text
+                                                               Rows = String.Join(";", F.lvwElements.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(0).Text & "," & i.SubItems(1).Text & "," & i.SubItems(2).Text))
+                                                               F.cmdClose.PerformClick()
+                                                           End Sub))
+        Assert.Equal("Elemental Analysis - Reactant 1|Glucose|180.16", Title)
+        Assert.Equal("C,6,40.00;H,12,6.71;O,6,53.28", Rows)
+    End Sub
+
+    <Fact>
+    Public Sub J63_TotalVolumeWeightAndGreenChemistry_IncludeBoxesSavedToTheReactantRows()
+        Dim W As mdiOpeningForm = MainWindow()
+        Dim Page As frOpeningformBase = NewReaction("TjJ63")
+        Answering(Sub()
+                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbDens1, "0.874")
+                      Row(Page.etbBaseValue, "7.811")
+                      Row(Page.etbName2, "Bromine") : Row(Page.stbEmpFormula2, "Br2") : Row(Page.etbEquiv2, "1.1") : Row(Page.etbDens2, "3.1")
+                      Page.cmdOK.PerformClick()
+                      EnterBox(Page.etbName1)
+                      Page.mnsEditInputSolventVolume.PerformClick() ' 20 mL of solvent for benzene
+                      Page.cmdOK.PerformClick()
+                      Row(ProductPages(0).etbName1, "Bromobenzene") : Row(ProductPages(0).stbEmpFormula1, "C6H5Br") : Row(ProductPages(0).txtGramsYield1, "12")
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+
+                      Dim F As ShowTotalVolWt = OpenTotals(W.mnsToolsShowTotalVolume)
+                      Assert.Equal("34.608", F.txtTotalVolWt.Text) ' 8.937 + 5.671 + 20 mL
+                      ReactantBox(F, 2).Checked = False
+                      Assert.Equal("28.937", F.txtTotalVolWt.Text)
+                      F.cmdOK.PerformClick()
+
+                      F = OpenTotals(W.mnsToolsShowTotalWeight)
+                      Assert.Equal("25.391|20|45.391", F.lblKnownVolWt.Text & "|" & F.lblEstimatedVolWt.Text & "|" & F.txtTotalVolWt.Text) ' the solvent's weight is estimated
+                      F.cmdCancel.PerformClick()
+
+                      F = OpenTotals(W.mnsToolsGreenChemistry)
+                      Assert.Equal("45.391|12|3.783|2.783|26.44", F.lblTotalInputWeight.Text & "|" & F.lblProdWt.Text & "|" & F.txtPMI.Text & "|" & F.txtEFactor.Text & "|" & F.txtMassProd.Text)
+                      F.cmdOKGreenChem.PerformClick()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, FormAnswer("InputSolventVolume", Sub(D)
+                                                                CType(D, InputSolventVolume).txtInputSolvent.Text = "20"
+                                                                CType(D, InputSolventVolume).cmdOK.PerformClick()
+                                                            End Sub), MessageAnswer("Update Database", "Yes"))
+        Assert.Equal({"Benzene|1|1", "Bromine|0|0"}, Query("TjJ63", "SELECT [Reactant Name], [Include Reactant Volume], [Include Solvent Volume] FROM Reactants ORDER BY [Reactant Number]"))
+    End Sub
+
+    <Fact>
+    Public Sub SolutionRules_MolarityFromWeightPercentAndDensityAndBack_RejectsNoDensityAndNoMolecularWeight()
+        Dim Box As New TextBox
+        Answering(Sub()
+                      Box.Text = "1.19"
+                      Assert.Equal("12.08", Format(Val(CalculateSolutionMolarity("36.46", 1, 1, "37", Box)), "0.00"))
+                      Assert.Equal("37.0", Format(Val(CalculateSolutionConcentration("36.46", "12.076", 1, 1, Box)), "0.0"))
+                      Box.Text = "0"
+                      Assert.Equal("10.00", Format(Val(CalculateSolutionMolarity("36.46", 1, 1, "36.46", Box)), "0.00")) ' density 1 is used
+                      Assert.Equal("1", Box.Text)
+                      Assert.Null(CalculateSolutionMolarity("", 1, 1, "37", Box))
+                  End Sub)
+        Assert.Contains("The density must be greater than 0. A value of 1 will be used.", Messages)
+        Assert.Contains("The Solute molecular weight must be greater than 0.", Messages)
+    End Sub
+
+    <Fact>
+    Public Sub DilutionRule_RejectsANonNumberAndATargetAboveTheStock()
+        HydrochloricAcid("TjDilRule")
+        Dim Errors As New List(Of String)
+        Answering(Sub() MainWindow().mnsToolsSolutionByDilutionToolStripMenuItem.PerformClick(),
+                  FormAnswer("SolutionbyDilutionForm", Sub(D)
+                                                           Dim F As SolutionbyDilutionForm = CType(D, SolutionbyDilutionForm)
+                                                           F.txtTargetMolarity.Text = "1x" : F.txtTargetVolume.Text = "100"
+                                                           F.cmdCalculate.PerformClick()
+                                                           Errors.Add(F.lblError.Text)
+                                                           F.txtTargetMolarity.Text = "15"
+                                                           F.cmdCalculate.PerformClick()
+                                                           Errors.Add(F.lblError.Text & "|" & F.lblStockSolutionVolume.Text)
+                                                           F.cmdClose.PerformClick()
+                                                       End Sub))
+        Assert.Equal({"""1x"" is not a number.", "The target molarity cannot be higher than the stock solution's molarity.|"}, Errors)
+    End Sub
+
+    ' ---- helpers ----
+
+    ''' <summary>A new record whose reactant 1 is 37 wt% hydrochloric acid (density of solution 1.19), the current row.</summary>
+    Private Shared Function HydrochloricAcid(ByVal name As String) As frOpeningformBase
+        Dim Page As frOpeningformBase = NewReaction(name)
+        Answering(Sub()
+                      Row(Page.etbName1, "Hydrochloric acid") : Row(Page.stbEmpFormula1, "HCl") : Row(Page.etbEquiv1, "1")
+                      ClickLabel(Page.lblDensLabel1) : ClickLabel(Page.lblDensLabel1) ' density -> conc(M) -> wt%
+                      Row(Page.etbDens1, "37") : Row(Page.txtDensOfSol1, "1.19")
+                      Row(Page.etbBaseValue, "10")
+                      Page.cmdOK.PerformClick()
+                      EnterBox(Page.etbName1)
+                  End Sub)
+        Return Page
+    End Function
+
+    ''' <summary>Clicks the Tools item and returns the totals window it shows.</summary>
+    Private Shared Function OpenTotals(ByVal Item As ToolStripMenuItem) As ShowTotalVolWt
+        Item.PerformClick()
+        Return Application.OpenForms.OfType(Of ShowTotalVolWt)().Last()
+    End Function
+
+    ''' <summary>The include box of reactant n (the solvent boxes sit between them).</summary>
+    Private Shared Function ReactantBox(ByVal F As ShowTotalVolWt, ByVal n As Integer) As CheckBox
+        Return F.Controls.OfType(Of CheckBox)().First(Function(b) b.Left = 30 AndAlso b.Top = 32 + (n - 1) * 50)
+    End Function
+
+
+    ''' <summary>The rows of a query on the database, each as its values joined by "|".</summary>
+    Private Shared Function Query(ByVal Name As String, ByVal Sql As String) As List(Of String)
+        Dim Rows As New List(Of String)
+        Dim ConnectionType As Type = GetType(mdiOpeningForm).Assembly.GetType("System.Data.SqlClient.SqlConnection")
+        Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(ConnectionType, "Data Source=.;Initial Catalog=" & Name), Data.Common.DbConnection)
+            Connection.Open()
+            Using Command As Data.Common.DbCommand = Connection.CreateCommand()
+                Command.CommandText = Sql
+                Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
+                    While Reader.Read()
+                        Rows.Add(String.Join("|", Enumerable.Range(0, Reader.FieldCount).Select(Function(i) Reader(i).ToString())))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return Rows
+    End Function
+
+
+    ''' <summary>Opens a new database, starts a new record named after it and returns reactant page 1, active.</summary>
+    Private Shared Function NewReaction(ByVal name As String) As frOpeningformBase
+        OpenDatabase(name)
+        ' The configuration's significant figures at their defaults (others' tests may have set them).
+        SigFig.Weight_Moles = 4 : SigFig.ReaVolumes_SolutionAmts = 4 : SigFig.SolventVolWts = 2
+        Dim Page As frOpeningformBase = Nothing
+        OnUiThread(Sub()
+                       Page = ReactantPages(0)
+                       ProductPages(0).Activate()
+                       Page.Activate()
+                   End Sub)
+        Return Page
+    End Function
+
+    ''' <summary>Types the text into a page box and leaves it, as the user does (its Leave event runs).</summary>
+    Private Shared Sub Row(ByVal Box As Object, ByVal text As String)
+        Box.Text = text
+        Raise(Inner(Box), "OnLeave", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Inner(ByVal Box As Control) As Control
+        Return If(Box.Controls.ContainsKey("txtTextBox"), Box.Controls("txtTextBox"), Box)
+    End Function
+
+    Private Shared Sub Raise(ByVal Box As Control, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {args})
+    End Sub
+
+    Private Shared Sub EnterBox(ByVal Box As Control)
+        Raise(Inner(Box), "OnEnter", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub ClickLabel(ByVal Box As Control)
+        Raise(Box, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Opens a new database through File > Open Database as the user does (server ".", then the name).</summary>
+    Private Shared Sub OpenDatabase(ByVal name As String)
+        MainWindow()
+        NewDatabase(name)
+        Answering(Sub() MainWindow().mnsFileOpenDatabase.PerformClick(),
+                  FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
+                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
+        ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
+        OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
+        Answering(Sub()
+                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
+                      MainWindow().etbRxnName.Text = name
+                  End Sub, MessageAnswer("Clear All Data", "Yes"))
+    End Sub
+
+    Private Shared ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' Answers each showing of the dialog of this name (form Name or type name) once, after the answering
+    ''' timer's tick has returned (the program reuses some dialogs, e.g. the dilution calculator).
+    ''' </summary>
+    Private Shared Function FormAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Dialog.Name <> formName AndAlso Dialog.GetType().Name <> formName Then Return False
+                   If Answered.Add(Dialog) Then
+                       AddHandler Dialog.VisibleChanged, AddressOf Forget
+                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
+                   End If
+                   Return True
+               End Function
+    End Function
+
+    Private Shared Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        If CType(sender, Form).Visible Then Exit Sub
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
+        Answered.Remove(CType(sender, Form))
+    End Sub
+
+    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
+                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
+                   Return ClickButton(Dialog, "OK")
+               End Function
+    End Function
+
+End Class
