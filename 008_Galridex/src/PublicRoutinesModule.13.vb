@@ -72,10 +72,10 @@ Partial Module PublicRoutinesModule
         PageSetupForm.AllowPrinter = False
         PageSetupForm.AllowOrientation = True
         With PageSetupForm.PageSettings
-            .Margins.Left = ConfigurationValuesToSave.MarginLeft
-            .Margins.Right = ConfigurationValuesToSave.MarginRight
-            .Margins.Top = ConfigurationValuesToSave.MarginTop
-            .Margins.Bottom = ConfigurationValuesToSave.MarginBottom
+            .Margins = New Margins(ConfigurationValuesToSave.MarginLeft, ConfigurationValuesToSave.MarginRight, ConfigurationValuesToSave.MarginTop, ConfigurationValuesToSave.MarginBottom) ' Mono: the Margins getter throws without a printer
+            '.Margins.Right = ConfigurationValuesToSave.MarginRight
+            '.Margins.Top = ConfigurationValuesToSave.MarginTop
+            '.Margins.Bottom = ConfigurationValuesToSave.MarginBottom
             .Landscape = ConfigurationValuesToSave.OrientationLandscape
         End With
 

@@ -148,7 +148,7 @@ Partial Module PublicRoutinesModule
                 End If
 
                 If ReactantDataRTF.Trim <> "" Then
-                    ReactantDataRTF = Mid(ReactantDataRTF, 1, Len(ReactantDataRTF) - 6) + "\up0\fs" + SoluteLabel + "  \ }"
+                    ReactantDataRTF = Mid(ReactantDataRTF, 1, InStrRev(ReactantDataRTF, "\par") - 1) + "\up0\fs" + SoluteLabel + "  \ }"
                     RTFBox.Select(RTFBox.Rtf.Length, 0)  'moves cursor/selection to end of text
                 End If
                 ' The "n.  " number uses the 1-based reactant position and comes before the

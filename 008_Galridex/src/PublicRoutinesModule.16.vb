@@ -132,7 +132,7 @@ Partial Module PublicRoutinesModule
             ' A formula of a single space means there is no formula to insert.
             If trGoo <> " " Then
                 'Now put everything back together including the blanks, \Up0, 
-                trGoo = Mid(trGoo, 1, Len(trGoo) - 6) & "\up0" & "\fs" & FontNo & "  \ }"
+                trGoo = Mid(trGoo, 1, InStrRev(trGoo, "\par") - 1) & "\up0" & "\fs" & FontNo & "  \ }"
 
                 ' SelectedRtf replaces the current selection, so the selection is collapsed first
                 ' to make the formula an insertion. The RTF length is never shorter than the text

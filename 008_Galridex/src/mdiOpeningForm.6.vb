@@ -272,7 +272,7 @@ Partial Public Class mdiOpeningForm
             Next
         End With
 
-        RTFString = TempRTFBox.Rtf
+        RTFString = System.Text.RegularExpressions.Regex.Replace(TempRTFBox.Rtf, "\r(?!\n)", "\par ") ' Mono writes a lone Chr(13) into the RTF as it is, which reading drops: it is made the paragraph end it is
         rtbPrintLayout.Rtf = RTFString
 
     End Sub
@@ -346,12 +346,12 @@ Partial Public Class mdiOpeningForm
 
         Dim ps As PageSettings = PublicVariablesModule.MainForm.dlgPageSetupDialog.PageSettings
 
-        With ps.Margins
+        With New Margins(ConfigurationValuesToSave.MarginLeft, ConfigurationValuesToSave.MarginRight, ConfigurationValuesToSave.MarginTop, ConfigurationValuesToSave.MarginBottom) ' the values PagePrintSettings gave ps (Mono: ps.Margins throws without a printer)
             ' A new Margins object is built from the four values, so PrintRichTextBox1 gets its
             ' own margins instead of the object held by the page setup dialog.
             Dim m As New Margins(.Left, .Right, .Top, .Bottom)
             PrintRichTextBox1.DefaultPageSettings.Margins = m
-            PrintRichTextBox1.DefaultPageSettings.Landscape = ps.Landscape
+            PrintRichTextBox1.DefaultPageSettings.Landscape = ConfigurationValuesToSave.OrientationLandscape
 
         End With
 

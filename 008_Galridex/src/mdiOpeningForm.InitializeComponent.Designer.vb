@@ -2623,7 +2623,7 @@ Partial Class mdiOpeningForm
         '
         Me.rtbHeader.Location = New System.Drawing.Point(0, 0)
         Me.rtbHeader.Name = "rtbHeader"
-        Me.rtbHeader.Size = New System.Drawing.Size(200, 40)
+        Me.rtbHeader.Size = New System.Drawing.Size(750, 50)
         Me.rtbHeader.TabIndex = 55
         Me.rtbHeader.Text = ""
         Me.rtbHeader.Visible = False
@@ -2632,7 +2632,7 @@ Partial Class mdiOpeningForm
         '
         Me.rtbFooter.Location = New System.Drawing.Point(0, 0)
         Me.rtbFooter.Name = "rtbFooter"
-        Me.rtbFooter.Size = New System.Drawing.Size(200, 40)
+        Me.rtbFooter.Size = New System.Drawing.Size(750, 50)
         Me.rtbFooter.TabIndex = 56
         Me.rtbFooter.Text = ""
         Me.rtbFooter.Visible = False

@@ -1,0 +1,300 @@
+Imports System.Drawing.Printing
+Imports BrariRen.Windows.Forms
+Imports Galridex
+
+' 008's printing: print preview, print and the print header and footer (issue 20, jobs J15-J17).
+Public Class PrintingJobsTests
+
+    <Fact>
+    Public Sub J15_PrintPreview_ShowsTheRecordsPagesInPrintOrderNumbered_FirstLastAndGoToPage()
+        Dim W As mdiOpeningForm = NewRecord("PjJ15")
+        SetHeaderFooter("Notebook [page]", "Footer [page]")
+        Dim Count As Integer
+        Dim Starts As New List(Of Integer)
+        Dim Pages As List(Of String) = PreviewPages(W, Sub(P)
+                                                           Count = P.PageCount
+                                                           ClickTool(P, "Last Page") : Starts.Add(P.PrintPreviewControl.StartPage)
+                                                           ClickTool(P, "First Page") : Starts.Add(P.PrintPreviewControl.StartPage)
+                                                           ClickTool(P, "Go To Page") : Starts.Add(P.PrintPreviewControl.StartPage)
+                                                       End Sub, FormAnswer("GoToPage", Sub(G)
+                                                                                           CType(G, GoToPage).nudPageToGoTo.Value = 2
+                                                                                           ClickButton(G, "cmdOK")
+                                                                                       End Sub))
+        Assert.InRange(Count, 2, 3)
+        Assert.Equal(Enumerable.Range(1, Count).Select(Function(n) "Notebook -" & n & "-|Footer -" & n & "-"), Pages)
+        Assert.Equal({Count - 1, 0, 1}, Starts)
+        ' The default print order: name and date, reaction graphic, reactants, products, experimental, picture.
+        Dim Layout As String = W.rtbPrintLayout.Text
+        Assert.StartsWith("PjJ15" & vbTab & vbTab & "03/14/2024" & vbLf & "Reactants" & vbTab & "MW", Layout)
+        Assert.Contains(vbLf & "1.  C6H6 " & vbTab & "78.11" & vbTab, Layout) ' the formula in line with its figures
+        Assert.Contains(vbTab & "0.874" & vbTab, Layout)
+        Assert.Contains(vbLf & "Benzene" & vbLf & vbLf & "2.  Br2 " & vbTab & "159.81" & vbTab, Layout)
+        Assert.True(Layout.IndexOf("Bromine") < Layout.IndexOf("Products") AndAlso Layout.IndexOf("Bromobenzene") < Layout.IndexOf("Step 1."))
+    End Sub
+
+    <Fact>
+    Public Sub J15_PreviewButtons_PrinterSetupAndEditPrint_TheEditedLayoutIsPreviewedAgain()
+        Dim W As mdiOpeningForm = NewRecord("PjEdit")
+        Dim Dialogs As New List(Of String)
+        Dim Second As String = Nothing
+        Dim Showing As Integer = 0
+        Answering(Sub()
+                      W.mnsFilePrintPreview.PerformClick()
+                      ' Edit Print closed the preview and opened the layout in an Experimental window.
+                      Assert.Equal("Edit Print", EditPrintForm.Text)
+                      Assert.StartsWith("PjEdit", EditPrintForm.txConExp.Text)
+                      EditPrintForm.txConExp.Select(0, 0)
+                      EditPrintForm.txConExp.Selection.Text = "Checked by hand. "
+                      EditPrintForm.Close()
+                      For i As Integer = 1 To 200
+                          If Second IsNot Nothing AndAlso Not W.dlgTMGPrintPreview.Visible Then Exit For
+                          Application.DoEvents() : Threading.Thread.Sleep(20)
+                      Next
+                  End Sub, FormAnswer("dlgTMGPrintPreview", Sub(D)
+                                                                Showing += 1
+                                                                If Showing = 1 Then
+                                                                    ClickTool(CType(D, PrintPreviewDialog), "Printer Setup Dialog")
+                                                                    ClickTool(CType(D, PrintPreviewDialog), "Edit Print")
+                                                                Else
+                                                                    Second = W.rtbPrintLayout.Text
+                                                                    D.Close()
+                                                                End If
+                                                            End Sub),
+                  Function(D)
+                      If D.Text <> "Print" OrElse Not D.GetType().FullName.Contains("CommonDialog") Then Return False
+                      Dialogs.Add(D.Text)
+                      Return ClickButton(D, "Cancel")
+                  End Function)
+        Assert.Equal({"Print"}, Dialogs)
+        Assert.StartsWith("Checked by hand. PjEdit", Second)
+        Assert.False(SkipRTFSetup)
+    End Sub
+
+    <Fact>
+    Public Sub J16_Print_GoesThroughThePrintDialogToThePrintDocument_NoPrinterHere()
+        Dim W As mdiOpeningForm = NewRecord("PjJ16")
+        Dim Failure As Exception = Nothing
+        Answering(Sub() Failure = Record.Exception(Sub() W.mnsFilePrint.PerformClick()),
+                  Function(D) D.Text = "Print" AndAlso D.GetType().FullName.Contains("CommonDialog") AndAlso ClickButton(D, "OK"))
+        Assert.IsType(Of InvalidPrinterException)(Failure)
+        Assert.Equal("No printers are installed.", Failure.Message)
+        Assert.Same(W.rtbPrintLayout, W.PrintRichTextBox1.RichTextBox)
+        Assert.StartsWith("PjJ16", W.rtbPrintLayout.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J17_PrintHeader_SavedToTheDefaultRowAndUsedByTheNextPreview()
+        Dim W As mdiOpeningForm = NewRecord("PjJ17")
+        SetHeaderFooter("Project X [page]", "Confidential")
+        Assert.Contains(Messages, Function(m) m.StartsWith("Save a Header/Footer with the name ""Default"""))
+        Assert.Equal({"Default|Project X [page]|Confidential"}, Query("PjJ17", "SELECT HeaderFooterDescription, trim(HeaderText, char(10)), trim(FooterText, char(10)) FROM HeaderFooter"))
+        Dim Pages As List(Of String) = PreviewPages(W, Sub(P)
+                                                       End Sub)
+        Assert.Equal("Project X -1-|Confidential", Pages.First())
+    End Sub
+
+    <Fact>
+    Public Sub PrintOrder_SectionsFollowTheirNumbers_OneOutsideOneToSixOrNotIncludedIsLeftOut()
+        Dim W As mdiOpeningForm = NewRecord("PjOrder")
+        Try
+            With ConfigurationValuesToSave
+                .PrintOrderExperimental = 1 : .PrintOrderNameDate = 2 : .PrintOrderProducts = 3 : .PrintOrderReactants = 7
+            End With
+            OnUiThread(Sub() W.SetupRTFString())
+            Assert.StartsWith("Step 1.", W.rtbPrintLayout.Text)
+            Assert.Contains("Step 120." & vbLf, W.rtbPrintLayout.Text)
+            Assert.True(W.rtbPrintLayout.Text.IndexOf("PjOrder" & vbTab) < W.rtbPrintLayout.Text.IndexOf("Products" & vbTab))
+            Assert.DoesNotContain("Reactants", W.rtbPrintLayout.Text)
+            ConfigurationValuesToSave.PrintOrderReactants = 4 : ConfigurationValuesToSave.PrintIncludeProducts = False
+            OnUiThread(Sub() W.SetupRTFString())
+            Assert.Contains("Reactants", W.rtbPrintLayout.Text)
+            Assert.DoesNotContain("Products", W.rtbPrintLayout.Text)
+        Finally
+            PrintDefaults()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeaderFooterPlaceholder_EachPageNumbered_PlainTextKept_ANewPreviewStartsAgainAtOne()
+        Dim W As mdiOpeningForm = NewRecord("PjPages")
+        SetHeaderFooter("Plain header", "Page [page]")
+        Dim First As List(Of String) = PreviewPages(W, Sub(P)
+                                                       End Sub)
+        Dim Again As List(Of String) = PreviewPages(W, Sub(P)
+                                                       End Sub)
+        Assert.Equal(Enumerable.Range(1, First.Count).Select(Function(n) "Plain header|Page -" & n & "-"), First)
+        Assert.Equal(First, Again)
+    End Sub
+
+    ' ---- helpers ----
+
+    ''' <summary>
+    ''' Opens the print preview (File > Print Preview), runs the action on the preview and closes it; returns
+    ''' the header and footer of each page the preview drew, as "header|footer".
+    ''' </summary>
+    Private Shared Function PreviewPages(ByVal W As mdiOpeningForm, ByVal action As Action(Of PrintPreviewDialog), ByVal ParamArray more() As Func(Of Form, Boolean)) As List(Of String)
+        Dim Pages As New List(Of String)
+        Dim Recorder As PrintPageEventHandler = Sub(s, e) Pages.Add(W.rtbHeader.Text.Trim & "|" & W.rtbFooter.Text.Trim)
+        AddHandler W.PrintRichTextBox1.PrintPage, Recorder
+        Try
+            Answering(Sub() W.mnsFilePrintPreview.PerformClick(),
+                      {FormAnswer("dlgTMGPrintPreview", Sub(D)
+                                                            Dim P As PrintPreviewDialog = CType(D, PrintPreviewDialog)
+                                                            Dim Count As Integer = P.PageCount
+                                                            action(P)
+                                                            P.Close()
+                                                        End Sub), AddressOf ErrorAnswer}.Concat(more).ToArray())
+        Finally
+            RemoveHandler W.PrintRichTextBox1.PrintPage, Recorder
+        End Try
+        Return Pages
+    End Function
+
+    ''' <summary>Answers the program's error window (GeneralErrorRoutine) with OK, its text going to Messages.</summary>
+    Private Shared Function ErrorAnswer(ByVal D As Form) As Boolean
+        If D.Name <> "ErrorMessageForm" Then Return False
+        Messages.Add(D.Text & ": " & String.Join(" ", D.Controls.OfType(Of TextBox)().Select(Function(t) t.Text)))
+        Return ClickButton(D, "OK")
+    End Function
+
+    ''' <summary>Clicks the preview's toolbar button with this tool tip.</summary>
+    Private Shared Sub ClickTool(ByVal P As PrintPreviewDialog, ByVal toolTip As String)
+        Dim Button As ToolBarButton = P.ToolBar.Buttons.Cast(Of ToolBarButton)().First(Function(b) b.ToolTipText = toolTip)
+        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(P.ToolBar, New Object() {New ToolBarButtonClickEventArgs(Button)})
+    End Sub
+
+    ''' <summary>File > Print Header: types the header and footer into the HeaderFooter form and clicks OK.</summary>
+    Private Shared Sub SetHeaderFooter(ByVal header As String, ByVal footer As String)
+        Answering(Sub() MainWindow().mnsFilePrintHeader.PerformClick(),
+                  FormAnswer("HeaderFooter", Sub(D)
+                                                 Dim F As HeaderFooter = CType(D, HeaderFooter)
+                                                 F.txConHeader.Text = header
+                                                 F.txConFooter.Text = footer
+                                                 F.cmdOK.PerformClick()
+                                             End Sub))
+    End Sub
+
+    ''' <summary>The configuration's print settings at their defaults (a configuration file others' runs left may differ).</summary>
+    Private Shared Sub PrintDefaults()
+        With ConfigurationValuesToSave
+            .PrintOrderNameDate = 1 : .PrintOrderGraphic_Structure = 2 : .PrintOrderReactants = 3
+            .PrintOrderProducts = 4 : .PrintOrderExperimental = 5 : .PrintOrderGraphic_OLE = 6
+            .PrintIncludeRecordName = True : .PrintIncludeDate = True : .PrintIncludeReactants = True : .PrintIncludeReaNos = True
+            .PrintIncludeProducts = True : .PrintIncludeProNos = True : .PrintIncludeExperimental = True
+            .PrintIncludeGraphic = True : .PrintIncludeGraphic_OLE = True : .PrintCopyTabIncrease = 0
+            .PageBreakAfterExperimental = False : .PageBreakAfterGraphic = False : .PageBreakAfterReaction = False
+            .PageBreakAfterReactants = False : .PageBreakAfterProducts = False : .PageBreakAfterRea = 0 : .PageBreakAfterPro = 0
+            .MarginLeft = 50 : .MarginRight = 50 : .MarginTop = 50 : .MarginBottom = 50 : .OrientationLandscape = False
+        End With
+        SigFig.Weight_Moles = 4 : SigFig.ReaVolumes_SolutionAmts = 4 : SigFig.SolventVolWts = 2
+    End Sub
+
+    ''' <summary>
+    ''' A saved record named after a new database: dated 03/14/2024, benzene and bromine, bromobenzene, and an
+    ''' experimental write-up of 120 lines ("Step 1." ...), which takes two pages.
+    ''' </summary>
+    Private Shared Function NewRecord(ByVal name As String) As mdiOpeningForm
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase(name)
+        PrintDefaults()
+        Answering(Sub()
+                      Dim Page As frOpeningformBase = ReactantPages(0)
+                      ProductPages(0).Activate()
+                      Page.Activate()
+                      W.txtDateFormated.Text = "03/14/2024"
+                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbDens1, "0.874")
+                      Row(Page.etbBaseValue, "7.811")
+                      Row(Page.etbName2, "Bromine") : Row(Page.stbEmpFormula2, "Br2") : Row(Page.etbEquiv2, "1.1")
+                      Page.cmdOK.PerformClick()
+                      Row(ProductPages(0).etbName1, "Bromobenzene") : Row(ProductPages(0).stbEmpFormula1, "C6H5Br")
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Focus()
+                      ExperimentalForm.txConExp.Selection.Text = String.Join(vbCrLf, Enumerable.Range(1, 120).Select(Function(n) "Step " & n & "."))
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        Return W
+    End Function
+
+
+    ''' <summary>The rows of a query on the database, each as its values joined by "|".</summary>
+    Private Shared Function Query(ByVal Name As String, ByVal Sql As String) As List(Of String)
+        Dim Rows As New List(Of String)
+        Dim ConnectionType As Type = GetType(mdiOpeningForm).Assembly.GetType("System.Data.SqlClient.SqlConnection")
+        Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(ConnectionType, "Data Source=.;Initial Catalog=" & Name), Data.Common.DbConnection)
+            Connection.Open()
+            Using Command As Data.Common.DbCommand = Connection.CreateCommand()
+                Command.CommandText = Sql
+                Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
+                    While Reader.Read()
+                        Rows.Add(String.Join("|", Enumerable.Range(0, Reader.FieldCount).Select(Function(i) Reader(i).ToString())))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return Rows
+    End Function
+
+
+
+    ''' <summary>Types the text into a page box and leaves it, as the user does (its Leave event runs).</summary>
+    Private Shared Sub Row(ByVal Box As Object, ByVal text As String)
+        Box.Text = text
+        Raise(Inner(Box), "OnLeave", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function Inner(ByVal Box As Control) As Control
+        Return If(Box.Controls.ContainsKey("txtTextBox"), Box.Controls("txtTextBox"), Box)
+    End Function
+
+    Private Shared Sub Raise(ByVal Box As Control, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {args})
+    End Sub
+
+
+    ''' <summary>Opens a new database through File > Open Database as the user does (server ".", then the name).</summary>
+    Private Shared Sub OpenDatabase(ByVal name As String)
+        MainWindow()
+        NewDatabase(name)
+        Answering(Sub() MainWindow().mnsFileOpenDatabase.PerformClick(),
+                  FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
+                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
+        ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
+        OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
+        Answering(Sub()
+                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
+                      MainWindow().etbRxnName.Text = name
+                  End Sub, MessageAnswer("Clear All Data", "Yes"))
+    End Sub
+
+    Private Shared ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' Answers each showing of the dialog of this name (form Name or type name) once, after the answering
+    ''' timer's tick has returned (the program reuses some dialogs, e.g. the dilution calculator).
+    ''' </summary>
+    Private Shared Function FormAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Dialog.Name <> formName AndAlso Dialog.GetType().Name <> formName Then Return False
+                   If Answered.Add(Dialog) Then
+                       AddHandler Dialog.VisibleChanged, AddressOf Forget
+                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
+                   End If
+                   Return True
+               End Function
+    End Function
+
+    Private Shared Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        If CType(sender, Form).Visible Then Exit Sub
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
+        Answered.Remove(CType(sender, Form))
+    End Sub
+
+    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
+                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
+                   Return ClickButton(Dialog, "OK")
+               End Function
+    End Function
+
+End Class
