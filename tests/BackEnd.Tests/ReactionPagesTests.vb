@@ -494,6 +494,51 @@ Public Class ReactionPagesTests
                   End Sub)
     End Sub
 
+    <Fact>
+    Public Sub J34_PageFieldMarkerOpensTheExpanderAndCancelLeavesTheField()
+        Dim Page As frOpeningformBase = NewReaction("RpJ34b")
+        Dim LongName As String = String.Join(" ", Enumerable.Repeat("tetrakis(triphenylphosphine)palladium", 2)) ' within the column's 100 characters
+        Answering(Sub()
+                      Page.etbName1.Text = LongName
+                      Page.etbName1.Controls("picDataIndicator").GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Page.etbName1.Controls("picDataIndicator"), New Object() {EventArgs.Empty})
+                      Dim Expander As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Name = "BoxExpanderForm")
+                      Assert.Equal(LongName, Expander.Controls("txtBoxValue").Text)
+                      Expander.Controls("txtBoxValue").Text = "Pd(PPh3)4"
+                      ClickButton(Expander, "Cancel")
+                      Assert.Equal(LongName, Page.etbName1.Text)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J43_GramsYieldValidating_RejectsTextAfterTheNumber()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ43v")
+        Dim Product As ProductsFormBase = ProductPages(0)
+        Messages.Clear()
+        Answering(Sub()
+                      Product.txtGramsYield1.Text = "12.5g"
+                      Assert.True(Validate(Product.txtGramsYield1))
+                      Assert.Equal("12.5", Product.txtGramsYield1.Text)
+                  End Sub)
+        Assert.Equal({"Current Value is invalid."}, Messages)
+        Messages.Clear() ' the reactant-page validation test counts these
+    End Sub
+
+    <Fact>
+    Public Sub J40_Solver_RefusesAReactantWithoutAMolecularWeight()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40x")
+        Messages.Clear()
+        Answering(Sub()
+                      Row(Page.etbName3, "Toluene")
+                      EnterBox(Page.etbName3)
+                      Page.mnsEditSolver.PerformClick()
+                      Assert.Equal("", Page.etbEquiv3.Text)
+                  End Sub, FormAnswer("Solver", Sub(Dialog)
+                                                    CType(Dialog, Solver).txtInputValue.Text = "10"
+                                                    ClickButton(Dialog, "OK")
+                                                End Sub))
+        Assert.Contains("Cannot use Solver in this situation", Messages)
+    End Sub
+
     Private Shared ReadOnly Showing As New HashSet(Of Form)
 
     ''' <summary>
