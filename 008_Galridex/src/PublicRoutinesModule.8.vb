@@ -585,7 +585,11 @@ Partial Module PublicRoutinesModule
 
                     If .txtPgeNumberFormated.Text.Trim <> Nothing Then datarowR.Page_Number = .txtPgeNumberFormated.Text
 
+                    ' The boxes are bound to the record shown before Add New, so what the binding
+                    ' wrote into it is undone; the new record, added last, becomes the current one.
+                    If intCurrentRow >= 0 Then DataSetSQL_Reactions.Reactions(intCurrentRow).RejectChanges()
                     DataSetSQL_Reactions.Reactions.AddReactionsRow(datarowR)
+                    intCurrentRow = DataSetSQL_Reactions.Reactions.Rows.Count - 1
                     MainForm.ReactionsBindingSource1.Current.Equals(datarowR)
 
                 End If
@@ -622,7 +626,9 @@ Partial Module PublicRoutinesModule
         Next
         ' The filter is built from the name box text. RxnName only appears in the message.
         Filter = "[Reaction Name] LIKE '" & EscapedName.ToString & "'"
-        fndResults = DataSetSQL_Reactions.Reactions.Select(Filter)
+        ' The names as loaded or last saved: Mono's binding has already written the typed name into
+        ' the record shown, which would otherwise be found as a duplicate of itself.
+        fndResults = DataSetSQL_Reactions.Reactions.Select(Filter, "", DataViewRowState.OriginalRows)
 
         If fndResults.Length > 0 Then
 

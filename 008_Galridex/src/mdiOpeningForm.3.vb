@@ -199,9 +199,10 @@ Partial Public Class mdiOpeningForm
 
     End Sub
 
-    Private Sub mdiOpeningForm_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub mdiOpeningForm_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
 
         ' Runs once, on the first activation after loading, because the flag is cleared here.
+        ' (Also on Shown: under Mono with no window manager the window is never activated.)
         If mdiOpeningFormLoading Then
             If mdiOpeningFormLoading Then
                 mdiOpeningFormLoading = False
