@@ -108,7 +108,9 @@ Friend Module GalridexTestSupport
                 End If
             Next
             For Each FileName As String In New String() {"GalridexConfiguration.xml", "Reactants_Backup.txt", "Products_Backup.txt", "Experimental_Backup.txt", "ExperimentalRTF_Backup.txt"}
-                If Not File.Exists(Path.Combine(Application.StartupPath, FileName)) Then m_FilesMade.Add(Path.Combine(Application.StartupPath, FileName))
+                ' The test host's folder stands for the program folder: what an earlier run left there goes first.
+                File.Delete(Path.Combine(Application.StartupPath, FileName))
+                m_FilesMade.Add(Path.Combine(Application.StartupPath, FileName))
             Next
             AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf CleanUp
             Answering(Sub()
