@@ -3,6 +3,9 @@ Imports System.Reflection
 ' WinForms under Mono keeps one message queue per thread, so the tests run one at a time on one
 ' thread, which owns every window they make.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
+' After each test what it left unsaved in the shared main window is dropped, so the next test's
+' File > Open Database asks nothing about it (no Update Database / Update Record dialog).
+<Assembly: GalridexTestReset>
 
 ''' <summary>
 ''' Starts 008 for its tests as the user does (Sub Main's main window, the trial splash answered
@@ -143,3 +146,15 @@ Friend Module GalridexTestSupport
     End Sub
 
 End Module
+
+<AttributeUsage(AttributeTargets.Assembly Or AttributeTargets.Class Or AttributeTargets.Method)>
+Friend Class GalridexTestResetAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub After(ByVal methodUnderTest As MethodInfo)
+        If Not Application.OpenForms.OfType(Of Galridex.mdiOpeningForm)().Any() Then Return
+        Galridex.PublicVariablesModule.DataChanged = False
+        Galridex.PublicVariablesModule.ReactionNameChanged = False
+    End Sub
+
+End Class
