@@ -55,10 +55,13 @@ Public Class LicensingTests
     <Fact>
     Public Sub RegisterNow_WrongSerialCountsTriesUntilTooManyTries()
         Dim splash As New SplashScreen.SplashScreenClass()
+        Dim ProgramsTries As Integer = splash.NumberOfTries
         splash.Registered = False
         splash.TooManyTries = False
         splash.NumberOfTries = 2
         splash.RegisterClassCont = New FENNODEX201.RegisterClass()
+        ' The count of tries is the process's: the main window's Help > About may already have counted one.
+        GetType(SplashScreen.SplashScreenClass).Assembly.GetType("SplashScreen.SplashScreenModule").GetField("TotalTries").SetValue(Nothing, 0)
         Using dialog As New SplashScreen.RegisterNow()
             dialog.Show()
             dialog.Controls("txtName").Text = "Test User"
@@ -74,6 +77,8 @@ Public Class LicensingTests
         End Using
         ' The flag is shared with the program's own start, which ends the process while it is set.
         splash.TooManyTries = False
+        splash.NumberOfTries = ProgramsTries
+        GetType(SplashScreen.SplashScreenClass).Assembly.GetType("SplashScreen.SplashScreenModule").GetField("TotalTries").SetValue(Nothing, 0)
     End Sub
 
     <Fact>
