@@ -282,9 +282,9 @@ Partial Module PublicRoutinesModule
 
         ChangingPosition = True
 
-        mdiOpeningForm.DsRxnsReasProsSQL_Reactions_PositionChanged(False, True)
+        MainForm.DsRxnsReasProsSQL_Reactions_PositionChanged(False, True)
 
-        mdiOpeningForm.cmdOK_Click(Nothing, Nothing)
+        MainForm.cmdOK_Click(Nothing, Nothing)
 
         ' This is assigned after the form calls, so any value they leave in CurrReactionName is
         ' replaced by the name from the backup.
