@@ -315,6 +315,8 @@ Public Class DatabaseJobsTests
                 TypeInto(Window, Window.etbSubject, "Saved once")
                 Window.cmdUpdate.PerformClick()
             End Sub, MessageLater("Update Database?", "Yes"))
+        Assert.Equal({"Saved once"}, Sql("J26Backup", "SELECT Subject FROM Reactions"))
+        Assert.Equal({"Benzene 1"}, Sql("J26Backup", "SELECT [Reactant Name] || ' ' || [Reaction PrimaryKey] FROM Reactants"))
         OnUiThread(Sub()
                        Assert.Equal("Restore Reactants for One", Window.mnsDataConRestoreReactants.Text)
                        Reactants.Item(0).Name = "Lost in a crash"
@@ -395,6 +397,26 @@ Public Class DatabaseJobsTests
         Finally
             Directory.Delete(Folder, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Update_WritesDeletedChildrenThenTheReactionThenAddedChildren()
+        NewDatabase("RuleOrder")
+        Sql("RuleOrder", "UPDATE Reactions SET [Reaction Name] = 'One'")
+        AddReactant("RuleOrder", 1, "Benzene", 0)
+        ' The order the rows reach the database, noted by triggers.
+        Sql("RuleOrder", "CREATE TABLE UpdateOrder (Step text)")
+        Sql("RuleOrder", "CREATE TRIGGER ReactantGone AFTER DELETE ON Reactants BEGIN INSERT INTO UpdateOrder VALUES ('reactant deleted'); END")
+        Sql("RuleOrder", "CREATE TRIGGER ReactionSaved AFTER UPDATE ON Reactions BEGIN INSERT INTO UpdateOrder VALUES ('reaction updated'); END")
+        Sql("RuleOrder", "CREATE TRIGGER ReactantAdded AFTER INSERT ON Reactants BEGIN INSERT INTO UpdateOrder VALUES ('reactant added'); END")
+        Dim Window As mdiOpeningForm = MainWindow()
+        OpenThroughMenu(Window, "RuleOrder")
+        Run(Sub()
+                TypeInto(Window, Window.etbSubject, "Saved")
+                Window.cmdUpdate.PerformClick()
+            End Sub, MessageLater("Update Database?", "Yes"))
+        Assert.Equal({"reactant deleted", "reaction updated", "reactant added"}, Sql("RuleOrder", "SELECT Step FROM UpdateOrder ORDER BY rowid"))
+        Assert.Empty(Errors)
     End Sub
 
 End Class
