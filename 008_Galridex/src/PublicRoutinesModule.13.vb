@@ -498,8 +498,9 @@ Partial Module PublicRoutinesModule
         If OpenDBPurpose = OpenDBPurposeTypes.ExportRecords Then
 
         Else
-            ' 10.3.13
-            MainForm.cmdMoveLast.PerformClick()
+            ' 10.3.13 The click handler is called directly: after File > Close Database the move
+            ' buttons are disabled, and a disabled button's PerformClick does nothing.
+            MainForm.cmdMoveClickGen(MainForm.cmdMoveLast, EventArgs.Empty)
             ' 4.11.13
             MainForm.etbRxnName.SelectionStart = 0
 

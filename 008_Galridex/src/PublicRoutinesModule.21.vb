@@ -86,7 +86,8 @@ Partial Module PublicRoutinesModule
             MainForm.etbRxnName.Text = ""
             ClearReactionData()
             ClearReactantsProducts()
-            DataChanged = False
+            ' Clearing the name box above marks the name as changed; nothing is pending once closed.
+            DataChanged = False : ReactionNameChanged = False
         End If
 
     End Sub

@@ -160,6 +160,13 @@ Public Class DatabaseJobsTests
                        Assert.Equal("", Window.etbRxnName.Text)
                        Assert.Empty(Errors)
                    End Sub)
+        ' A database opened next shows its own last record; its first keeps its name.
+        OpenWithRecords("J04Reopen", "Again", "Last")
+        OnUiThread(Sub()
+                       Assert.Equal("Last", Window.etbRxnName.Text)
+                       Assert.Equal("Again", DataSetSQL_Reactions.Tables("Reactions").Rows(0)("Reaction Name"))
+                       Assert.Empty(Errors)
+                   End Sub)
     End Sub
 
     <Fact>

@@ -253,6 +253,7 @@ Public Class ExperimentalJobsTests
                        W.mnsEditClearAllData.PerformClick()
                        Assert.True(ReactionNameChanged)
                    End Sub)
+        Answering(Sub() W.cmdRestore.PerformClick(), MessageAnswer("Restore Current Record?", "Yes"))
     End Sub
 
     <Fact>

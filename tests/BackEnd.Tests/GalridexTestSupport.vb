@@ -3,6 +3,9 @@ Imports System.Reflection
 ' WinForms under Mono keeps one message queue per thread, so the tests run one at a time on one
 ' thread, which owns every window they make.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True, MaxParallelThreads:=1)>
+' They share the one main window, so they run in one fixed order: classes and tests by name.
+<Assembly: TestCollectionOrderer("BackEnd.Tests.ByNameOrderer", "BackEnd.Tests")>
+<Assembly: TestCaseOrderer("BackEnd.Tests.ByNameOrderer", "BackEnd.Tests")>
 ' After each test what it left unsaved in the shared main window is dropped, so the next test's
 ' File > Open Database asks nothing about it (no Update Database / Update Record dialog).
 <Assembly: GalridexTestReset>
@@ -156,5 +159,18 @@ Friend Class GalridexTestResetAttribute
         Galridex.PublicVariablesModule.DataChanged = False
         Galridex.PublicVariablesModule.ReactionNameChanged = False
     End Sub
+
+End Class
+
+Public Class ByNameOrderer
+    Implements Xunit.ITestCollectionOrderer, Xunit.Sdk.ITestCaseOrderer
+
+    Public Function OrderTestCollections(ByVal testCollections As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements Xunit.ITestCollectionOrderer.OrderTestCollections
+        Return testCollections.OrderBy(Function(c) c.DisplayName, StringComparer.Ordinal)
+    End Function
+
+    Public Function OrderTestCases(Of TTestCase As Xunit.Abstractions.ITestCase)(ByVal testCases As IEnumerable(Of TTestCase)) As IEnumerable(Of TTestCase) Implements Xunit.Sdk.ITestCaseOrderer.OrderTestCases
+        Return testCases.OrderBy(Function(c) c.DisplayName, StringComparer.Ordinal)
+    End Function
 
 End Class
