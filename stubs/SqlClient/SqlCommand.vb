@@ -1,6 +1,6 @@
 ' Stand-in for System.Data.SqlClient.SqlCommand (SQL Server): runs its SQL on the SQLite file of its
 ' SqlConnection through Mono.Data.Sqlite. SQLite takes the given SQL's [bracketed names], @name and ?
-' parameters as they are. SQL Server's
+' parameters as they are; datetime columns compared with quoted dates go through SqlDates. SQL Server's
 '   BACKUP DATABASE [name] TO DISK = N'path'    copies the database's file to path;
 '   RESTORE DATABASE [name] FROM DISK = N'path' copies path over the database's file
 ' (the WITH options are taken and not used). As on SQL Server, a database cannot be restored over
@@ -171,7 +171,7 @@ Namespace Global.System.Data.SqlClient
         ''' <summary>The SQLite command of this command, with its parameters (named ones get SQL Server's @).</summary>
         Private Function MakeInner(ByVal Method As String) As SqliteCommand
             CheckOpen(Method)
-            Dim Inner As New SqliteCommand(m_CommandText, m_Connection.Inner)
+            Dim Inner As New SqliteCommand(SqlDates.ForSqlite(m_CommandText, m_Connection.Inner), m_Connection.Inner)
             If m_Transaction IsNot Nothing Then Inner.Transaction = m_Transaction.Inner
             For Each Parameter As SqlParameter In m_Parameters
                 Dim Handed As New SqliteParameter()

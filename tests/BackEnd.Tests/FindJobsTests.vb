@@ -112,6 +112,25 @@ Public Class FindJobsTests
         End Try
     End Sub
 
+    ''' <summary>[Date] conditions compare dates (the records are dated 1 to 4 January 2020), not the text of the dates.</summary>
+    <Theory>
+    <InlineData("[Date] >= 1/3/2020", "1|,2|,3|2,4|1")>
+    <InlineData("[Date] Between 1/2/2020 And 01/03/20", "1|,2|2,3|1,4|")>
+    Public Sub QueryBuilder_DateConditions_CompareDates(ByVal QueryText As String, ByVal Expected As String)
+        Dim Window As Galridex.mdiOpeningForm = OpenFilled("FindDates")
+        Dim Builder As Galridex.QueryBuilder = Galridex.QueryBuilderForm
+        Try
+            Answering(Sub()
+                          Window.mnsToolsQueryBuilder.PerformClick()
+                          Builder.txtQueryString.Text = QueryText
+                          Builder.cmdRunQuery.PerformClick()
+                      End Sub)
+            Assert.Equal(Expected, String.Join(",", FindNumbers("FindDates")))
+        Finally
+            OnUiThread(Sub() Builder.Hide())
+        End Try
+    End Sub
+
     <Fact>
     Public Sub FindDialog_Advanced_OpensTheQueryBuilder()
         Dim Window As Galridex.mdiOpeningForm = OpenFilled("FindAdvanced")
