@@ -691,7 +691,7 @@ Partial Module PublicRoutinesModule
                         reactant.BindToReactant = ISV.BindToReactantNumber - 1
 
                         '2/1/10 use the reactant same index as reacpro
-                        If Reactants(reactant.BindToReactant - 1) Is Nothing Then
+                        If Reactants(reactant.BindToReactant) Is Nothing Then
                             ' The binding falls back to the solvent's own reactant.
                             reactant.BindToReactant = ReacPro - 1
                         End If

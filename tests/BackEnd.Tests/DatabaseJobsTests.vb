@@ -74,7 +74,7 @@ Public Class DatabaseJobsTests
 
 
     ''' <summary>Runs SQL on a database of the SQL Server stand-in (its SQLite file in the data folder); returns the first column.</summary>
-    Private Shared Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
+    Friend Shared Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
         Dim SqliteConnection As Type = Reflection.Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756").GetType("Mono.Data.Sqlite.SqliteConnection")
         Dim Values As New List(Of String)
         Using Connection As System.Data.Common.DbConnection = CType(Activator.CreateInstance(SqliteConnection, "Data Source=" & Path.Combine(DataFolder, name & ".mdf")), System.Data.Common.DbConnection)

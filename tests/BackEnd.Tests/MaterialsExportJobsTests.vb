@@ -7,7 +7,7 @@ Imports Galridex
 ''' </summary>
 Public Class MaterialsExportJobsTests
 
-    <Fact(Skip:="Fails in a full run (row number 2 instead of 1): the shared main window's current reactant/product page and materials list state is left by other tests")>
+    <Fact>
     Public Sub SearchList_FillsTheReactantOrProductRowWithTheChosenMaterial()
         Dim Name As String = NewDatabase("MatSearch")
         AddMaterial(Name, 1, "Water", "1.00", 18.02)

@@ -353,6 +353,23 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
+    Public Sub J41_SolventBoundToTheFirstReactant_IsSavedBoundToIt()
+        Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ41b")
+        Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
+        Answering(Sub() ClickLabel(Page.lblSolventVolWt2),
+                  FormAnswer("InputSolventVolume", Sub(Dialog)
+                                                       Dim Input As InputSolventVolume = CType(Dialog, InputSolventVolume)
+                                                       Input.txtInputSolvent.Text = "50"
+                                                       Input.opYes.Checked = True
+                                                       Input.BindToReactantNumber = 1
+                                                       ClickButton(Dialog, "OK")
+                                                   End Sub))
+        Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
+        ' The record keeps the binding 0-based: the bromine row (number 1) is bound to reactant 0, benzene.
+        Assert.Equal({"0|-100", "1|0"}, DatabaseJobsTests.Sql("RpJ41b", "SELECT [Reactant Number] || '|' || [Bind to Reactant] FROM Reactants ORDER BY [Reactant Number]"))
+    End Sub
+
+    <Fact>
     Public Sub J42_ManualMolecularWeightMarksTheRowMIAndIsUsed()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ42")
         Answering(Sub()
@@ -481,7 +498,7 @@ Public Class ReactionPagesTests
                   End Sub)
     End Sub
 
-    <Fact(Skip:="Fails in a full run (litres shown without the volume converted): the reaction-wide volume unit (ReactionData.VolumeLabel) is shared by all tests in the one main window, and this test leaves it in liters for the next (J38 then fails)")>
+    <Fact>
     Public Sub J45_VolumeLabelClickShowsLitres()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpVol")
         Answering(Sub()
