@@ -72,25 +72,6 @@ Public Class DatabaseJobsTests
         Run(Sub() Window.mnsFileOpenDatabase.PerformClick(), Answers.ToArray())
     End Sub
 
-
-    ''' <summary>Runs SQL on a database of the SQL Server stand-in (its SQLite file in the data folder); returns the first column.</summary>
-    Friend Shared Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
-        Dim SqliteConnection As Type = Reflection.Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756").GetType("Mono.Data.Sqlite.SqliteConnection")
-        Dim Values As New List(Of String)
-        Using Connection As System.Data.Common.DbConnection = CType(Activator.CreateInstance(SqliteConnection, "Data Source=" & Path.Combine(DataFolder, name & ".mdf")), System.Data.Common.DbConnection)
-            Connection.Open()
-            Using Command As System.Data.Common.DbCommand = Connection.CreateCommand()
-                Command.CommandText = text
-                Using Reader As System.Data.Common.DbDataReader = Command.ExecuteReader()
-                    While Reader.Read()
-                        Values.Add(Convert.ToString(Reader(0)))
-                    End While
-                End Using
-            End Using
-        End Using
-        Return Values
-    End Function
-
     ''' <summary>A new database holding the named records (the template's "Enter Name" record renamed to the first) and opened through the menu.</summary>
     Private Shared Function OpenWithRecords(ByVal name As String, ByVal ParamArray records() As String) As mdiOpeningForm
         Dim Window As mdiOpeningForm = MainWindow()

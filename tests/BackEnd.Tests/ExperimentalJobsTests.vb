@@ -326,13 +326,4 @@ Public Class ExperimentalJobsTests
         Return True
     End Function
 
-    ''' <summary>An answer for an InputBox whose prompt holds the words: types the value and clicks OK.</summary>
-    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
-                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
-                   Return ClickButton(Dialog, "OK")
-               End Function
-    End Function
-
 End Class

@@ -273,23 +273,6 @@ Public Class FindJobsTests
                End Function
     End Function
 
-    ''' <summary>The rows of a query on the database, each as its values joined by "|".</summary>
-    Private Shared Function Query(ByVal Name As String, ByVal Sql As String) As List(Of String)
-        Dim Rows As New List(Of String)
-        Using Connection As DbConnection = StandInConnection(Name)
-            Connection.Open()
-            Using Command As DbCommand = Connection.CreateCommand()
-                Command.CommandText = Sql
-                Using Reader As DbDataReader = Command.ExecuteReader()
-                    While Reader.Read()
-                        Rows.Add(String.Join("|", Enumerable.Range(0, Reader.FieldCount).Select(Function(i) Reader(i).ToString())))
-                    End While
-                End Using
-            End Using
-        End Using
-        Return Rows
-    End Function
-
     Private Shared Function StandInConnection(ByVal Name As String) As DbConnection
         Dim ConnectionType As Type = GetType(Galridex.mdiOpeningForm).Assembly.GetType("System.Data.SqlClient.SqlConnection")
         Return CType(Activator.CreateInstance(ConnectionType, "Data Source=.;Initial Catalog=" & Name), DbConnection)

@@ -135,6 +135,124 @@ Friend Module GalridexTestSupport
         Return name
     End Function
 
+    ''' <summary>
+    ''' Opens a new database through File > Open Database as the user does (server ".", then the name)
+    ''' and starts a new record named after it, with the default configuration's significant figures
+    ''' (another test may have saved others).
+    ''' </summary>
+    Public Sub OpenNewRecord(ByVal name As String)
+        MainWindow()
+        NewDatabase(name)
+        Answering(Sub() MainWindow().mnsFileOpenDatabase.PerformClick(),
+                  FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
+                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
+        ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
+        OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
+        OnUiThread(Sub()
+                       Galridex.SigFig.Weight_Moles = 4 : Galridex.SigFig.ReaVolumes_SolutionAmts = 4 : Galridex.SigFig.SolventVolWts = 2
+                   End Sub)
+        Answering(Sub()
+                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
+                      MainWindow().etbRxnName.Text = name
+                  End Sub, MessageAnswer("Clear All Data", "Yes"))
+    End Sub
+
+    Private ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>
+    ''' Answers each showing of the dialog of this name (form Name or type name) once, after the answering
+    ''' timer's tick has returned: Mono's timer does not tick while a tick runs, so a dialog that the
+    ''' answer opens would otherwise go unanswered. The program shows some dialogs again (the solver's, the dilution calculator).
+    ''' </summary>
+    Public Function FormAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Dialog.Name <> formName AndAlso Dialog.GetType().Name <> formName Then Return False
+                   If Answered.Add(Dialog) Then
+                       AddHandler Dialog.VisibleChanged, AddressOf Forget
+                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
+                   End If
+                   Return True
+               End Function
+    End Function
+
+    Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        If CType(sender, Form).Visible Then Exit Sub
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
+        Answered.Remove(CType(sender, Form))
+    End Sub
+
+    ''' <summary>An answer for an InputBox whose prompt holds the words: types the value and clicks OK.</summary>
+    Public Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
+        Return Function(Dialog)
+                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
+                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
+                   Return ClickButton(Dialog, "OK")
+               End Function
+    End Function
+
+    ''' <summary>Types the text into a page box and leaves it, as the user does (its Leave event runs).</summary>
+    Public Sub Row(ByVal Box As Object, ByVal text As String)
+        Box.Text = text ' late bound: the box's own Text (ExpandTextBox shadows Control.Text)
+        LeaveBox(CType(Box, Control))
+    End Sub
+
+    ''' <summary>The inner text box of an ExpandTextBox/ScriptTextBox raises the box's Enter and Leave.</summary>
+    Public Function Inner(ByVal Box As Control) As Control
+        Return If(Box.Controls.ContainsKey("txtTextBox"), Box.Controls("txtTextBox"), Box)
+    End Function
+
+    Public Sub Raise(ByVal Box As Control, ByVal method As String, ByVal args As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Box, New Object() {args})
+    End Sub
+
+    Public Sub LeaveBox(ByVal Box As Control)
+        Raise(Inner(Box), "OnLeave", EventArgs.Empty)
+    End Sub
+
+    Public Sub EnterBox(ByVal Box As Control)
+        Raise(Inner(Box), "OnEnter", EventArgs.Empty)
+    End Sub
+
+    Public Sub ClickLabel(ByVal Box As Control)
+        Raise(Box, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>The rows of a query on the database through the SQL Server stand-in, each as its values joined by "|".</summary>
+    Public Function Query(ByVal Name As String, ByVal Sql As String) As List(Of String)
+        Dim Rows As New List(Of String)
+        Dim ConnectionType As Type = GetType(Galridex.mdiOpeningForm).Assembly.GetType("System.Data.SqlClient.SqlConnection")
+        Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(ConnectionType, "Data Source=.;Initial Catalog=" & Name), Data.Common.DbConnection)
+            Connection.Open()
+            Using Command As Data.Common.DbCommand = Connection.CreateCommand()
+                Command.CommandText = Sql
+                Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
+                    While Reader.Read()
+                        Rows.Add(String.Join("|", Enumerable.Range(0, Reader.FieldCount).Select(Function(i) Reader(i).ToString())))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return Rows
+    End Function
+
+    ''' <summary>Runs SQL on a database of the SQL Server stand-in (its SQLite file in the data folder); returns the first column.</summary>
+    Public Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
+        Dim SqliteConnection As Type = Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756").GetType("Mono.Data.Sqlite.SqliteConnection")
+        Dim Values As New List(Of String)
+        Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(SqliteConnection, "Data Source=" & Path.Combine(DataFolder, name & ".mdf")), Data.Common.DbConnection)
+            Connection.Open()
+            Using Command As Data.Common.DbCommand = Connection.CreateCommand()
+                Command.CommandText = text
+                Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
+                    While Reader.Read()
+                        Values.Add(Convert.ToString(Reader(0)))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return Values
+    End Function
+
     Private Sub CleanUp(ByVal sender As Object, ByVal e As EventArgs)
         For Each MadeFile As String In m_FilesMade
             Try

@@ -294,24 +294,6 @@ Public Class MaterialsExportJobsTests
             key & ", '" & material & "', '" & material & "', '', '" & density & "', 0, " & moleWeight.ToString(Globalization.CultureInfo.InvariantCulture) & ")")
     End Sub
 
-    ''' <summary>Runs SQL on a test database file (the SQL Server stand-in's SQLite file); returns the first column.</summary>
-    Private Shared Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
-        Dim SqliteConnection As Type = Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756").GetType("Mono.Data.Sqlite.SqliteConnection")
-        Dim Values As New List(Of String)
-        Using Connection As Common.DbConnection = CType(Activator.CreateInstance(SqliteConnection, "Data Source=" & Path.Combine(DataFolder, name & ".mdf")), Common.DbConnection)
-            Connection.Open()
-            Using Command As Common.DbCommand = Connection.CreateCommand()
-                Command.CommandText = text
-                Using Reader As Common.DbDataReader = Command.ExecuteReader()
-                    While Reader.Read()
-                        Values.Add(Convert.ToString(Reader(0)))
-                    End While
-                End Using
-            End Using
-        End Using
-        Return Values
-    End Function
-
 #End Region
 
 End Class

@@ -170,7 +170,7 @@ Public Class ReactionPagesTests
 
     ''' <summary>Opens a new database, starts a new record named after it and returns reactant page 1, active.</summary>
     Private Shared Function NewReaction(ByVal name As String) As frOpeningformBase
-        OpenDatabase(name)
+        OpenNewRecord(name)
         Dim Page As frOpeningformBase = Nothing
         OnUiThread(Sub()
                        Page = ReactantPages(0)
@@ -180,86 +180,11 @@ Public Class ReactionPagesTests
         Return Page
     End Function
 
-    Private Shared Sub Shoot(ByVal file As String)
-        For i As Integer = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
-        Diagnostics.Process.Start("import", "-window root " & file).WaitForExit()
-    End Sub
-
-    ''' <summary>Types the text into a page box and leaves it, as the user does (its Leave event runs).</summary>
-    Private Shared Sub Row(ByVal Box As Object, ByVal text As String)
-        Box.Text = text ' late bound: the box's own Text (ExpandTextBox shadows Control.Text)
-        LeaveBox(Box)
-    End Sub
-
-    ''' <summary>The inner text box of an ExpandTextBox/ScriptTextBox raises the box's Enter and Leave.</summary>
-    Private Shared Function Inner(ByVal Box As Control) As Control
-        Return If(Box.Controls.ContainsKey("txtTextBox"), Box.Controls("txtTextBox"), Box)
-    End Function
-
-    Private Shared Sub Raise(ByVal Box As Control, ByVal method As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {args})
-    End Sub
-
-    Private Shared Sub LeaveBox(ByVal Box As Control)
-        Raise(Inner(Box), "OnLeave", EventArgs.Empty)
-    End Sub
-
-    Private Shared Sub EnterBox(ByVal Box As Control)
-        Raise(Inner(Box), "OnEnter", EventArgs.Empty)
-    End Sub
-
-    Private Shared Sub ClickLabel(ByVal Box As Control)
-        Raise(Box, "OnClick", EventArgs.Empty)
-    End Sub
-
     ''' <summary>Runs the box's Validating handlers as leaving it does; True when they keep the focus there.</summary>
     Private Shared Function Validate(ByVal Box As Control) As Boolean
         Dim Args As New CancelEventArgs()
         Raise(Box, "OnValidating", Args)
         Return Args.Cancel
-    End Function
-
-    ''' <summary>Opens a new database through File > Open Database as the user does (server ".", then the name).</summary>
-    Private Shared Sub OpenDatabase(ByVal name As String)
-        MainWindow()
-        NewDatabase(name)
-        Answering(Sub() MainWindow().mnsFileOpenDatabase.PerformClick(),
-                  FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
-                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
-        ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
-        OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
-        ' The new record takes the default configuration's significant figures (another test may have saved others).
-        OnUiThread(Sub()
-                       SigFig.Weight_Moles = 4 : SigFig.ReaVolumes_SolutionAmts = 4 : SigFig.SolventVolWts = 2
-                   End Sub)
-        Answering(Sub()
-                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
-                      MainWindow().etbRxnName.Text = name
-                  End Sub, MessageAnswer("Clear All Data", "Yes"))
-    End Sub
-
-    Private Shared ReadOnly Answered As New HashSet(Of Form)
-
-    ''' <summary>
-    ''' Answers the dialog of this name (a form Name or a type name) once, after the answering timer's tick
-    ''' has returned: Mono's timer does not tick while a tick runs, so a dialog that the answer opens
-    ''' would otherwise go unanswered.
-    ''' </summary>
-    Private Shared Function FormAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Dialog.Name <> formName AndAlso Dialog.GetType().Name <> formName Then Return False
-                   If Answered.Add(Dialog) Then Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
-                   Return True
-               End Function
-    End Function
-
-    ''' <summary>An answer for an InputBox whose prompt holds the words: types the value and clicks OK.</summary>
-    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
-                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
-                   Return ClickButton(Dialog, "OK")
-               End Function
     End Function
 
     ' ==== J33 calendar, J34, J39-J43, J46, J47 (second helper) ====
@@ -328,7 +253,7 @@ Public Class ReactionPagesTests
                                                     Statement = CType(Dialog, Solver).lbSolverStatement.Text
                                                     ClickButton(Dialog, "OK")
                                                 End Sub),
-                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+                  FormAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
         Assert.Contains("by adjusting equivalents of Reactant 2", Statement)
     End Sub
 
@@ -366,7 +291,7 @@ Public Class ReactionPagesTests
                                                    End Sub))
         Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
         ' The record keeps the binding 0-based: the bromine row (number 1) is bound to reactant 0, benzene.
-        Assert.Equal({"0|-100", "1|0"}, DatabaseJobsTests.Sql("RpJ41b", "SELECT [Reactant Number] || '|' || [Bind to Reactant] FROM Reactants ORDER BY [Reactant Number]"))
+        Assert.Equal({"0|-100", "1|0"}, Sql("RpJ41b", "SELECT [Reactant Number] || '|' || [Bind to Reactant] FROM Reactants ORDER BY [Reactant Number]"))
     End Sub
 
     <Fact>
@@ -462,7 +387,7 @@ Public Class ReactionPagesTests
                                            CType(Dialog, Solver).txtInputValue.Text = "200"
                                            ClickButton(Dialog, "OK")
                                        End Sub),
-                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+                  FormAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
     End Sub
 
     <Fact>
@@ -481,7 +406,7 @@ Public Class ReactionPagesTests
                                                     CType(Dialog, Solver).txtInputValue.Text = "31.402"
                                                     ClickButton(Dialog, "OK")
                                                 End Sub),
-                  EachShowAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
+                  FormAnswer("SolverAdjustedValue", Sub(Dialog) ClickButton(Dialog, "OK")))
     End Sub
 
     <Fact>
@@ -555,29 +480,6 @@ Public Class ReactionPagesTests
                                                 End Sub))
         Assert.Contains("Cannot use Solver in this situation", Messages)
     End Sub
-
-    Private Shared ReadOnly Showing As New HashSet(Of Form)
-
-    ''' <summary>
-    ''' As FormAnswer, for a dialog the program keeps and shows again (SolverAdjustedValueForm):
-    ''' answered once each time it is shown.
-    ''' </summary>
-    Private Shared Function EachShowAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Dialog.Name <> formName Then Return False
-                   If Showing.Add(Dialog) Then
-                       Dim Hidden As EventHandler = Nothing
-                       Hidden = Sub()
-                                    If Dialog.Visible Then Return
-                                    RemoveHandler Dialog.VisibleChanged, Hidden
-                                    Showing.Remove(Dialog)
-                                End Sub
-                       AddHandler Dialog.VisibleChanged, Hidden
-                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
-                   End If
-                   Return True
-               End Function
-    End Function
 
     ''' <summary>A new record with benzene (7.811 g, the base) and 1.1 equivalents of bromine, computed.</summary>
     Private Shared Function BenzeneAndBromine(ByVal name As String) As frOpeningformBase

@@ -152,31 +152,9 @@ Public Class ToolsJobsTests
         Return F.Controls.OfType(Of CheckBox)().First(Function(b) b.Left = 30 AndAlso b.Top = 32 + (n - 1) * 50)
     End Function
 
-
-    ''' <summary>The rows of a query on the database, each as its values joined by "|".</summary>
-    Private Shared Function Query(ByVal Name As String, ByVal Sql As String) As List(Of String)
-        Dim Rows As New List(Of String)
-        Dim ConnectionType As Type = GetType(mdiOpeningForm).Assembly.GetType("System.Data.SqlClient.SqlConnection")
-        Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(ConnectionType, "Data Source=.;Initial Catalog=" & Name), Data.Common.DbConnection)
-            Connection.Open()
-            Using Command As Data.Common.DbCommand = Connection.CreateCommand()
-                Command.CommandText = Sql
-                Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
-                    While Reader.Read()
-                        Rows.Add(String.Join("|", Enumerable.Range(0, Reader.FieldCount).Select(Function(i) Reader(i).ToString())))
-                    End While
-                End Using
-            End Using
-        End Using
-        Return Rows
-    End Function
-
-
     ''' <summary>Opens a new database, starts a new record named after it and returns reactant page 1, active.</summary>
     Private Shared Function NewReaction(ByVal name As String) As frOpeningformBase
-        OpenDatabase(name)
-        ' The configuration's significant figures at their defaults (others' tests may have set them).
-        SigFig.Weight_Moles = 4 : SigFig.ReaVolumes_SolutionAmts = 4 : SigFig.SolventVolWts = 2
+        OpenNewRecord(name)
         Dim Page As frOpeningformBase = Nothing
         OnUiThread(Sub()
                        Page = ReactantPages(0)
@@ -184,74 +162,6 @@ Public Class ToolsJobsTests
                        Page.Activate()
                    End Sub)
         Return Page
-    End Function
-
-    ''' <summary>Types the text into a page box and leaves it, as the user does (its Leave event runs).</summary>
-    Private Shared Sub Row(ByVal Box As Object, ByVal text As String)
-        Box.Text = text
-        Raise(Inner(Box), "OnLeave", EventArgs.Empty)
-    End Sub
-
-    Private Shared Function Inner(ByVal Box As Control) As Control
-        Return If(Box.Controls.ContainsKey("txtTextBox"), Box.Controls("txtTextBox"), Box)
-    End Function
-
-    Private Shared Sub Raise(ByVal Box As Control, ByVal method As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {args})
-    End Sub
-
-    Private Shared Sub EnterBox(ByVal Box As Control)
-        Raise(Inner(Box), "OnEnter", EventArgs.Empty)
-    End Sub
-
-    Private Shared Sub ClickLabel(ByVal Box As Control)
-        Raise(Box, "OnClick", EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Opens a new database through File > Open Database as the user does (server ".", then the name).</summary>
-    Private Shared Sub OpenDatabase(ByVal name As String)
-        MainWindow()
-        NewDatabase(name)
-        Answering(Sub() MainWindow().mnsFileOpenDatabase.PerformClick(),
-                  FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
-                  InputAnswer("Server Name", "."), InputAnswer("Database Name", name))
-        ' Without a window manager Mono raises no Activated for the main window; a desktop does on the first click.
-        OnUiThread(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainWindow(), New Object() {EventArgs.Empty}))
-        Answering(Sub()
-                      MainWindow().cmdAddNew_Click(Nothing, EventArgs.Empty)
-                      MainWindow().etbRxnName.Text = name
-                  End Sub, MessageAnswer("Clear All Data", "Yes"))
-    End Sub
-
-    Private Shared ReadOnly Answered As New HashSet(Of Form)
-
-    ''' <summary>
-    ''' Answers each showing of the dialog of this name (form Name or type name) once, after the answering
-    ''' timer's tick has returned (the program reuses some dialogs, e.g. the dilution calculator).
-    ''' </summary>
-    Private Shared Function FormAnswer(ByVal formName As String, ByVal answer As Action(Of Form)) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Dialog.Name <> formName AndAlso Dialog.GetType().Name <> formName Then Return False
-                   If Answered.Add(Dialog) Then
-                       AddHandler Dialog.VisibleChanged, AddressOf Forget
-                       Dialog.BeginInvoke(New MethodInvoker(Sub() answer(Dialog)))
-                   End If
-                   Return True
-               End Function
-    End Function
-
-    Private Shared Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
-        If CType(sender, Form).Visible Then Exit Sub
-        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Forget
-        Answered.Remove(CType(sender, Form))
-    End Sub
-
-    Private Shared Function InputAnswer(ByVal words As String, ByVal value As String) As Func(Of Form, Boolean)
-        Return Function(Dialog)
-                   If Not Dialog.Controls.OfType(Of Label)().Any(Function(l) l.Text.Contains(words)) Then Return False
-                   Dialog.Controls.OfType(Of TextBox)().First().Text = value
-                   Return ClickButton(Dialog, "OK")
-               End Function
     End Function
 
 End Class
