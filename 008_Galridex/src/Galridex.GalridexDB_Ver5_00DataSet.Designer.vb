@@ -443,7 +443,7 @@ Partial Public Class GalridexDB_Ver5_00DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddStatusRow(ByVal row As StatusRow)
+        Public Overloads Sub AddStatusRow(ByVal row As StatusRow)
             Me.Rows.Add(row)
         End Sub
         
