@@ -323,10 +323,14 @@ Partial Module PublicRoutinesModule
                         ' Pending binding edits are committed before the row is overwritten.
                         .ReactionsBindingSource1.EndEdit()
 
-                        ' intCurrentRow is ByRef. On add-new it becomes the binding position.
+                        ' intCurrentRow is ByRef. On add-new it becomes the added record's row.
+                        Dim ShownRow As Integer = intCurrentRow
                         UpdateDataSetReactionDataSQL(intCurrentRow)
                         UpdateDataSetReactantDataSQL()
                         UpdateDataSetProductDataSQL()
+                        ' The boxes are bound to the record shown before Add New, so what the binding
+                        ' wrote into it is undone, once the child rows have taken the typed name.
+                        If AddNewRecord AndAlso ShownRow >= 0 Then DataSetSQL_Reactions.Reactions(ShownRow).RejectChanges()
 
                         ' A CancelUpdate raised during these updates stops before any database
                         ' write, and the dataset edits stay pending.
@@ -585,9 +589,7 @@ Partial Module PublicRoutinesModule
 
                     If .txtPgeNumberFormated.Text.Trim <> Nothing Then datarowR.Page_Number = .txtPgeNumberFormated.Text
 
-                    ' The boxes are bound to the record shown before Add New, so what the binding
-                    ' wrote into it is undone; the new record, added last, becomes the current one.
-                    If intCurrentRow >= 0 Then DataSetSQL_Reactions.Reactions(intCurrentRow).RejectChanges()
+                    ' The new record, added last, becomes the current one.
                     DataSetSQL_Reactions.Reactions.AddReactionsRow(datarowR)
                     intCurrentRow = DataSetSQL_Reactions.Reactions.Rows.Count - 1
                     MainForm.ReactionsBindingSource1.Current.Equals(datarowR)

@@ -221,6 +221,8 @@ Public Class DatabaseJobsTests
             End Sub, MessageLater("Clear All Data?", "Yes"), MessageLater("Update Database?", "Yes"))
         Assert.Equal({"Existing", "Added"}, Sql("J23Save", "SELECT [Reaction Name] FROM Reactions ORDER BY PrimaryKey"))
         Assert.Equal({"A subject"}, Sql("J23Save", "SELECT Subject FROM Reactions WHERE [Reaction Name] = 'Added'"))
+        ' The added record's reactant and product rows carry its name, not the name of the record shown before.
+        Assert.Equal({"Added", "Added"}, Sql("J23Save", "SELECT [Reaction Name] FROM Reactants UNION ALL SELECT [Reaction Name] FROM Products"))
         OnUiThread(Sub()
                        Assert.Equal("Edit Mode", Window.lblAddEditMode.Text)
                        Assert.Equal("Added", Window.etbRxnName.Text)
