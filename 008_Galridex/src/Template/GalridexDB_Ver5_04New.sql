@@ -136,4 +136,4 @@ INSERT INTO HeaderFooter (PrimaryKey, HeaderFooterDescription, HeaderText, Heade
 INSERT INTO Reactions (PrimaryKey, [Reaction Name], [Reaction No], [Input Grams], [InputGrams Index], [Input mLs not Grms],
     [No of Reactants], [No of Products], [Reactant SigFig], [Solvent SigFig], [Density SigFig], [Weight Label], [Volume Label],
     [Moles Label], [Find No], Experimental, ExperimentalRTF, [Notebook Number], Subject, [Project Number])
-    VALUES (1, 'Enter Name', 1, '', 0, 0, 0, 0, 3, 3, 3, 0, 0, 0, 0, '', '', ' ', ' ', ' ');
+    VALUES (1, 'Enter Name', 1, '', 0, 0, 0, 0, 3, 3, 3, 0, 0, 0, 0, '', '', '', '', '');
