@@ -127,6 +127,8 @@ Partial Public Class mdiOpeningForm
         ReactionData.DensitySigFig = SigFig.ReaVolumes_SolutionAmts
       End Try
 
+      ' The base value read back from the crash-backup files is kept too: the amounts are calculated from it.
+      If Not FromBackupFiles Then
       Try
         BaseValue.Amount = DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Input_Grams
       Catch ex As StrongTypingException
@@ -147,6 +149,7 @@ Partial Public Class mdiOpeningForm
       Catch ex As Exception
         BaseValue.BaseValueVolNotWeight = False
       End Try
+      End If
       Dim DsRxnGraphBytes() As Byte
       Try
         If Not IsDBNull(DataSetSQL_Reactions.Reactions(iCurrRxnDSPosition).Graphic) Then
