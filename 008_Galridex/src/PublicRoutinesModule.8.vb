@@ -320,8 +320,10 @@ Partial Module PublicRoutinesModule
                     ' NoUpdate makes the next step return before using it.
                     If OnRestore = False Then
                         intCurrentRow = .ReactionsBindingSource1.Position
-                        ' Pending binding edits are committed before the row is overwritten.
+                        ' Pending binding edits are committed before the row is overwritten (Mono's EndEdit
+                        ' leaves the name box's pending text unwritten, so it is written here).
                         .ReactionsBindingSource1.EndEdit()
+                        .etbRxnName.DataBindings("TextProp").WriteValue()
 
                         ' intCurrentRow is ByRef. On add-new it becomes the added record's row.
                         Dim ShownRow As Integer = intCurrentRow

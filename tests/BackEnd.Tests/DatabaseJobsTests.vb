@@ -215,9 +215,9 @@ Public Class DatabaseJobsTests
         Dim Window As mdiOpeningForm = OpenWithRecords("J23Save", "Existing")
         Run(Sub()
                 Window.cmdAddNew.PerformClick()
-                TypeInto(Window, Window.etbRxnName, "Added")
                 TypeInto(Window, Window.etbSubject, "A subject")
-                Window.cmdUpdate.PerformClick()
+                Window.etbRxnName.Text = "Added" ' typed, and saved by Data Control > Update without leaving the box
+                Window.mnsDataConUpdate.PerformClick()
             End Sub, MessageLater("Clear All Data?", "Yes"), MessageLater("Update Database?", "Yes"))
         Assert.Equal({"Existing", "Added"}, Sql("J23Save", "SELECT [Reaction Name] FROM Reactions ORDER BY PrimaryKey"))
         Assert.Equal({"A subject"}, Sql("J23Save", "SELECT Subject FROM Reactions WHERE [Reaction Name] = 'Added'"))
