@@ -301,6 +301,7 @@ Partial Public Class dsMaterialsList_SQL_504_Dataset
             MyBase.Columns.Add(Me.columnFormat_Integer)
             Me.columnPrimaryKey = New Global.System.Data.DataColumn("PrimaryKey", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnPrimaryKey)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnPrimaryKey}, true))
             Me.columnPrimaryKey.AllowDBNull = false
             Me.columnReactant_Name.MaxLength = 100
             Me.columnEmp_Formula.MaxLength = 30

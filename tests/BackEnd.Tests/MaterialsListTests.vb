@@ -4,29 +4,13 @@ Imports System.Reflection
 Public Class MaterialsListTests
 
     ''' <summary>
-    ''' The "Materials List" table as Galridex hands it to MaterialsListClass (its columns and primary key).
+    ''' The "Materials List" table of the dataset Galridex hands to MaterialsListClass.
     ''' </summary>
     Private Shared Function NewMatList(ByVal ParamArray rows As Object()()) As DataSet
-        Dim ds As New DataSet()
-        Dim t As DataTable = ds.Tables.Add("Materials List")
-        t.Columns.Add("PrimaryKey", GetType(Integer))
-        t.Columns.Add("Reactant Name", GetType(String))
-        t.Columns.Add("Emp Formula", GetType(String))
-        t.Columns.Add("Emp FormulaRTF", GetType(String))
-        t.Columns.Add("Density", GetType(String))
-        t.Columns.Add("Dens Conc Wt", GetType(Short))
-        t.Columns.Add("Mole Weight", GetType(Double))
-        t.Columns.Add("Alpha Reactant Name", GetType(String))
-        t.Columns.Add("Miscellaneous Info", GetType(String))
-        t.Columns.Add("Density of Solution", GetType(String))
-        t.Columns.Add("Melting Point", GetType(Single))
-        t.Columns.Add("Boiling Point", GetType(Single))
-        t.Columns.Add("Pressure", GetType(Single))
-        t.Columns.Add("Format Integer", GetType(Short))
-        t.PrimaryKey = New DataColumn() {t.Columns("PrimaryKey")}
+        Dim ds As DataSet = New Galridex.dsMaterialsList_SQL_504_Dataset()
         For Each r As Object() In rows
             ' key, name, formula, density, mole weight
-            t.Rows.Add(r(0), r(1), r(2), "{\rtf1\ansi " & CStr(r(2)) & "}", r(3), 0S, r(4), r(1), "", DBNull.Value, 0.0F, 0.0F, 0.0F, 0S)
+            ds.Tables(0).Rows.Add(r(1), r(2), "{\rtf1\ansi " & CStr(r(2)) & "}", r(3), 0S, r(4), r(1), "", DBNull.Value, 0.0F, 0.0F, 0.0F, 0S, r(0))
         Next
         ds.AcceptChanges()
         Return ds
