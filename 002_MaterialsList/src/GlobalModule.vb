@@ -532,8 +532,8 @@ Module GlobalModule
 
                 Dim TempDV As New DataView(TempMatListDataTable)
                 ' Without a filter, FilteredMatListDataView is replaced by a new view over the
-                ' whole table.
-                FilteredMatListDataView = TempDV
+                ' whole table, unless the detail boxes are bound to it already (after an import).
+                If .txtReaProName.DataBindings.Count = 0 Then FilteredMatListDataView = TempDV
                 FilteredMatListDataView.Sort = "Alpha Reactant Name"
 
                 .lstMatList.DataSource = FilteredMatListDataView       ' Sorted

@@ -122,6 +122,30 @@ Public Class MaterialsListTests
     End Sub
 
     <Fact>
+    Public Sub ImportList_LeavesTheOtherRowsAsTheyWere()
+        Dim ds As DataSet = ThreeMaterials()
+        Dim import As DataSet = NewMatList(New Object() {1, "Acetone", "C3H6O", "0.784", 58.08},
+                                           New Object() {2, "Ethanol", "C2H6O", "0.7893", 46.07})
+        Dim list As MaterialsList.MaterialsListClass = NewList(ds)
+        AddHandler list.OpenImportMatListDBFile, Sub() list.ImportDataset = import
+        ' After the import, Edit Material on Water shows and saves Water's own values.
+        Drive(Sub() list.ShowForm(New MaterialsList.MaterialsListClass.ReaProMatListStructure()),
+              [Step]("MatListForm", Sub(f)
+                                        Pick(f, "Ethanol")
+                                        Click(f, "cmdImportList")
+                                    End Sub),
+              [Step]("OverWriteQuestion", Sub(f) Click(f, "cmdYes")),
+              [Step]("MatListForm", Sub(f)
+                                        Pick(f, "Water")
+                                        Click(f, "cmdEdit")
+                                    End Sub),
+              [Step]("AddToMatListForm", Sub(f) Click(f, "cmdYes")),
+              [Step]("MatListForm", Sub(f) Click(f, "cmdCancel")))
+        Assert.Equal(New String() {"1|Water|1.0", "3|Sodium chloride|2.16", "4|Acetone|0.784", "5|Ethanol|0.7893"},
+                     ds.Tables(0).Select("", "PrimaryKey").Select(Function(r) r("PrimaryKey") & "|" & r("Reactant Name") & "|" & r("Density")))
+    End Sub
+
+    <Fact>
     Public Sub NextAndPrevious_StepTheSlotNumberRoundTheSlots()
         Dim list As MaterialsList.MaterialsListClass = NewList(ThreeMaterials())
         list.CurrentReaProNumber = 6
