@@ -440,6 +440,9 @@ Module GlobalModule
         Catch SqlExceptionObject As Exception
 
         End Try
+        ' Mono's CurrencyManager does not push a changed current row to the detail boxes, which would
+        ' write their old text back when the list closes; Refresh pushes it.
+        CType(GlobalMatListForm.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
 
     End Sub    '  UpdateMatListData()
 
@@ -545,6 +548,8 @@ Module GlobalModule
 
             ' The count is read after binding, so it reflects the filter.
             .lblNoOfItems.Text = CStr(.lstMatList.Items.Count)
+            ' As after an edit, rows an import overwrote reach the detail boxes.
+            CType(.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
         End With
 
     End Sub  '  ConnectMatList

@@ -125,24 +125,25 @@ Public Class MaterialsListTests
     Public Sub ImportList_LeavesTheOtherRowsAsTheyWere()
         Dim ds As DataSet = ThreeMaterials()
         Dim import As DataSet = NewMatList(New Object() {1, "Acetone", "C3H6O", "0.784", 58.08},
-                                           New Object() {2, "Ethanol", "C2H6O", "0.7893", 46.07})
+                                           New Object() {2, "Water", "H2O", "0.998", 18.015})
+        import.Tables(0).Rows(1)("Miscellaneous Info") = "at 20 C"
         Dim list As MaterialsList.MaterialsListClass = NewList(ds)
         AddHandler list.OpenImportMatListDBFile, Sub() list.ImportDataset = import
-        ' After the import, Edit Material on Water shows and saves Water's own values.
+        ' Water, shown when the import overwrites it, and then Ethanol, edited, keep their own values.
         Drive(Sub() list.ShowForm(New MaterialsList.MaterialsListClass.ReaProMatListStructure()),
               [Step]("MatListForm", Sub(f)
-                                        Pick(f, "Ethanol")
+                                        Pick(f, "Water")
                                         Click(f, "cmdImportList")
                                     End Sub),
               [Step]("OverWriteQuestion", Sub(f) Click(f, "cmdYes")),
               [Step]("MatListForm", Sub(f)
-                                        Pick(f, "Water")
+                                        Pick(f, "Ethanol")
                                         Click(f, "cmdEdit")
                                     End Sub),
               [Step]("AddToMatListForm", Sub(f) Click(f, "cmdYes")),
               [Step]("MatListForm", Sub(f) Click(f, "cmdCancel")))
-        Assert.Equal(New String() {"1|Water|1.0", "3|Sodium chloride|2.16", "4|Acetone|0.784", "5|Ethanol|0.7893"},
-                     ds.Tables(0).Select("", "PrimaryKey").Select(Function(r) r("PrimaryKey") & "|" & r("Reactant Name") & "|" & r("Density")))
+        Assert.Equal(New String() {"2|Ethanol|0.789|", "3|Sodium chloride|2.16|", "4|Acetone|0.784|", "5|Water|0.998|at 20 C"},
+                     ds.Tables(0).Select("", "PrimaryKey").Select(Function(r) r("PrimaryKey") & "|" & r("Reactant Name") & "|" & r("Density") & "|" & r("Miscellaneous Info").ToString().Trim()))
     End Sub
 
     <Fact>
@@ -192,16 +193,18 @@ Public Class MaterialsListTests
         Dim list As MaterialsList.MaterialsListClass = NewList(ds)
         Drive(Sub() list.ShowForm(New MaterialsList.MaterialsListClass.ReaProMatListStructure()),
               [Step]("MatListForm", Sub(f)
-                                        Pick(f, "Ethanol")
+                                        Pick(f, "Water")
                                         Click(f, "cmdEdit")
                                     End Sub),
               [Step]("AddToMatListForm", Sub(f)
-                                             Assert.Equal("Ethanol", Find(Of TextBox)(f, "txtReaProName").Text)
-                                             Find(Of TextBox)(f, "txtDensConcWt").Text = "0.79"
+                                             Assert.Equal("Water", Find(Of TextBox)(f, "txtReaProName").Text)
+                                             Find(Of TextBox)(f, "txtDensConcWt").Text = "0.998"
+                                             Find(Of TextBox)(f, "txtMiscInfo").Text = "at 20 C"
                                              Click(f, "cmdYes")
                                          End Sub),
               [Step]("MatListForm", Sub(f) Click(f, "cmdCancel")))
-        Assert.Equal("0.79", ds.Tables(0).Rows.Find(2)("Density"))
+        Dim saved As DataRow = ds.Tables(0).Rows.Find(1)
+        Assert.Equal("0.998|at 20 C", saved("Density") & "|" & saved("Miscellaneous Info"))
         Assert.Equal(3, ds.Tables(0).Rows.Count)
         Assert.True(list.UpdateMatListData)
     End Sub
