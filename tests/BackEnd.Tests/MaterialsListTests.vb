@@ -4,29 +4,13 @@ Imports System.Reflection
 Public Class MaterialsListTests
 
     ''' <summary>
-    ''' The "Materials List" table as Galridex hands it to MaterialsListClass (its columns and primary key).
+    ''' The "Materials List" table of the dataset Galridex hands to MaterialsListClass.
     ''' </summary>
     Private Shared Function NewMatList(ByVal ParamArray rows As Object()()) As DataSet
-        Dim ds As New DataSet()
-        Dim t As DataTable = ds.Tables.Add("Materials List")
-        t.Columns.Add("PrimaryKey", GetType(Integer))
-        t.Columns.Add("Reactant Name", GetType(String))
-        t.Columns.Add("Emp Formula", GetType(String))
-        t.Columns.Add("Emp FormulaRTF", GetType(String))
-        t.Columns.Add("Density", GetType(String))
-        t.Columns.Add("Dens Conc Wt", GetType(Short))
-        t.Columns.Add("Mole Weight", GetType(Double))
-        t.Columns.Add("Alpha Reactant Name", GetType(String))
-        t.Columns.Add("Miscellaneous Info", GetType(String))
-        t.Columns.Add("Density of Solution", GetType(String))
-        t.Columns.Add("Melting Point", GetType(Single))
-        t.Columns.Add("Boiling Point", GetType(Single))
-        t.Columns.Add("Pressure", GetType(Single))
-        t.Columns.Add("Format Integer", GetType(Short))
-        t.PrimaryKey = New DataColumn() {t.Columns("PrimaryKey")}
+        Dim ds As DataSet = New Galridex.dsMaterialsList_SQL_504_Dataset()
         For Each r As Object() In rows
             ' key, name, formula, density, mole weight
-            t.Rows.Add(r(0), r(1), r(2), "{\rtf1\ansi " & CStr(r(2)) & "}", r(3), 0S, r(4), r(1), "", DBNull.Value, 0.0F, 0.0F, 0.0F, 0S)
+            ds.Tables(0).Rows.Add(r(1), r(2), "{\rtf1\ansi " & CStr(r(2)) & "}", r(3), 0S, r(4), r(1), "", DBNull.Value, 0.0F, 0.0F, 0.0F, 0S, r(0))
         Next
         ds.AcceptChanges()
         Return ds
@@ -138,6 +122,31 @@ Public Class MaterialsListTests
     End Sub
 
     <Fact>
+    Public Sub ImportList_LeavesTheOtherRowsAsTheyWere()
+        Dim ds As DataSet = ThreeMaterials()
+        Dim import As DataSet = NewMatList(New Object() {1, "Acetone", "C3H6O", "0.784", 58.08},
+                                           New Object() {2, "Water", "H2O", "0.998", 18.015})
+        import.Tables(0).Rows(1)("Miscellaneous Info") = "at 20 C"
+        Dim list As MaterialsList.MaterialsListClass = NewList(ds)
+        AddHandler list.OpenImportMatListDBFile, Sub() list.ImportDataset = import
+        ' Water, shown when the import overwrites it, and then Ethanol, edited, keep their own values.
+        Drive(Sub() list.ShowForm(New MaterialsList.MaterialsListClass.ReaProMatListStructure()),
+              [Step]("MatListForm", Sub(f)
+                                        Pick(f, "Water")
+                                        Click(f, "cmdImportList")
+                                    End Sub),
+              [Step]("OverWriteQuestion", Sub(f) Click(f, "cmdYes")),
+              [Step]("MatListForm", Sub(f)
+                                        Pick(f, "Ethanol")
+                                        Click(f, "cmdEdit")
+                                    End Sub),
+              [Step]("AddToMatListForm", Sub(f) Click(f, "cmdYes")),
+              [Step]("MatListForm", Sub(f) Click(f, "cmdCancel")))
+        Assert.Equal(New String() {"2|Ethanol|0.789|", "3|Sodium chloride|2.16|", "4|Acetone|0.784|", "5|Water|0.998|at 20 C"},
+                     ds.Tables(0).Select("", "PrimaryKey").Select(Function(r) r("PrimaryKey") & "|" & r("Reactant Name") & "|" & r("Density") & "|" & r("Miscellaneous Info").ToString().Trim()))
+    End Sub
+
+    <Fact>
     Public Sub NextAndPrevious_StepTheSlotNumberRoundTheSlots()
         Dim list As MaterialsList.MaterialsListClass = NewList(ThreeMaterials())
         list.CurrentReaProNumber = 6
@@ -184,16 +193,18 @@ Public Class MaterialsListTests
         Dim list As MaterialsList.MaterialsListClass = NewList(ds)
         Drive(Sub() list.ShowForm(New MaterialsList.MaterialsListClass.ReaProMatListStructure()),
               [Step]("MatListForm", Sub(f)
-                                        Pick(f, "Ethanol")
+                                        Pick(f, "Water")
                                         Click(f, "cmdEdit")
                                     End Sub),
               [Step]("AddToMatListForm", Sub(f)
-                                             Assert.Equal("Ethanol", Find(Of TextBox)(f, "txtReaProName").Text)
-                                             Find(Of TextBox)(f, "txtDensConcWt").Text = "0.79"
+                                             Assert.Equal("Water", Find(Of TextBox)(f, "txtReaProName").Text)
+                                             Find(Of TextBox)(f, "txtDensConcWt").Text = "0.998"
+                                             Find(Of TextBox)(f, "txtMiscInfo").Text = "at 20 C"
                                              Click(f, "cmdYes")
                                          End Sub),
               [Step]("MatListForm", Sub(f) Click(f, "cmdCancel")))
-        Assert.Equal("0.79", ds.Tables(0).Rows.Find(2)("Density"))
+        Dim saved As DataRow = ds.Tables(0).Rows.Find(1)
+        Assert.Equal("0.998|at 20 C", saved("Density") & "|" & saved("Miscellaneous Info"))
         Assert.Equal(3, ds.Tables(0).Rows.Count)
         Assert.True(list.UpdateMatListData)
     End Sub
