@@ -2,8 +2,8 @@
 ' enum: a PrintDocument that prints a form's containers. Each page gets the header container scaled to the
 ' body width above the margin bounds, the body container paginated inside the margin bounds (a text box's
 ' formatted text at its own size, any other control as its picture scaled to the body width), and the footer
-' container scaled below the margin bounds; then the PrintPage event is raised. Print is PrintDocument.Print:
-' with no printer Mono stops it with InvalidPrinterException ("No printers are installed.").
+' container scaled below the margin bounds; then the PrintPage event is raised. Print is PrintDocument.Print
+' where a printer is installed; with none it goes to the stand-in printer (StandInPrinter).
 Namespace BrariRen.Windows.Forms
 
     Public Enum PageItem
@@ -83,6 +83,11 @@ Namespace BrariRen.Windows.Forms
             End If
 
             MyBase.OnPrintPage(e)
+        End Sub
+
+        ''' <summary>Prints the document; with no printer installed, to the stand-in printer's image files.</summary>
+        Public Shadows Sub Print()
+            If PrinterSettings.InstalledPrinters.Count > 0 Then MyBase.Print() Else StandInPrinter.Print(Me)
         End Sub
 
         Private Sub PrintScaledToBodyWidth(ByVal e As PrintPageEventArgs, ByVal c As Control, ByVal item As PageItem)

@@ -1,8 +1,8 @@
 ' Stand-in for the BrariRen print component PrintRichTextBox (BrariRen.Windows.Forms.PrintRichTextBox): a
 ' PrintDocument that prints the formatted text of the RichTextBox it is given, paginated inside each page's
 ' margin bounds; after the body of a page is drawn the PrintPage event is raised (008 draws its header and
-' footer there). DefaultPageSettings, Print and the PrintPage / QueryPageSettings events are PrintDocument's;
-' with no printer Mono stops Print with InvalidPrinterException ("No printers are installed.").
+' footer there). DefaultPageSettings and the PrintPage / QueryPageSettings events are PrintDocument's, so is Print
+' where a printer is installed; with none Print goes to the stand-in printer (StandInPrinter).
 Namespace BrariRen.Windows.Forms
 
     Public Class PrintRichTextBox
@@ -33,6 +33,11 @@ Namespace BrariRen.Windows.Forms
                 e.HasMorePages = mPages.DrawPage(e.Graphics, e.MarginBounds)
             End If
             MyBase.OnPrintPage(e)
+        End Sub
+
+        ''' <summary>Prints the document; with no printer installed, to the stand-in printer's image files.</summary>
+        Public Shadows Sub Print()
+            If PrinterSettings.InstalledPrinters.Count > 0 Then MyBase.Print() Else StandInPrinter.Print(Me)
         End Sub
 
     End Class

@@ -71,13 +71,13 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J16_Print_GoesThroughThePrintDialogToThePrintDocument_NoPrinterHere()
+    Public Sub J16_Print_AnsweredOK_TheRecordsPagesGoToTheStandInPrinter_NoPrinterHere()
         Dim W As mdiOpeningForm = NewRecord("PjJ16")
-        Dim Failure As Exception = Nothing
-        Answering(Sub() Failure = Record.Exception(Sub() W.mnsFilePrint.PerformClick()),
-                  Function(D) D.Text = "Print" AndAlso D.GetType().FullName.Contains("CommonDialog") AndAlso ClickButton(D, "OK"))
-        Assert.IsType(Of InvalidPrinterException)(Failure)
-        Assert.Equal("No printers are installed.", Failure.Message)
+        Dim Count As Integer
+        PreviewPages(W, Sub(P) Count = P.PageCount)
+        Dim Printed As List(Of String) = PrintedPages(Sub() Answering(Sub() W.mnsFilePrint.PerformClick(),
+                  Function(D) D.Text = "Print" AndAlso D.GetType().FullName.Contains("CommonDialog") AndAlso ClickButton(D, "OK")))
+        Assert.Equal(Enumerable.Range(1, Count).Select(Function(n) "document-" & n & ".png"), Printed)
         Assert.Same(W.rtbPrintLayout, W.PrintRichTextBox1.RichTextBox)
         Assert.StartsWith("PjJ16", W.rtbPrintLayout.Text)
     End Sub
@@ -155,6 +155,37 @@ Public Class PrintingJobsTests
         If D.Name <> "ErrorMessageForm" Then Return False
         Messages.Add(D.Text & ": " & String.Join(" ", D.Controls.OfType(Of TextBox)().Select(Function(t) t.Text)))
         Return ClickButton(D, "OK")
+    End Function
+
+    ''' <summary>
+    ''' Runs the action with the stand-in printer's folder (BRARIREN_PRINT_FOLDER) a new one of its own, and
+    ''' returns the names of the page files printed there, each followed by " (blank)" when nothing is drawn
+    ''' inside the page's margins (where the record's text goes); the folder is removed afterwards.
+    ''' </summary>
+    Private Shared Function PrintedPages(ByVal action As Action) As List(Of String)
+        Dim Folder As String = Path.Combine(DataFolder, "Printed_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("BRARIREN_PRINT_FOLDER", Folder)
+        Try
+            action()
+            If Not Directory.Exists(Folder) Then Return New List(Of String)
+            Return Directory.GetFiles(Folder).OrderBy(Function(f) f).Select(Function(f) Path.GetFileName(f) & If(HasBodyInk(f), "", " (blank)")).ToList()
+        Finally
+            Environment.SetEnvironmentVariable("BRARIREN_PRINT_FOLDER", Nothing)
+            If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        End Try
+    End Function
+
+    Private Shared Function HasBodyInk(ByVal file As String) As Boolean
+        Using Page As New Bitmap(file)
+            With ConfigurationValuesToSave
+                For y As Integer = .MarginTop To Page.Height - .MarginBottom - 1
+                    For x As Integer = .MarginLeft To Page.Width - .MarginRight - 1
+                        If Page.GetPixel(x, y).GetBrightness() < 0.5 Then Return True
+                    Next
+                Next
+            End With
+        End Using
+        Return False
     End Function
 
     ''' <summary>Clicks the preview's toolbar button with this tool tip.</summary>
