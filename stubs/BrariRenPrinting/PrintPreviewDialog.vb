@@ -90,6 +90,9 @@ Namespace BrariRen.Windows.Forms
                 mToolBar.Buttons.AddRange(buttons.ToArray())
                 ' Each showing previews the document as it is now.
                 mPreview.InvalidatePreview()
+                ' Each showing starts with no result, as .NET's ShowDialog does (Mono's keeps the last, so after one
+                ' Print every later close would print again).
+                DialogResult = DialogResult.None
             End If
             MyBase.OnVisibleChanged(e)
         End Sub

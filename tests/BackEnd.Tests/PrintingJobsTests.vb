@@ -71,6 +71,16 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
+    Public Sub J15_PreviewPrint_PrintsOnce_ClosingThePreviewLaterPrintsNothingMore()
+        Dim W As mdiOpeningForm = NewRecord("PjOnce")
+        Dim Printed As List(Of String) = PrintedPages(Sub() PreviewPages(W, Sub(P) ClickTool(P, "Print")))
+        Dim Again As List(Of String) = PrintedPages(Sub() PreviewPages(W, Sub(P)
+                                                                       End Sub))
+        Assert.NotEmpty(Printed)
+        Assert.Empty(Again)
+    End Sub
+
+    <Fact>
     Public Sub J16_Print_AnsweredOK_TheRecordsPagesGoToTheStandInPrinter_NoPrinterHere()
         Dim W As mdiOpeningForm = NewRecord("PjJ16")
         Dim Count As Integer
@@ -188,9 +198,9 @@ Public Class PrintingJobsTests
         Return False
     End Function
 
-    ''' <summary>Clicks the preview's toolbar button with this tool tip.</summary>
+    ''' <summary>Clicks the preview's toolbar button with this tool tip (or, for the preview's own buttons, text).</summary>
     Private Shared Sub ClickTool(ByVal P As PrintPreviewDialog, ByVal toolTip As String)
-        Dim Button As ToolBarButton = P.ToolBar.Buttons.Cast(Of ToolBarButton)().First(Function(b) b.ToolTipText = toolTip)
+        Dim Button As ToolBarButton = P.ToolBar.Buttons.Cast(Of ToolBarButton)().First(Function(b) b.ToolTipText = toolTip OrElse b.Text = toolTip)
         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(P.ToolBar, New Object() {New ToolBarButtonClickEventArgs(Button)})
     End Sub
 
