@@ -306,6 +306,10 @@ Public Class ScriptTextBox
         Else
             m_ControlOrAltKeyDown = False
         End If
+        ' BackSpace and Delete remove a selected character: Mono's RichTextBox, deleting at a caret that
+        ' stands on an empty format run (left by a subscript), keeps stale runs that fail the next paint.
+        If e.KeyCode = Keys.Back And txtTextBox.SelectionLength = 0 And txtTextBox.SelectionStart > 0 Then txtTextBox.Select(txtTextBox.SelectionStart - 1, 1)
+        If e.KeyCode = Keys.Delete And txtTextBox.SelectionLength = 0 Then txtTextBox.SelectionLength = 1
     End Sub
     Private Sub txtTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTextBox.KeyPress
         ' KeyPress runs before the character is inserted, so the formatting set here applies to

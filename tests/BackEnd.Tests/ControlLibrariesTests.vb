@@ -26,6 +26,33 @@ Public Class ControlLibrariesTests
         End Using
     End Sub
 
+    ''' <summary>A key as the window system gives it: key down, its character, key up.</summary>
+    Private Shared Sub TypeKey(ByVal box As Control, ByVal key As Char)
+        Dim WndProc As MethodInfo = GetType(RichTextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each Msg As Integer In {&H100, &H102, &H101}
+            WndProc.Invoke(box, New Object() {Message.Create(box.Handle, Msg, New IntPtr(If(Msg = &H102, AscW(key), AscW(Char.ToUpper(key)))), IntPtr.Zero)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScriptTextBox_TypingThenDeletingLeavesTheTextWithNoException()
+        Dim Errors As New List(Of Exception)
+        Dim Handler As New Threading.ThreadExceptionEventHandler(Sub(s, e) Errors.Add(e.Exception))
+        AddHandler Application.ThreadException, Handler
+        Using Host As New Form(), stb As New ScriptTextBox.ScriptTextBox()
+            Host.Controls.Add(stb)
+            Host.Show()
+            Dim rtb As RichTextBox = InnerRichTextBox(stb)
+            For Each Key As Char In "H2O" & ChrW(8) & ChrW(8)
+                TypeKey(rtb, Key)
+                rtb.Refresh()
+            Next
+            Assert.Equal("H", stb.Text)
+        End Using
+        RemoveHandler Application.ThreadException, Handler
+        Assert.Empty(Errors)
+    End Sub
+
     <Fact>
     Public Sub ExpandTextBox_MarkerRaisesDataIndicatorClickOnlyWhenShown()
         Using etb As New ExpandTextBox.ExpandTextBox()
