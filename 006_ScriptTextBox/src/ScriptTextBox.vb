@@ -89,7 +89,9 @@ Public Class ScriptTextBox
         End Get
         Set(ByVal Value As String)
             m_RTFText = Value
-            txtTextBox.Rtf = m_RTFText
+            ' The final paragraph end is left out: a one-line box shows the formula only (Mono shows the
+            ' end as a glyph).
+            txtTextBox.Rtf = If(m_RTFText Is Nothing, m_RTFText, System.Text.RegularExpressions.Regex.Replace(m_RTFText, "\\par\b(?=[^\\]*$)", ""))
         End Set
     End Property
     ''' <summary>

@@ -39,6 +39,18 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
+    Public Sub J37_FormulaSavedAndReloaded_ShowsOnlyItsText()
+        Dim Page As frOpeningformBase = NewReaction("RpReload")
+        Answering(Sub()
+                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6")
+                      MainWindow().cmdUpdate.PerformClick()
+                      MainWindow().mnsFileOpenDatabase.PerformClick()
+                  End Sub, MessageAnswer("Update Database?", "Yes"), FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
+                  InputAnswer("Server Name", "."), InputAnswer("Database Name", "RpReload"))
+        Assert.Equal("C6H6", ReactantPages(0).stbEmpFormula1.Text)
+    End Sub
+
+    <Fact>
     Public Sub J38_DensityGivesVolume_MolarityGivesSolutionVolume_WeightPercentGivesSolutionWeight()
         Dim Page As frOpeningformBase = NewReaction("RpDens")
         Answering(Sub()
@@ -115,7 +127,7 @@ Public Class ReactionPagesTests
                       EnterBox(Page.etbName3)
                       Page.mnsEditPasteReactant.PerformClick()
                       Assert.Equal("Benzene", Page.etbName3.Text)
-                      Assert.Equal("C6H6", Page.stbEmpFormula3.Text.TrimEnd()) ' Mono's RichTextBox ends RTF-set text with a newline
+                      Assert.Equal("C6H6", Page.stbEmpFormula3.Text)
                       EnterBox(Page.etbName1)
                       Page.mnsEditInsertReactant.PerformClick()
                       Assert.Equal("", Page.etbName1.Text)
