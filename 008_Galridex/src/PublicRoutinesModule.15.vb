@@ -82,7 +82,7 @@ Partial Module PublicRoutinesModule
             Application.DoEvents()
         End If
 
-        RTFBox.AppendText(ReactantDataStr + vbCr)
+        RTFBox.AppendText(ReactantDataStr + vbLf)
 
         For k = 0 To Reactants.Count - 1
 
@@ -148,7 +148,7 @@ Partial Module PublicRoutinesModule
                 End If
 
                 If ReactantDataRTF.Trim <> "" Then
-                    ReactantDataRTF = Mid(ReactantDataRTF, 1, InStrRev(ReactantDataRTF, "\par") - 1) + "\up0\fs" + SoluteLabel + "  \ }"
+                    ReactantDataRTF = Mid(ReactantDataRTF, 1, System.Text.RegularExpressions.Regex.Match(ReactantDataRTF, "\\par\b(?![\s\S]*\\par\b)|}[^}]*$").Index) + "\up0\fs" + SoluteLabel + "  \ }"
                     RTFBox.Select(RTFBox.Rtf.Length, 0)  'moves cursor/selection to end of text
                 End If
                 ' The "n.  " number uses the 1-based reactant position and comes before the
@@ -161,14 +161,14 @@ Partial Module PublicRoutinesModule
                     If Reactants.Item(k).DensConcWtPerLabel = ReactantClass.Reactant.DensConcWtPerLabelTypes.concentration Then
 
                         If Val(Reactants.Item(k).DensOfSolution) <> 0 Then
-                            RTFBox.AppendText(vbCr)
+                            RTFBox.AppendText(vbLf)
                             TempStr1 = "Dens. of Sol:  " + Reactants.Item(k).DensOfSolution + "     " + WeightMolesVolumeStr + " of sol:  " + CStr(Reactants.Item(k).WeightOfSolutionAmount)
                             RTFBox.AppendText(TempStr1)
                         End If
 
                     ElseIf Reactants.Item(k).DensConcWtPerLabel = ReactantClass.Reactant.DensConcWtPerLabelTypes.weight_percent Then
                         If Val(Reactants.Item(k).DensOfSolution) <> 0 Then
-                            RTFBox.AppendText(vbCr)
+                            RTFBox.AppendText(vbLf)
                             TempStr1 = "Dens. of Sol:  " + Reactants.Item(k).DensOfSolution + "     " + DensCol + " of sol:  " + CStr(Reactants.Item(k).WeightOfSolutionAmount)
                             RTFBox.AppendText(TempStr1)
                         End If
@@ -180,7 +180,7 @@ Partial Module PublicRoutinesModule
                 ' Re-applied before the row ends so that text following the inserted RTF keeps the
                 ' same tab stops as the header.
                 RTFBox.SelectionTabs = tabstoset
-                RTFBox.AppendText(vbCr)
+                RTFBox.AppendText(vbLf)
 
                 If Reactants.Item(k).SolventVolWt <> 0.0 Then
                     SolvName = Reactants.Item(k).SolventName
@@ -203,9 +203,9 @@ Partial Module PublicRoutinesModule
                 ' line separates the reactants.
                 If k < ReactionData.NoOfReactants - 1 AndAlso Val(Reactants(k + 1).Density) <> 0 Then
                     Dens_VolWtLabels(k + 1, VolLabel, Vol_Wt, DensCol)
-                    RTFBox.AppendText(vbCr + Chr(9) + Chr(9) + Chr(9) + Chr(9) + Chr(9) + VolLabel + Chr(9) + Vol_Wt + vbCr)
+                    RTFBox.AppendText(vbLf + Chr(9) + Chr(9) + Chr(9) + Chr(9) + Chr(9) + VolLabel + Chr(9) + Vol_Wt + vbLf)
                     Application.DoEvents()
-                Else : RTFBox.AppendText(vbCr + vbCr)
+                Else : RTFBox.AppendText(vbLf + vbLf)
                 End If
 
             Else : Exit For

@@ -61,7 +61,7 @@ Partial Module PublicRoutinesModule
                                     "Theo.(" & WeightLabel & ")"
 
         'Put in column headings
-        RTFBox.AppendText(ColHeadingLine & Chr(13))
+        RTFBox.AppendText(ColHeadingLine & vbLf)
 
         RTFBox.Font = MainForm.Font
 
@@ -132,7 +132,7 @@ Partial Module PublicRoutinesModule
             ' A formula of a single space means there is no formula to insert.
             If trGoo <> " " Then
                 'Now put everything back together including the blanks, \Up0, 
-                trGoo = Mid(trGoo, 1, InStrRev(trGoo, "\par") - 1) & "\up0" & "\fs" & FontNo & "  \ }"
+                trGoo = Mid(trGoo, 1, System.Text.RegularExpressions.Regex.Match(trGoo, "\\par\b(?![\s\S]*\\par\b)|}[^}]*$").Index) & "\up0" & "\fs" & FontNo & "  \ }"
 
                 ' SelectedRtf replaces the current selection, so the selection is collapsed first
                 ' to make the formula an insertion. The RTF length is never shorter than the text
@@ -159,7 +159,7 @@ Partial Module PublicRoutinesModule
 
             RTFBox.Font = MainForm.Font
 
-            RTFBox.AppendText(vbCr)
+            RTFBox.AppendText(vbLf)
 
             ' The product name goes on its own line under the formula row.
             RTFBox.AppendText(Products(counter).Name & vbTab)
@@ -168,7 +168,7 @@ Partial Module PublicRoutinesModule
             RTFBox.SelectAll()
 
             RTFBox.Font = MainForm.Font
-            RTFBox.AppendText(vbCr & vbCr)
+            RTFBox.AppendText(vbLf & vbLf)
 
             'Add page break if page break is to be used and we are at the
             'end of a product

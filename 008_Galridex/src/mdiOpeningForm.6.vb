@@ -594,7 +594,8 @@ Partial Public Class mdiOpeningForm
 
         PrintCopyReactantData(RTFBox, ReaNos)
         ' The box is copied as RTF, so the formatting of the reactant table reaches the clipboard.
-        RTFBox.SelectAll()
+        ' (Select, as Mono's SelectAll selects nothing where the text ends in an empty line.)
+        RTFBox.Select(0, RTFBox.TextLength)
         RTFBox.Copy()
     End Sub
     Private Sub mnsEditCopyAllPros_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnsEditCopyAllPros.Click
@@ -611,7 +612,7 @@ Partial Public Class mdiOpeningForm
         End With
 
         PrintCopyProductData(RTFBox, ReaNos)
-        RTFBox.SelectAll()
+        RTFBox.Select(0, RTFBox.TextLength)
         RTFBox.Copy()
 
     End Sub

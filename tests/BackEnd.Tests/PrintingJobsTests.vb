@@ -33,6 +33,25 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
+    Public Sub J15_FormulasWithNoClosingParagraph_StayInThePrintLayoutAndTheFormattedCopy_OneRowALine()
+        Dim W As mdiOpeningForm = NewRecord("PjFormulas")
+        Dim Copied As New RichTextBox()
+        OnUiThread(Sub()
+                       ' Formulas as Mono's RichTextBox keeps them after an edit: no closing \par.
+                       Reactants(0).MolFormulaRTF = "{\rtf1\ansi\deff0{\fonttbl{\f0\fnil Arial;}}\pard\f0\fs20 C\fs16 6\fs20 H\fs16 6}"
+                       Reactants(1).MolFormulaRTF = "{\rtf1\ansi\deff0{\fonttbl{\f0\fnil Arial;}}\pard\f0\fs20 Br\fs16 2}"
+                       W.mnsEditCopyAllReas.PerformClick()
+                       Copied.Rtf = CStr(Clipboard.GetData(DataFormats.Rtf))
+                   End Sub)
+        PreviewPages(W, Sub(P)
+                        End Sub)
+        For Each Text As String In {W.rtbPrintLayout.Text, Copied.Text}
+            Assert.Contains(vbLf & "1.  C6H6 " & vbTab & "78.11" & vbTab, Text)
+            Assert.Contains(vbLf & "Benzene" & vbLf & vbLf & "2.  Br2 " & vbTab & "159.81" & vbTab, Text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub J15_PreviewButtons_PrinterSetupAndEditPrint_TheEditedLayoutIsPreviewedAgain()
         Dim W As mdiOpeningForm = NewRecord("PjEdit")
         Dim Dialogs As New List(Of String)
