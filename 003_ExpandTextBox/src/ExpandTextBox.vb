@@ -282,6 +282,8 @@ Public Class ExpandTextBox
         bm = picDataIndicator.Image
         bm.MakeTransparent()
         picDataIndicator.Image = bm
+        ' Placed again: a form scaling the box to its font moves the marker after onresize has run.
+        onresize(e)
         ' Runs the width check once at load so the marker matches any text set before the form is
         ' shown. This also raises TextChanged to the host.
         txtTextBox_TextChanged(Me, e)

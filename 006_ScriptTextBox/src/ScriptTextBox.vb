@@ -410,8 +410,9 @@ Public Class ScriptTextBox
         ' the flag.
         MyBitMap.MakeTransparent()
         Me.picDataIndicator.Image = MyBitMap
-        ' This sets the initial flag state for whatever text is present at load.
-        txtTextBox_TextChanged(Me, e)
+        ' This places the flag again (a form scaling the box to its font moves it after OnResize has
+        ' run) and sets its initial state for whatever text is present at load.
+        OnResize(e)
         ControlLoading = False
     End Sub
 

@@ -70,6 +70,31 @@ Public Class ControlLibrariesTests
     End Sub
 
     <Fact>
+    Public Sub Markers_OnAScaledForm_ShowInTheBoxCornerAndAClickRaisesDataIndicatorClick()
+        Dim Clicks As Integer = 0
+        Using Host As New Form(), etb As New ExpandTextBox.ExpandTextBox(), stb As New ScriptTextBox.ScriptTextBox()
+            AddHandler etb.DataIndicator_Click, Sub(s, e) Clicks += 1
+            AddHandler stb.DataIndicator_Click, Sub(s, e) Clicks += 1
+            ' Laid out as the program's designers do, scaled to the screen's font.
+            Host.SuspendLayout()
+            Host.AutoScaleDimensions = New SizeF(6.0!, 13.0!)
+            Host.AutoScaleMode = AutoScaleMode.Font
+            stb.Top = 40
+            Host.Controls.AddRange({etb, stb})
+            Host.ResumeLayout(False)
+            Host.Show()
+            For Each Box As Object In {etb, stb}
+                Box.Text = New String("W"c, 200)
+                Dim Marker As Control = Box.GetChildAtPoint(New Point(Box.Width - 2, Box.Height - 2))
+                Assert.Same(Box.Controls("picDataIndicator"), Marker)
+                Assert.Equal(255, CInt(CType(CType(Marker, PictureBox).Image, Bitmap).GetPixel(3, 3).A)) ' seen after MakeTransparent
+                RaiseProtected(Marker, "OnClick", EventArgs.Empty)
+            Next
+        End Using
+        Assert.Equal(2, Clicks)
+    End Sub
+
+    <Fact>
     Public Sub FENNODEX201_AlphaNameAndQuotes()
         Dim names As New FENNODEX201.StringRoutinesClass()
         Assert.Equal("Butanol, 2-", names.GetAlphaName("2-Butanol"))
