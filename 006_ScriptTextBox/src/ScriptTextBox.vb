@@ -89,7 +89,9 @@ Public Class ScriptTextBox
         End Get
         Set(ByVal Value As String)
             m_RTFText = Value
-            txtTextBox.Rtf = m_RTFText
+            ' The final paragraph end is left out: a one-line box shows the formula only (Mono shows the
+            ' end as a glyph).
+            txtTextBox.Rtf = If(m_RTFText Is Nothing, m_RTFText, System.Text.RegularExpressions.Regex.Replace(m_RTFText, "\\par\b(?=[^\\]*$)", ""))
         End Set
     End Property
     ''' <summary>
@@ -306,6 +308,10 @@ Public Class ScriptTextBox
         Else
             m_ControlOrAltKeyDown = False
         End If
+        ' BackSpace and Delete remove a selected character: Mono's RichTextBox, deleting at a caret that
+        ' stands on an empty format run (left by a subscript), keeps stale runs that fail the next paint.
+        If e.KeyCode = Keys.Back And txtTextBox.SelectionLength = 0 And txtTextBox.SelectionStart > 0 Then txtTextBox.Select(txtTextBox.SelectionStart - 1, 1)
+        If e.KeyCode = Keys.Delete And txtTextBox.SelectionLength = 0 Then txtTextBox.SelectionLength = 1
     End Sub
     Private Sub txtTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTextBox.KeyPress
         ' KeyPress runs before the character is inserted, so the formatting set here applies to
@@ -404,8 +410,9 @@ Public Class ScriptTextBox
         ' the flag.
         MyBitMap.MakeTransparent()
         Me.picDataIndicator.Image = MyBitMap
-        ' This sets the initial flag state for whatever text is present at load.
-        txtTextBox_TextChanged(Me, e)
+        ' This places the flag again (a form scaling the box to its font moves it after OnResize has
+        ' run) and sets its initial state for whatever text is present at load.
+        OnResize(e)
         ControlLoading = False
     End Sub
 

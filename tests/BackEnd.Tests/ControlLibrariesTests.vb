@@ -26,6 +26,33 @@ Public Class ControlLibrariesTests
         End Using
     End Sub
 
+    ''' <summary>A key as the window system gives it: key down, its character, key up.</summary>
+    Private Shared Sub TypeKey(ByVal box As Control, ByVal key As Char)
+        Dim WndProc As MethodInfo = GetType(RichTextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each Msg As Integer In {&H100, &H102, &H101}
+            WndProc.Invoke(box, New Object() {Message.Create(box.Handle, Msg, New IntPtr(If(Msg = &H102, AscW(key), AscW(Char.ToUpper(key)))), IntPtr.Zero)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScriptTextBox_TypingThenDeletingLeavesTheTextWithNoException()
+        Dim Errors As New List(Of Exception)
+        Dim Handler As New Threading.ThreadExceptionEventHandler(Sub(s, e) Errors.Add(e.Exception))
+        AddHandler Application.ThreadException, Handler
+        Using Host As New Form(), stb As New ScriptTextBox.ScriptTextBox()
+            Host.Controls.Add(stb)
+            Host.Show()
+            Dim rtb As RichTextBox = InnerRichTextBox(stb)
+            For Each Key As Char In "H2O" & ChrW(8) & ChrW(8)
+                TypeKey(rtb, Key)
+                rtb.Refresh()
+            Next
+            Assert.Equal("H", stb.Text)
+        End Using
+        RemoveHandler Application.ThreadException, Handler
+        Assert.Empty(Errors)
+    End Sub
+
     <Fact>
     Public Sub ExpandTextBox_MarkerRaisesDataIndicatorClickOnlyWhenShown()
         Using etb As New ExpandTextBox.ExpandTextBox()
@@ -40,6 +67,31 @@ Public Class ControlLibrariesTests
             RaiseProtected(marker, "OnClick", EventArgs.Empty)
             Assert.Equal(1, clicks)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Markers_OnAScaledForm_ShowInTheBoxCornerAndAClickRaisesDataIndicatorClick()
+        Dim Clicks As Integer = 0
+        Using Host As New Form(), etb As New ExpandTextBox.ExpandTextBox(), stb As New ScriptTextBox.ScriptTextBox()
+            AddHandler etb.DataIndicator_Click, Sub(s, e) Clicks += 1
+            AddHandler stb.DataIndicator_Click, Sub(s, e) Clicks += 1
+            ' Laid out as the program's designers do, scaled to the screen's font.
+            Host.SuspendLayout()
+            Host.AutoScaleDimensions = New SizeF(6.0!, 13.0!)
+            Host.AutoScaleMode = AutoScaleMode.Font
+            stb.Top = 40
+            Host.Controls.AddRange({etb, stb})
+            Host.ResumeLayout(False)
+            Host.Show()
+            For Each Box As Object In {etb, stb}
+                Box.Text = New String("W"c, 200)
+                Dim Marker As Control = Box.GetChildAtPoint(New Point(Box.Width - 2, Box.Height - 2))
+                Assert.Same(Box.Controls("picDataIndicator"), Marker)
+                Assert.Equal(255, CInt(CType(CType(Marker, PictureBox).Image, Bitmap).GetPixel(3, 3).A)) ' seen after MakeTransparent
+                RaiseProtected(Marker, "OnClick", EventArgs.Empty)
+            Next
+        End Using
+        Assert.Equal(2, Clicks)
     End Sub
 
     <Fact>
