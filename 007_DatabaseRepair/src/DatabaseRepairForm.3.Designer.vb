@@ -22,7 +22,7 @@ Partial Public Class DatabaseRepairForm
         Me.mnsHelpCheckForMissingReaction = New System.Windows.Forms.ToolStripMenuItem
         Me.mnsHelpCheckForDuplicateReactants = New System.Windows.Forms.ToolStripMenuItem
         Me.mnsHelpCheckForDuplicateProducts = New System.Windows.Forms.ToolStripMenuItem
-        Me.dbgReactionsGrid = New System.Windows.Forms.DataGridView
+        Me.dbgReactionsGrid = New RepairGridView
         Me.ReactionNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactionNoDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.SubjectDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -53,7 +53,7 @@ Partial Public Class DatabaseRepairForm
         Me.PrintPageBreakAfterExperimentalDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.HeightForExpGraphicDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactionsBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.dbgReactantsGrid = New System.Windows.Forms.DataGridView
+        Me.dbgReactantsGrid = New RepairGridView
         Me.ReactionNameDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactionPrimaryKeyDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactantNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -82,7 +82,7 @@ Partial Public Class DatabaseRepairForm
         Me.IncludeReactantWeightDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.IncludeSolventWeightDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactantsBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.dbgProductsGrid = New System.Windows.Forms.DataGridView
+        Me.dbgProductsGrid = New RepairGridView
         Me.ReactionNameDataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ReactionPrimaryKeyDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ProdNameDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn

@@ -311,9 +311,9 @@ Module PublicRoutinesModule
 
                 With MainForm
 
-                    .dbgReactionsGrid.DataSource = DS_GalridexDataset.Tables("Reactions")
-                    .dbgReactantsGrid.DataSource = DS_GalridexDataset.Tables("Reactants")
-                    .dbgProductsGrid.DataSource = DS_GalridexDataset.Tables("Products")
+                    .dbgReactionsGrid.DataSource = New RepairDataView(DS_GalridexDataset.Tables("Reactions"))
+                    .dbgReactantsGrid.DataSource = New RepairDataView(DS_GalridexDataset.Tables("Reactants"))
+                    .dbgProductsGrid.DataSource = New RepairDataView(DS_GalridexDataset.Tables("Products"))
 
                     ' Runs again here because the grids were not yet bound when RefreshDataset
                     ' updated the labels.

@@ -182,6 +182,29 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
+    Public Sub RecordTypedOnTheNewRecordRow_IsWrittenByUpdate()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       form.cmdCheckForMissingReactions.PerformClick()
+                       EditCell(form.dbgReactionsGrid, 0, "ReactionNameDataGridViewTextBoxColumn", "Rxn X")
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Reactions WHERE [Reaction Name] = 'Rxn X'", True))
+        Assert.Equal(3L, Execute("SELECT COUNT(*) FROM Reactions", True))
+    End Sub
+
+    <Fact>
+    Public Sub ReturnOnTheLastRowThenUpdate_AddsNoRecord()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       EditCell(form.dbgReactionsGrid, 1, "SubjectDataGridViewTextBoxColumn", "Esters")
+                       form.dbgReactionsGrid.CurrentCell = form.dbgReactionsGrid.Rows(0).Cells(0)
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(2L, Execute("SELECT COUNT(*) FROM Reactions", True))
+    End Sub
+
+    <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
         RunProgram(Sub(form)

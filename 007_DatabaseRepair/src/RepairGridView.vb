@@ -1,0 +1,58 @@
+Imports System.ComponentModel
+
+''' <summary>
+''' The repair grids. Under Mono a grid adds a record (AddNew) whenever its new-record row becomes
+''' current and takes that row out while the current cell is still on it, so that it moves the
+''' cell, cancels the record being typed and crashes, or adds empty records; its own moves onto
+''' that row, after an edit ends or an untouched record is cancelled, do the same. Here the cell
+''' leaves the new-record row first, and only a move from outside the grid adds a record; on the
+''' grid's own moves the record being typed is committed instead.
+''' </summary>
+Public Class RepairGridView
+    Inherits DataGridView
+
+    Private MoveDepth As Integer
+
+    Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+        MoveDepth += 1
+        Try
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        Finally
+            MoveDepth -= 1
+        End Try
+    End Function
+
+    Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
+            If MoveDepth > 1 Then
+                BindingContext(DataSource).EndCurrentEdit()
+                Return
+            End If
+            CurrentCell = If(NewRowIndex > 0, Rows(NewRowIndex - 1).Cells(CurrentCell.ColumnIndex), Nothing)
+        End If
+        MyBase.OnUserAddedRow(e)
+    End Sub
+
+End Class
+
+''' <summary>
+''' The repair grids' view of a table. Mono's DataView reports a record added by AddNew a second
+''' time (ItemAdded) when it is committed, and Mono's grid then shows it twice; that second report
+''' is passed on as ItemChanged.
+''' </summary>
+Public Class RepairDataView
+    Inherits DataView
+
+    Private LastCount As Integer
+
+    Public Sub New(ByVal Table As DataTable)
+        MyBase.New(Table)
+    End Sub
+
+    Protected Overrides Sub OnListChanged(ByVal e As ListChangedEventArgs)
+        If e.ListChangedType = ListChangedType.ItemAdded AndAlso Count = LastCount Then e = New ListChangedEventArgs(ListChangedType.ItemChanged, e.NewIndex)
+        LastCount = Count
+        MyBase.OnListChanged(e)
+    End Sub
+
+End Class
