@@ -2,7 +2,8 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Modeless "please wait" box shown while the database is backed up, read in or searched for
-''' duplicates; the callers Show and Refresh it before the work and Close it after.
+''' duplicates; the callers Show and Refresh it before the work and Dispose it after (Mono ignores
+''' Close on it while the main window, shown by ShowDialog, is the active modal form).
 ''' </summary>
 Public Class BackupDataBaseForm
     Public Sub New()

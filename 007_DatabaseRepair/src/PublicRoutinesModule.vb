@@ -175,7 +175,7 @@ Module PublicRoutinesModule
                         End If
 
                         ' The progress form is closed before the modal instructions form opens.
-                        BackupForm.Close()
+                        BackupForm.Dispose()
                         ShowInstructions(TypeIndex)
 
                         ' Saves the current reaction rather than the next one, so the next check
@@ -189,7 +189,7 @@ Module PublicRoutinesModule
             Next
         Next
 
-        BackupForm.Close()
+        BackupForm.Dispose()
         MessageBox.Show("No Duplicate " & TableName & " Found", "Check Duplicate " & TableName, _
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' Resets the resume point so the next full check starts at the first reaction.
@@ -294,7 +294,7 @@ Module PublicRoutinesModule
                     ' The copy is taken before the connection points at the file and before
                     ' anything is read from it.
                     BackupDatabase(DBFileName)
-                    BackupForm.Close()
+                    BackupForm.Dispose()
                 End If
 
                 ' Change the connection string from MAIN form OleDbConnection Data Source [public] DBFileNameInfo
@@ -419,7 +419,7 @@ Module PublicRoutinesModule
         RefreshNumberOfRecordsLabels()
         connection1.Close()
 
-        BackupForm.Close()
+        BackupForm.Dispose()
 
     End Sub
 
