@@ -157,7 +157,7 @@ Public Class ConfigurationJobsTests
         Try
             ' A backup holding one Status event more than the template.
             Dim BackupFile As String = Path.Combine(Folder, "Restore.bak")
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GalridexDB_Ver5_04New.mdf"), BackupFile)
+            File.Copy(Path.Combine(TestFolder, "GalridexDB_Ver5_04New.mdf"), BackupFile)
             Execute(BackupFile, "INSERT INTO Status ([Event], Version) VALUES ('002: Restored copy', '5.04')")
             Dim Name As String = NewDatabase("RestoreJob")
             Run(Sub() MainWindow().mnsFileRestoreDB.PerformClick(),
@@ -369,7 +369,7 @@ Public Class ConfigurationJobsTests
     Public Sub DatabaseRepair_StartsDatabaseRepairExeBesideTheProgram()
         Dim Target As String = Path.Combine(Application.StartupPath, "DatabaseRepair.exe")
         Dim Copied As Boolean = Not File.Exists(Target)
-        If Copied Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DatabaseRepair.exe"), Target)
+        If Copied Then File.Copy(Path.Combine(TestFolder, "DatabaseRepair.exe"), Target)
         Dim Started As Integer = 0
         Try
             Dim Before As List(Of Integer) = RepairProcesses()

@@ -17,6 +17,8 @@ Imports System.Reflection
 ''' </summary>
 Friend Module GalridexTestSupport
 
+    ''' <summary>The tests' own folder, beside the built program (the test host's folder stands for the program folder).</summary>
+    Public ReadOnly TestFolder As String = Path.GetDirectoryName(GetType(GalridexTestSupport).Assembly.Location)
     Public ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "BackEndTests_" & Guid.NewGuid().ToString("N"))
     ''' <summary>The texts of the message boxes answered so far.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -105,7 +107,7 @@ Friend Module GalridexTestSupport
         If m_MainWindow Is Nothing Then
             Directory.CreateDirectory(DataFolder)
             Environment.SetEnvironmentVariable("GALRIDEX_SQL_DATA", DataFolder)
-            Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory
+            Dim ProgramFolder As String = TestFolder
             For Each FileName As String In New String() {"RXNREA5.BMP", "GalridexDB_Ver5_04New.mdf", "GalridexDB_Ver5_04New_log.ldf"}
                 Dim Target As String = Path.Combine(Application.StartupPath, FileName)
                 If Not File.Exists(Target) Then
@@ -130,7 +132,7 @@ Friend Module GalridexTestSupport
     ''' <summary>Attaches a new database made from the template (places its file in the stand-in's data folder).</summary>
     Public Function NewDatabase(ByVal name As String) As String
         Directory.CreateDirectory(DataFolder)
-        Dim ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim ProgramFolder As String = TestFolder
         File.Copy(Path.Combine(ProgramFolder, "GalridexDB_Ver5_04New.mdf"), Path.Combine(DataFolder, name & ".mdf"), True)
         Return name
     End Function
