@@ -3,7 +3,8 @@
 ' parameters as they are; datetime columns compared with quoted dates go through SqlDates. SQL Server's
 '   BACKUP DATABASE [name] TO DISK = N'path'    copies the database's file to path;
 '   RESTORE DATABASE [name] FROM DISK = N'path' copies path over the database's file
-' (the WITH options are taken and not used). As on SQL Server, a database cannot be restored over
+' (the WITH options are taken and not used); a file that is no SQLite database is refused, leaving
+' the database as it was. As on SQL Server, a database cannot be restored over
 ' through a connection that has it open (connect to master for that).
 Imports System.Data
 Imports System.Data.Common
@@ -216,6 +217,14 @@ Namespace Global.System.Data.SqlClient
                     If m_Connection.FileName <> "" AndAlso
                         String.Equals(Path.GetFullPath(m_Connection.FileName), Path.GetFullPath(DbFile), StringComparison.OrdinalIgnoreCase) Then
                         Throw New SqlException("Exclusive access could not be obtained because the database is in use." & Terminating)
+                    End If
+                    ' Only a file BACKUP could have written (an SQLite database file) is restored.
+                    Dim Header(15) As Byte
+                    Using Device As FileStream = File.OpenRead(Disk)
+                        Device.Read(Header, 0, 16)
+                    End Using
+                    If Text.Encoding.ASCII.GetString(Header) <> "SQLite format 3" & ControlChars.NullChar Then
+                        Throw New SqlException("The media family on device '" & Disk & "' is incorrectly formed. SQL Server cannot process this media family." & Terminating)
                     End If
                     Directory.CreateDirectory(Path.GetDirectoryName(DbFile))
                     File.Copy(Disk, DbFile, True)

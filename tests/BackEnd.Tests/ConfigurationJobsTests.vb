@@ -175,6 +175,26 @@ Public Class ConfigurationJobsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RestoreDB_RefusesAFileThatIsNoBackupAndKeepsTheDatabase()
+        Dim Folder As String = NewTempFolder()
+        Try
+            Dim BogusFile As String = Path.Combine(Folder, "bogus.bak")
+            File.WriteAllText(BogusFile, "this is not a backup")
+            Dim Name As String = NewDatabase("RestoreRefused")
+            ErrorMessages.Clear()
+            Run(Sub() MainWindow().mnsFileRestoreDB.PerformClick(),
+                      FormAnswer("OpenSQL_DB_Message", "cmdOK"),
+                      InputAnswer("Server Name", "."),
+                      InputAnswer("Database Name", Name),
+                      FileAnswer(BogusFile))
+            Assert.Contains(ErrorMessages, Function(m) m.Contains("device '" & BogusFile & "'") AndAlso m.Contains("RESTORE DATABASE is terminating abnormally."))
+            Assert.Equal({"Enter Name"}, Sql(Name, "SELECT [Reaction Name] FROM Reactions"))
+        Finally
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
     ''' <summary>Set Configuration, with the form's fields set by Fill, then its Save Configuration (Save) or OK.</summary>
     Private Shared Sub SetConfiguration(ByVal Fill As Action(Of SetConfigurationForm), ByVal Save As Boolean)
         ErrorMessages.Clear()
