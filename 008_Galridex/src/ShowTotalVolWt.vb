@@ -42,6 +42,8 @@ Public Class ShowTotalVolWt
 
    Public Sub New()
       InitializeComponent()
+      ' The code places the rows in the designer's pixels, so the form keeps its designed size (no legacy font scaling).
+      AutoScale = False
       TextBoxArray = New ArrayTextBoxClass(Me)
       LabelArrayReaNos = New ArrayLabelClass(Me)
       LabelArrayReaNames = New ArrayLabelClass(Me)

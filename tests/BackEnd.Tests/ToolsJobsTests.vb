@@ -92,6 +92,24 @@ Public Class ToolsJobsTests
     End Sub
 
     <Fact>
+    Public Sub TotalVolume_ShowsTheTotalsPanelInsideTheWindow()
+        Dim Page As frOpeningformBase = NewReaction("TjTotalsPanel")
+        Dim Bounds, Shown As String
+        Answering(Sub()
+                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbDens1, "0.876")
+                      Row(Page.etbBaseValue, "7.811")
+                      Page.cmdOK.PerformClick()
+                      EnterBox(Page.etbName1)
+                      MainWindow().cmdUpdate_Click(Nothing, EventArgs.Empty)
+                      Dim F As ShowTotalVolWt = OpenTotals(MainWindow().mnsToolsShowTotalVolume)
+                      Bounds = F.ClientRectangle.ToString() & " " & F.pnlTotalSol_Wt_Result.Bounds.ToString()
+                      Shown = F.ClientRectangle.Contains(F.pnlTotalSol_Wt_Result.Bounds) & "|" & F.txtTotalVolWt.Text
+                      F.cmdCancel.PerformClick()
+                  End Sub)
+        Assert.True(Shown = "True|8.917", Shown & " " & Bounds) ' 7.811 g / 0.876 g/mL
+    End Sub
+
+    <Fact>
     Public Sub SolutionRules_MolarityFromWeightPercentAndDensityAndBack_RejectsNoDensityAndNoMolecularWeight()
         Dim Box As New TextBox
         Answering(Sub()
