@@ -102,9 +102,11 @@ Public Class ToolsJobsTests
                       EnterBox(Page.etbName1)
                       MainWindow().cmdUpdate_Click(Nothing, EventArgs.Empty)
                       Dim F As ShowTotalVolWt = OpenTotals(MainWindow().mnsToolsShowTotalVolume)
+                      Application.DoEvents() ' shown and painted, as the user sees it
                       Bounds = F.ClientRectangle.ToString() & " " & F.pnlTotalSol_Wt_Result.Bounds.ToString()
                       Shown = F.ClientRectangle.Contains(F.pnlTotalSol_Wt_Result.Bounds) & "|" & F.txtTotalVolWt.Text
                       F.cmdCancel.PerformClick()
+                      Application.DoEvents()
                   End Sub)
         Assert.True(Shown = "True|8.917", Shown & " " & Bounds) ' 7.811 g / 0.876 g/mL
     End Sub
