@@ -211,6 +211,8 @@ Partial Public Class ProductsFormBase
         End If
 
         EnterControlGlobal(CurCntrlType)
+        ' As on the reactant pages, a capture taken after the click's release is let go.
+        BeginInvoke(New MethodInvoker(Sub() If MouseButtons = MouseButtons.None Then CType(sender, Control).Controls.Cast(Of Control)().Concat({CType(sender, Control)}).ToList().ForEach(Sub(Box) Box.Capture = False)))
     End Sub
     Private Sub etbValidatingGen(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles etbEquiv1.Validating, etbEquiv2.Validating, etbEquiv3.Validating, etbEquiv4.Validating, etbEquiv5.Validating, etbEquiv6.Validating
         Dim expEtb As ExpandTextBox.ExpandTextBox = sender

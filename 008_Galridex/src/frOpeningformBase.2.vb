@@ -321,6 +321,9 @@ Partial Public Class frOpeningformBase
         EnterControlGlobal(fType)
 
         Me.BringToFront()
+        ' Under Mono the DoEvents of the Leave and Enter handlers can take the click's button release
+        ' before the clicked box captures the mouse; the box would keep the capture and the next click.
+        BeginInvoke(New MethodInvoker(Sub() If MouseButtons = MouseButtons.None Then CType(sender, Control).Controls.Cast(Of Control)().Concat({CType(sender, Control)}).ToList().ForEach(Sub(Box) Box.Capture = False)))
 
     End Sub
 

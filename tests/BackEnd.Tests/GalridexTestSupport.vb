@@ -213,6 +213,18 @@ Friend Module GalridexTestSupport
         Raise(Inner(Box), "OnEnter", EventArgs.Empty)
     End Sub
 
+    ''' <summary>
+    ''' A left click on the box as Mono's X11 driver gives it: the press is handled while the release
+    ''' already waits in the queue, so a DoEvents run by the program's handlers takes the release first.
+    ''' </summary>
+    Public Sub ClickBox(ByVal Box As Control)
+        Dim Target As Control = Inner(Box)
+        Dim WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Target.BeginInvoke(New MethodInvoker(Sub() WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H202, IntPtr.Zero, IntPtr.Zero)})))
+        WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H201, New IntPtr(1), IntPtr.Zero)})
+        Application.DoEvents()
+    End Sub
+
     Public Sub ClickLabel(ByVal Box As Control)
         Raise(Box, "OnClick", EventArgs.Empty)
     End Sub

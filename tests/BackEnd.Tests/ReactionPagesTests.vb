@@ -131,6 +131,18 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
+    Public Sub PageClick_GivesTheClickedBoxTheCaret_AndLeavesItNoMouseCapture()
+        Dim Page As frOpeningformBase = NewReaction("RpClick")
+        OnUiThread(Sub()
+                       ClickBox(Page.etbName1)
+                       ClickBox(Page.stbEmpFormula1)
+                       Assert.True(Inner(Page.stbEmpFormula1).Focused)
+                       ' Under X11 a box that keeps the capture takes the next click, meant for another box.
+                       Assert.False(Inner(Page.stbEmpFormula1).Capture)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub J33_TodayFillsTheRecordDate()
         Dim Window As mdiOpeningForm = MainWindow()
         NewReaction("RpJ33")
