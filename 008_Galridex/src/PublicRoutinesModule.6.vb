@@ -7,6 +7,8 @@ Partial Module PublicRoutinesModule
 
         'Purpose: Activate/Depreciates menus (and toolbar buttons) when text boxes and forms get focus
 
+        ' Under Mono the Subject box raises no Leave when the focus goes into a page.
+        If CurrentForm <> FormType.MainForm Then SubjectHasFocus = False
         If ReaProFormLoading Then Exit Sub 'This prevents the enter control event to raise during loading of a product/ reactant page
         ' Reactant and product pages index Reactants and Products with ControlIndex - 1 below, so
         ' an index of 0 or less must leave here before any menu is touched.

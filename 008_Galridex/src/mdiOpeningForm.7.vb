@@ -253,7 +253,7 @@ Partial Public Class mdiOpeningForm
         Try
             GraphicStrForm.WindowState = Windows.Forms.FormWindowState.Normal
             GraphicStrForm.Visible = True
-            GraphicStrForm.BringToFront()
+            GraphicStrForm.Activate()
             GraphicStrForm.Location = GraphicStrFormLocation
 
             GraphicStrForm.Show()
@@ -277,7 +277,7 @@ Partial Public Class mdiOpeningForm
             GraphicPicForm.WindowState = Windows.Forms.FormWindowState.Normal
             ' Setting Visible to True shows the form, so this path has no separate Show call.
             GraphicPicForm.Visible = True
-            GraphicPicForm.BringToFront()
+            GraphicPicForm.Activate()
             GraphicPicForm.Location = GraphicPicFormLocation
             'If there is a graphic for this reaction, display it in the
             'graphic picture control on the graphic picture form.
@@ -308,7 +308,9 @@ Partial Public Class mdiOpeningForm
 
             ExperimentalForm.WindowState = Windows.Forms.FormWindowState.Normal
             ExperimentalForm.Visible = True
-            ExperimentalForm.BringToFront()
+            ExperimentalForm.Activate()
+            ' Activating the page gives the write-up the focus on Windows; Mono focuses no control of it.
+            ExperimentalForm.txConExp.Focus()
             ' The binding source position is used directly as the row index into the typed
             ' Reactions table. This only holds while the binding source is neither sorted nor
             ' filtered.

@@ -26,6 +26,21 @@ Public Class ExperimentalJobsTests
     End Sub
 
     <Fact>
+    Public Sub ViewExperimental_MakesItTheActivePageWithItsInsertItems_AlsoAfterTheSubjectBox()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpActive") : AddRecord("ExpActive")
+        OnUiThread(Sub()
+                       W.mnsViewReaction.PerformClick()
+                       W.mnsViewExperimental.PerformClick()
+                       Assert.Same(ExperimentalForm, W.ActiveMdiChild)
+                       Assert.True(ExperimentalForm.txConExp.Focused AndAlso W.mnsInsert.Enabled)
+                       W.etbSubject.Focus()
+                       ExperimentalForm.txConExp.Focus() ' straight from the Subject box into the write-up
+                       Assert.True(ExperimentalForm.mnsInsertSubject.Available)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InsertedFields_FollowTheRecord_OrGoInAsTextWithFieldsAsText()
         Dim W As mdiOpeningForm = MainWindow()
         OpenDatabase("ExpFields") : AddRecord("ExpFields")
