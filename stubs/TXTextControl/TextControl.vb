@@ -160,13 +160,29 @@ Public Class TextControl
     ' The box's RTF ending as RichEdit ends it, with the \par that closes the last paragraph (which
     ' SetRtf takes off again): Mono writes that \par only when the last line has a line end.
     Private Shared Function ClosedRtf(ByVal box As RichTextBox) As String
-        Dim rtf As String = box.Rtf
+        Dim rtf As String = UnicodeRtf(box)
         If ClosingParAddsLine() Then
             Using check As New RichTextBox
                 check.Rtf = rtf
                 If check.Text = box.Text Then rtf = rtf.Insert(rtf.LastIndexOf("}"c), "\par ")
             End Using
         End If
+        Return rtf
+    End Function
+
+    ' Mono's RichTextBox writes a character above 255 as \' and its code in hex (β as \'3B2), which
+    ' reads back as two characters (";2"); each such character goes into the RTF as \uN? instead.
+    Private Shared Function UnicodeRtf(ByVal box As RichTextBox) As String
+        Dim rtf As String = box.Rtf
+        Dim at As Integer = 0
+        For Each c As Char In box.Text.Where(Function(t) AscW(t) > 255)
+            Dim token As String = "\'" & Hex(AscW(c))
+            at = rtf.IndexOf(token, at, StringComparison.Ordinal)
+            If at < 0 Then Exit For
+            Dim code As String = "\u" & CStr(If(AscW(c) > 32767, AscW(c) - 65536, AscW(c))) & "?"
+            rtf = rtf.Remove(at, token.Length).Insert(at, code)
+            at += code.Length
+        Next
         Return rtf
     End Function
 

@@ -106,6 +106,27 @@ Public Class ExperimentalJobsTests
     End Sub
 
     <Fact>
+    Public Sub InsertedSymbols_AreSavedWithTheWriteUpAndShownAgain()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpSymbolSaved") : AddRecord("ExpSymbolSaved")
+        Dim Symbols As String = W.mnsInsertMiscDegrees.Text & W.mnsInsertGreekBeta.Text & W.mnsInsertMathLessThenEqual.Text
+        Answering(Sub()
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Selection.Text = "T=25"
+                      W.mnsInsertMiscDegrees.PerformClick()
+                      W.mnsInsertGreekBeta.PerformClick()
+                      W.mnsInsertMathLessThenEqual.PerformClick()
+                      Settle()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        OpenDatabase("ExpSymbolSaved")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       Assert.Equal("T=25" & Symbols, ExperimentalForm.txConExp.Text.TrimEnd())
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SpellCheck_OffersTheUnknownWordAndChangesIt()
         Dim W As mdiOpeningForm = MainWindow()
         OpenDatabase("ExpSpell") : AddRecord("ExpSpell")
