@@ -259,6 +259,8 @@ Partial Module PublicRoutinesModule
                     If Not IsCopy Then CurrentTextbox.Text = ""
                 Catch EX As Exception
                 End Try
+            Case GalridexControlTypes.RTFBox        ' the write-up
+                If IsCopy Then CType(CurrentControl.ControlObject, RichTextBox).Copy() Else CType(CurrentControl.ControlObject, RichTextBox).Cut()
         End Select
 
     End Sub
@@ -286,6 +288,8 @@ Partial Module PublicRoutinesModule
                 Case GalridexControlTypes.TextBox
                     Dim TempText As TextBox = CurrentControl.ControlObject
                     TempText.SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
+                Case GalridexControlTypes.RTFBox
+                    CType(CurrentControl.ControlObject, RichTextBox).SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
             End Select
 
         End If

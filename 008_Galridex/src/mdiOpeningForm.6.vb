@@ -547,7 +547,7 @@ Partial Public Class mdiOpeningForm
         End If
     End Sub
     Public Sub mnsSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnsSelectAll.Click
-        ' Control types other than these three are left unchanged.
+        ' Control types other than these four are left unchanged.
         Select Case CurrentControl.ControlType
             Case GalridexControlTypes.ScriptTextBox
                 Dim SC As ScriptTextBox.ScriptTextBox = CType(CurrentControl.ControlObject, ScriptTextBox.ScriptTextBox)
@@ -561,6 +561,8 @@ Partial Public Class mdiOpeningForm
                 Dim TB As TextBox = CType(CurrentControl.ControlObject, TextBox)
                 TB.SelectionStart = 0
                 TB.SelectionLength = Len(TB.Text)
+            Case GalridexControlTypes.RTFBox
+                CType(CurrentControl.ControlObject, RichTextBox).SelectAll()
         End Select
 
 

@@ -68,6 +68,26 @@ Public Class ExperimentalJobsTests
     End Sub
 
     <Fact>
+    Public Sub WriteUp_CtrlCCtrlVCopyAndPaste_EditMenuSelectAllAndCut()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpKeys") : AddRecord("ExpKeys")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       Dim Box As TXTextControl.TextControl = ExperimentalForm.txConExp
+                       Box.Selection.Text = "Dried."
+                       Box.Select(0, 6)
+                       Press(Box, Keys.Control Or Keys.C)
+                       Box.Select(6, 0)
+                       Press(Box, Keys.Control Or Keys.V)
+                       Assert.Equal("Dried.Dried.", Box.Text.TrimEnd())
+                       W.mnsSelectAll.PerformClick()
+                       W.mnsEditCut.PerformClick()
+                       Assert.Equal("", Box.Text.Trim())
+                       Assert.Equal("Dried.Dried.", Clipboard.GetText().TrimEnd())
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ExperimentalMenus_FindReplaceAndFieldsHelp()
         Dim W As mdiOpeningForm = MainWindow()
         OpenDatabase("ExpMenus") : AddRecord("ExpMenus")
@@ -317,6 +337,12 @@ Public Class ExperimentalJobsTests
         target = value
         Return True
     End Function
+
+    ''' <summary>A key with its modifiers pressed in the box, as the window's key handling gets it.</summary>
+    Private Shared Sub Press(ByVal Box As Control, ByVal keyData As Keys)
+        Dim Msg As Message = Message.Create(Box.Handle, &H100, New IntPtr(keyData And Keys.KeyCode), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {Msg, keyData})
+    End Sub
 
     Private Shared Sub Settle()
         For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
