@@ -107,7 +107,11 @@ Public Class Graphic_Picture
     ''' GraphicPicByteBlob for the next update of the record.
     ''' </summary>
     Public Shared Sub mnsEditPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim Data As IDataObject = Clipboard.GetDataObject()
+        Dim Data As IDataObject = Nothing
+        Try
+            Data = Clipboard.GetDataObject()
+        Catch ex As ExecutionEngineException ' Mono can't read another program's picture ("String conversion error")
+        End Try
         If Data Is Nothing Then Exit Sub
         Dim Picture As Image = Nothing
         If Data.GetDataPresent(DataFormats.EnhancedMetafile) Then Picture = TryCast(Data.GetData(DataFormats.EnhancedMetafile), Image)

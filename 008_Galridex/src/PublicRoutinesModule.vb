@@ -267,7 +267,12 @@ Partial Module PublicRoutinesModule
 
     Public Sub PasteRoutineGen()
 
-        Dim TempIDA As IDataObject = Clipboard.GetDataObject
+        Dim TempIDA As IDataObject
+        Try
+            TempIDA = Clipboard.GetDataObject
+        Catch ex As ExecutionEngineException ' Mono can't read another program's picture ("String conversion error")
+            Exit Sub
+        End Try
 
         ' Only text on the clipboard is pasted; for any other format, or any other control type,
         ' nothing happens.
