@@ -259,13 +259,20 @@ Partial Module PublicRoutinesModule
                     If Not IsCopy Then CurrentTextbox.Text = ""
                 Catch EX As Exception
                 End Try
+            Case GalridexControlTypes.RTFBox        ' the write-up
+                If IsCopy Then CType(CurrentControl.ControlObject, RichTextBox).Copy() Else CType(CurrentControl.ControlObject, RichTextBox).Cut()
         End Select
 
     End Sub
 
     Public Sub PasteRoutineGen()
 
-        Dim TempIDA As IDataObject = Clipboard.GetDataObject
+        Dim TempIDA As IDataObject
+        Try
+            TempIDA = Clipboard.GetDataObject
+        Catch ex As ExecutionEngineException ' Mono can't read another program's picture ("String conversion error")
+            Exit Sub
+        End Try
 
         ' Only text on the clipboard is pasted; for any other format, or any other control type,
         ' nothing happens.
@@ -286,6 +293,8 @@ Partial Module PublicRoutinesModule
                 Case GalridexControlTypes.TextBox
                     Dim TempText As TextBox = CurrentControl.ControlObject
                     TempText.SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
+                Case GalridexControlTypes.RTFBox
+                    CType(CurrentControl.ControlObject, RichTextBox).SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
             End Select
 
         End If

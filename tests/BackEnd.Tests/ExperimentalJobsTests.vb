@@ -26,6 +26,21 @@ Public Class ExperimentalJobsTests
     End Sub
 
     <Fact>
+    Public Sub ViewExperimental_MakesItTheActivePageWithItsInsertItems_AlsoAfterTheSubjectBox()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpActive") : AddRecord("ExpActive")
+        OnUiThread(Sub()
+                       W.mnsViewReaction.PerformClick()
+                       W.mnsViewExperimental.PerformClick()
+                       Assert.Same(ExperimentalForm, W.ActiveMdiChild)
+                       Assert.True(ExperimentalForm.txConExp.Focused AndAlso W.mnsInsert.Enabled)
+                       W.etbSubject.Focus()
+                       ExperimentalForm.txConExp.Focus() ' straight from the Subject box into the write-up
+                       Assert.True(ExperimentalForm.mnsInsertSubject.Available)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub InsertedFields_FollowTheRecord_OrGoInAsTextWithFieldsAsText()
         Dim W As mdiOpeningForm = MainWindow()
         OpenDatabase("ExpFields") : AddRecord("ExpFields")
@@ -49,6 +64,26 @@ Public Class ExperimentalJobsTests
                        ExperimentalForm.mnsInsertFieldsAsText.PerformClick()
                        Assert.Equal("P-8 / P-8", ExperimentalForm.txConExp.Text.Trim())
                        Assert.Equal(1, ExperimentalForm.txConExp.TextFields.Count)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WriteUp_CtrlCCtrlVCopyAndPaste_EditMenuSelectAllAndCut()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpKeys") : AddRecord("ExpKeys")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       Dim Box As TXTextControl.TextControl = ExperimentalForm.txConExp
+                       Box.Selection.Text = "Dried."
+                       Box.Select(0, 6)
+                       Press(Box, Keys.Control Or Keys.C)
+                       Box.Select(6, 0)
+                       Press(Box, Keys.Control Or Keys.V)
+                       Assert.Equal("Dried.Dried.", Box.Text.TrimEnd())
+                       W.mnsSelectAll.PerformClick()
+                       W.mnsEditCut.PerformClick()
+                       Assert.Equal("", Box.Text.Trim())
+                       Assert.Equal("Dried.Dried.", Clipboard.GetText().TrimEnd())
                    End Sub)
     End Sub
 
@@ -87,6 +122,27 @@ Public Class ExperimentalJobsTests
                        Settle()
                        Assert.Equal("20 " & W.mnsInsertMiscDegrees.Text & W.mnsInsertGreekAlpha.Text, ExperimentalForm.txConExp.Text.TrimEnd())
                        Assert.Equal(ExperimentalForm.txConExp.Text, ReactionData.Experimental)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InsertedSymbols_AreSavedWithTheWriteUpAndShownAgain()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpSymbolSaved") : AddRecord("ExpSymbolSaved")
+        Dim Symbols As String = W.mnsInsertMiscDegrees.Text & W.mnsInsertGreekBeta.Text & W.mnsInsertMathLessThenEqual.Text
+        Answering(Sub()
+                      W.mnsViewExperimental.PerformClick()
+                      ExperimentalForm.txConExp.Selection.Text = "T=25"
+                      W.mnsInsertMiscDegrees.PerformClick()
+                      W.mnsInsertGreekBeta.PerformClick()
+                      W.mnsInsertMathLessThenEqual.PerformClick()
+                      Settle()
+                      W.cmdUpdate_Click(Nothing, EventArgs.Empty)
+                  End Sub, MessageAnswer("Update Database", "Yes"))
+        OpenDatabase("ExpSymbolSaved")
+        OnUiThread(Sub()
+                       W.mnsViewExperimental.PerformClick()
+                       Assert.Equal("T=25" & Symbols, ExperimentalForm.txConExp.Text.TrimEnd())
                    End Sub)
     End Sub
 
@@ -281,6 +337,12 @@ Public Class ExperimentalJobsTests
         target = value
         Return True
     End Function
+
+    ''' <summary>A key with its modifiers pressed in the box, as the window's key handling gets it.</summary>
+    Private Shared Sub Press(ByVal Box As Control, ByVal keyData As Keys)
+        Dim Msg As Message = Message.Create(Box.Handle, &H100, New IntPtr(keyData And Keys.KeyCode), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box, New Object() {Msg, keyData})
+    End Sub
 
     Private Shared Sub Settle()
         For i As Integer = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
