@@ -92,6 +92,9 @@ Public Class ScriptTextBox
             ' The final paragraph end is left out: a one-line box shows the formula only (Mono shows the
             ' end as a glyph).
             txtTextBox.Rtf = If(m_RTFText Is Nothing, m_RTFText, System.Text.RegularExpressions.Regex.Replace(m_RTFText, "\\par\b(?=[^\\]*$)", ""))
+            ' The caret is placed again after the load: Mono's RichTextBox keeps the selection anchor on a line of the
+            ' replaced text, and a click then selected from it and failed the paint (IndexOutOfRangeException).
+            txtTextBox.Select(txtTextBox.TextLength, 0)
         End Set
     End Property
     ''' <summary>

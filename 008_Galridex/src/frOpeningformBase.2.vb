@@ -30,6 +30,18 @@ Partial Public Class frOpeningformBase
         PopulateForm(Tag, FormType.ReactantPageForm)
 
     End Sub
+    ''' <summary>
+    ''' Under Mono a click on the X of an inactive page activates the page first, and a DoEvents run by the Leave and
+    ''' Enter handlers of that activation takes the click's release, which closes the page; Mono then went on with the
+    ''' closed page (ObjectDisposedException, or InvalidOperationException from EnterControl's BeginInvoke) and the
+    ''' program ended. What it would still do with the closed page is dropped.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Try
+            MyBase.WndProc(m)
+        Catch When IsDisposed
+        End Try
+    End Sub
     Private Sub frOpeningformBase_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
         ReaProFormClosing = True

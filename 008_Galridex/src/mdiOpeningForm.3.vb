@@ -223,11 +223,16 @@ Partial Public Class mdiOpeningForm
 
     Private Sub mdiOpeningForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
-        CloseApplication()
+        ' Mono's Application.Exit, which it takes after an unhandled error, raises these events while it holds its
+        ' list of forms; an End there kept that lock from the forms finalized as the process ends, and the exit hung.
+        ' The close is taken once the events have returned.
+        e.Cancel = True
+        BeginInvoke(New MethodInvoker(AddressOf CloseApplication))
 
     End Sub
 
     Private Sub mdiOpeningForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.Cancel Then Exit Sub
 
         ' Pending edits are saved first, because the End that follows stops the process at once
         ' and no later code or events run.

@@ -116,27 +116,34 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As DbDataReader
-            Try
-                Return SqliteCommandFor().ExecuteReader(behavior)
-            Catch ex As SqliteException
-                Throw New OleDbException(ex.Message, ex)
-            End Try
+            ' As the SqlClient stand-in's: the SQLite command of a reader is disposed when the reader closes.
+            Using Cmd As SqliteCommand = SqliteCommandFor()
+                Try
+                    Return Cmd.ExecuteReader(behavior)
+                Catch ex As SqliteException
+                    Throw New OleDbException(ex.Message, ex)
+                End Try
+            End Using
         End Function
 
         Public Overrides Function ExecuteNonQuery() As Integer
-            Try
-                Return SqliteCommandFor().ExecuteNonQuery()
-            Catch ex As SqliteException
-                Throw New OleDbException(ex.Message, ex)
-            End Try
+            Using Cmd As SqliteCommand = SqliteCommandFor()
+                Try
+                    Return Cmd.ExecuteNonQuery()
+                Catch ex As SqliteException
+                    Throw New OleDbException(ex.Message, ex)
+                End Try
+            End Using
         End Function
 
         Public Overrides Function ExecuteScalar() As Object
-            Try
-                Return SqliteCommandFor().ExecuteScalar()
-            Catch ex As SqliteException
-                Throw New OleDbException(ex.Message, ex)
-            End Try
+            Using Cmd As SqliteCommand = SqliteCommandFor()
+                Try
+                    Return Cmd.ExecuteScalar()
+                Catch ex As SqliteException
+                    Throw New OleDbException(ex.Message, ex)
+                End Try
+            End Using
         End Function
 
     End Class

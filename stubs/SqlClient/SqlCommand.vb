@@ -157,12 +157,15 @@ Namespace Global.System.Data.SqlClient
         Public Shadows Function ExecuteReader(ByVal behavior As CommandBehavior) As SqlDataReader
             ' BACKUP and RESTORE return no rows.
             If RunBackupRestore("ExecuteReader") Then Return New SqlDataReader(New DataTable().CreateDataReader())
-            Dim Inner As SqliteCommand = MakeInner("ExecuteReader")
-            Try
-                Return New SqlDataReader(Inner.ExecuteReader(behavior))
-            Catch ex As SqliteException
-                Throw SqlException.FromSqlite(ex)
-            End Try
+            ' Disposed while its reader is open, the SQLite command is disposed when the reader closes (not left to the
+            ' finalizer thread, which then finalized its statements while the program used the database).
+            Using Inner As SqliteCommand = MakeInner("ExecuteReader")
+                Try
+                    Return New SqlDataReader(Inner.ExecuteReader(behavior))
+                Catch ex As SqliteException
+                    Throw SqlException.FromSqlite(ex)
+                End Try
+            End Using
         End Function
 
         Protected Overrides Function ExecuteDbDataReader(ByVal behavior As CommandBehavior) As DbDataReader

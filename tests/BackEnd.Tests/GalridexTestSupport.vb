@@ -216,14 +216,14 @@ Friend Module GalridexTestSupport
     End Sub
 
     ''' <summary>
-    ''' A left click on the box as Mono's X11 driver gives it: the press is handled while the release
-    ''' already waits in the queue, so a DoEvents run by the program's handlers takes the release first.
+    ''' A left click on the box (x pixels from its left) as Mono's X11 driver gives it: the press is handled while the
+    ''' release already waits in the queue, so a DoEvents run by the program's handlers takes the release first.
     ''' </summary>
-    Public Sub ClickBox(ByVal Box As Control)
+    Public Sub ClickBox(ByVal Box As Control, Optional ByVal x As Integer = 0)
         Dim Target As Control = Inner(Box)
         Dim WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Target.BeginInvoke(New MethodInvoker(Sub() WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H202, IntPtr.Zero, IntPtr.Zero)})))
-        WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H201, New IntPtr(1), IntPtr.Zero)})
+        Target.BeginInvoke(New MethodInvoker(Sub() WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H202, IntPtr.Zero, New IntPtr(x))})))
+        WndProc.Invoke(Target, New Object() {Message.Create(Target.Handle, &H201, New IntPtr(1), New IntPtr(x))})
         Application.DoEvents()
     End Sub
 

@@ -39,15 +39,24 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J37_FormulaSavedAndReloaded_ShowsOnlyItsText()
+    Public Sub J37_FormulaSavedAndReloaded_ShowsOnlyItsText_TakesAClickAndAnEdit()
         Dim Page As frOpeningformBase = NewReaction("RpReload")
         Answering(Sub()
-                      Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6")
+                      Row(Page.etbName1, "Bromobenzene") : Row(Page.stbEmpFormula1, "C6H5Br")
+                      Row(Page.etbName2, "Magnesium") : Row(Page.stbEmpFormula2, "Mg")
                       MainWindow().cmdUpdate.PerformClick()
                       MainWindow().mnsFileOpenDatabase.PerformClick()
                   End Sub, MessageAnswer("Update Database?", "Yes"), FormAnswer("OpenSQL_DB_Message", Sub(Dialog) ClickButton(Dialog, "OK")),
                   InputAnswer("Server Name", "."), InputAnswer("Database Name", "RpReload"))
-        Assert.Equal("C6H6", ReactantPages(0).stbEmpFormula1.Text)
+        Page = ReactantPages(0)
+        Assert.Equal("C6H5Br", Page.stbEmpFormula1.Text)
+        Answering(Sub()
+                      Page.Activate()
+                      ClickBox(Page.stbEmpFormula2, 100) ' after the text: Mono's paint failed on a stale selection anchor
+                      Assert.Equal(2, Page.stbEmpFormula2.SelectionStart)
+                      Row(Page.stbEmpFormula2, "MgCl2")
+                      Assert.Equal("95.21", Page.elbMWtRea2.Text)
+                  End Sub)
     End Sub
 
     <Fact>
@@ -152,6 +161,22 @@ Public Class ReactionPagesTests
                        ' Under X11 a box that keeps the capture takes the next click, meant for another box.
                        Assert.False(Inner(Page.stbEmpFormula1).Capture)
                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PageClosedByItsXWhileMonoActivatesIt_JustCloses()
+        NewReaction("RpClose")
+        Answering(Sub()
+                      Dim Page As ProductsFormBase = ProductPages(0)
+                      ReactantPages(0).Activate()
+                      ' A click on the X of the inactive page: Mono activates the page on the press (its title bar's
+                      ' WM_NCLBUTTONDOWN), and a DoEvents of the page's Enter handlers takes the release, which closes it.
+                      Page.BeginInvoke(New MethodInvoker(AddressOf Page.Close))
+                      Dim TitleBar As Point = Page.Parent.PointToScreen(New Point(Page.Left + 50, Page.Top + 8))
+                      GetType(Form).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Page, New Object() {Message.Create(Page.Handle, &HA1, New IntPtr(2), New IntPtr(TitleBar.X + (TitleBar.Y << 16)))})
+                      Application.DoEvents()
+                      Assert.Equal(0, ProductPages.Count)
+                  End Sub)
     End Sub
 
     <Fact>
