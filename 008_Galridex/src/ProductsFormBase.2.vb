@@ -56,6 +56,9 @@ Partial Public Class ProductsFormBase
             ' When the last remaining page closes, no page is left to remove, so the menu item is
             ' disabled.
             If ProductPages.Count = 1 Then MainForm.mnsViewRemoveProductsPage.Enabled = False
+            ' Mono leaves the main menu merged with a closed page's menu while other pages stay open, and cannot undo
+            ' that merge once the page is closed: the pages activated later kept this page's Edit items.
+            ToolStripManager.RevertMerge(MainForm.MainMenuStrip, mnsProducts)
             ' When RemoveProductPageFromMenu is set, RemoveProductPage is not called here. The
             ' flag is reset so the next close takes the normal removal path.
             If RemoveProductPageFromMenu = False Then

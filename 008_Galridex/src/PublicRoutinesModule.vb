@@ -261,6 +261,12 @@ Partial Module PublicRoutinesModule
                 End Try
             Case GalridexControlTypes.RTFBox        ' the write-up
                 If IsCopy Then CType(CurrentControl.ControlObject, RichTextBox).Copy() Else CType(CurrentControl.ControlObject, RichTextBox).Cut()
+            Case GalridexControlTypes.PictureBox    ' the Reaction and Graphic pages (Ctrl+C, Ctrl+X)
+                If TypeOf CurrentControl.ControlParentForm Is Graphic_Structure Then
+                    If IsCopy Then Graphic_Structure.mnsEditCopy_Click(Nothing, EventArgs.Empty) Else Graphic_Structure.mnsEditCut_Click(Nothing, EventArgs.Empty)
+                Else
+                    If IsCopy Then Graphic_Picture.mnsEditCopy_Click(Nothing, EventArgs.Empty) Else Graphic_Picture.mnsEditCut_Click(Nothing, EventArgs.Empty)
+                End If
         End Select
 
     End Sub
@@ -268,6 +274,11 @@ Partial Module PublicRoutinesModule
     Public Sub PasteRoutineGen()
 
         Dim TempIDA As IDataObject
+        ' The Reaction and Graphic pages take a picture (Ctrl+V).
+        If CurrentControl.ControlType = GalridexControlTypes.PictureBox Then
+            If TypeOf CurrentControl.ControlParentForm Is Graphic_Structure Then Graphic_Structure.mnsEditPaste_Click(Nothing, EventArgs.Empty) Else Graphic_Picture.mnsEditPaste_Click(Nothing, EventArgs.Empty)
+            Exit Sub
+        End If
         Try
             TempIDA = Clipboard.GetDataObject
         Catch ex As ExecutionEngineException ' Mono can't read another program's picture ("String conversion error")
@@ -293,8 +304,8 @@ Partial Module PublicRoutinesModule
                 Case GalridexControlTypes.TextBox
                     Dim TempText As TextBox = CurrentControl.ControlObject
                     TempText.SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
-                Case GalridexControlTypes.RTFBox
-                    CType(CurrentControl.ControlObject, RichTextBox).SelectedText = CStr(TempIDA.GetData(DataFormats.Text))
+                Case GalridexControlTypes.RTFBox        ' the Unicode text: Mono gives Text as Latin-1, so a copied beta came back as "?"
+                    CType(CurrentControl.ControlObject, RichTextBox).SelectedText = CStr(If(TempIDA.GetData(DataFormats.UnicodeText), TempIDA.GetData(DataFormats.Text)))
             End Select
 
         End If

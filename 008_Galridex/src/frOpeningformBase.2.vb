@@ -47,6 +47,9 @@ Partial Public Class frOpeningformBase
         ReaProFormClosing = True
 
         If CInt(Tag) = ReactantPages.Count Then
+            ' Mono leaves the main menu merged with a closed page's menu while other pages stay open, and cannot undo
+            ' that merge once the page is closed: the pages activated later kept this page's Edit items.
+            ToolStripManager.RevertMerge(MainForm.MainMenuStrip, mnsReactants)
 
             If ReactantPages.Count = 1 Then
                 MainForm.mnsViewRemoveReactantsPage.Enabled = False

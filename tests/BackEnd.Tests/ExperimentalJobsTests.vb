@@ -68,22 +68,49 @@ Public Class ExperimentalJobsTests
     End Sub
 
     <Fact>
-    Public Sub WriteUp_CtrlCCtrlVCopyAndPaste_EditMenuSelectAllAndCut()
+    Public Sub WriteUp_CtrlCCtrlVCopyAndPasteSymbols_EditMenuSelectAllAndCut()
         Dim W As mdiOpeningForm = MainWindow()
         OpenDatabase("ExpKeys") : AddRecord("ExpKeys")
         OnUiThread(Sub()
                        W.mnsViewExperimental.PerformClick()
                        Dim Box As TXTextControl.TextControl = ExperimentalForm.txConExp
-                       Box.Selection.Text = "Dried."
-                       Box.Select(0, 6)
+                       Box.Selection.Text = "Dried β."
+                       Box.Select(0, 8)
                        Press(Box, Keys.Control Or Keys.C)
-                       Box.Select(6, 0)
+                       Box.Select(8, 0)
                        Press(Box, Keys.Control Or Keys.V)
-                       Assert.Equal("Dried.Dried.", Box.Text.TrimEnd())
+                       Assert.Equal("Dried β.Dried β.", Box.Text.TrimEnd())
                        W.mnsSelectAll.PerformClick()
                        W.mnsEditCut.PerformClick()
                        Assert.Equal("", Box.Text.Trim())
-                       Assert.Equal("Dried.Dried.", Clipboard.GetText().TrimEnd())
+                       Assert.Equal("Dried β.Dried β.", Clipboard.GetText().TrimEnd())
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PicturePages_CtrlCOnTheGraphicPage_CtrlVOnTheReactionPage()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpPicKeys") : AddRecord("ExpPicKeys")
+        OnUiThread(Sub()
+                       W.mnsViewGraphic.PerformClick()
+                       Clipboard.SetDataObject(New DataObject(New Bitmap(25, 35)), True)
+                       GraphicPicForm.mnsEditPastePicture.PerformClick()
+                       Clipboard.Clear()
+                       Press(GraphicPicForm.picStructure, Keys.Control Or Keys.C)
+                       W.mnsViewReaction.PerformClick()
+                       Press(GraphicStrForm.picStructure, Keys.Control Or Keys.V)
+                       Assert.Equal(New Size(25, 35), GraphicStrForm.picStructure.Image.Size)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewReaction_AfterASecondDatabaseIsOpened_ShowsThePictureItems()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenNewRecord("ExpMenusFirst")
+        OpenNewRecord("ExpMenusSecond") ' closes the pages of the first, the product page active
+        OnUiThread(Sub()
+                       W.mnsViewReaction.PerformClick()
+                       Assert.True(W.mnsEdit.DropDownItems.Contains(GraphicStrForm.mnsEditCopyPicture))
                    End Sub)
     End Sub
 
