@@ -14,6 +14,13 @@ Public Class RepairGridView
     Private MoveDepth As Integer
 
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+        ' Deleting the current last row, Mono moves the cell onto the new-record row while the row is still in the grid
+        ' but no longer in the list (that added a record, and the cell was left on the deleted row, failing the next
+        ' focus change or move): the cell goes to the last row that stays.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso rowIndex > BindingContext(DataSource).Count Then
+            rowIndex = BindingContext(DataSource).Count - 1
+            If rowIndex < 0 Then columnIndex = -1
+        End If
         MoveDepth += 1
         Try
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)

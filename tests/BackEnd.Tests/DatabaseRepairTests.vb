@@ -205,6 +205,21 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
+    Public Sub LastRowDeleted_ThenAButtonTakesTheFocus_UpdateWritesTheDelete()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactionsGrid
+                       GetType(Control).GetField("show_focus_cues", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(form, True) ' as keys do
+                       Grid.Focus()
+                       Grid.CurrentCell = Grid.Rows(1).Cells(0)
+                       DeleteRow(Grid, 1)
+                       form.cmdUpdate.Focus()
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(0L, Execute("SELECT COUNT(*) FROM Reactions WHERE [Reaction Name] = 'Rxn B'", True))
+    End Sub
+
+    <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
         RunProgram(Sub(form)
