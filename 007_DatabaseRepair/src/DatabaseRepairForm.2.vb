@@ -87,6 +87,18 @@ Partial Public Class DatabaseRepairForm
     End Sub
 
     ''' <summary>
+    ''' Mono's Application.Exit, which it takes after an unhandled error, closes and disposes the forms while it holds
+    ''' its list of forms; a second error meanwhile ended the process there, and the exit hung on that lock. The program
+    ''' ends once Exit has returned.
+    ''' </summary>
+    Private Sub DatabaseRepairForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.ApplicationExitCall Then
+            e.Cancel = True
+            BeginInvoke(New MethodInvoker(Sub() mnsFileExit_Click(Me, EventArgs.Empty)))
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Handles opening a new database.
     ''' </summary>
     Private Sub mnsFileOpenDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnsFileOpenDatabase.Click

@@ -12,6 +12,7 @@ Public Class RepairGridView
     Inherits DataGridView
 
     Private MoveDepth As Integer
+    Private Shared ReadOnly NewRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
 
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
         ' Deleting the current last row, Mono moves the cell onto the new-record row while the row is still in the grid
@@ -21,6 +22,9 @@ Public Class RepairGridView
             rowIndex = BindingContext(DataSource).Count - 1
             If rowIndex < 0 Then columnIndex = -1
         End If
+        ' A move along the new-record row while it holds its added record: Mono cancels that record, takes the row out
+        ' and then enters a cell of the row it took out, which failed. The record stays, as on the other rows.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso CurrentCell.RowIndex = rowIndex AndAlso columnIndex <> CurrentCell.ColumnIndex AndAlso Not IsCurrentCellInEditMode Then NewRowEditing.SetValue(Me, False)
         MoveDepth += 1
         Try
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -31,6 +35,10 @@ Public Class RepairGridView
 
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
+            If BindingContext(DataSource).Count > NewRowIndex Then   ' a move along the row that holds its added record
+                NewRowEditing.SetValue(Me, True)
+                Return
+            End If
             If MoveDepth > 1 Then
                 BindingContext(DataSource).EndCurrentEdit()
                 Return

@@ -219,6 +219,44 @@ Public Class DatabaseRepairTests
         Assert.Equal(0L, Execute("SELECT COUNT(*) FROM Reactions WHERE [Reaction Name] = 'Rxn B'", True))
     End Sub
 
+    ' Presses a key on a grid, as its KeyDown (or its editing box's dialog key) does.
+    Private Shared Sub Press(ByVal grid As DataGridView, ByVal key As Keys)
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New KeyEventArgs(key)})
+    End Sub
+
+    ' Clicks a grid cell, as the mouse does.
+    Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As Integer)
+        Dim Cell As Rectangle = grid.GetCellDisplayRectangle(column, row, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Cell.X + 5, Cell.Y + 5, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub MovesAlongTheNewRecordRow_BeforeTypingAndAfterACommittedRow_KeepItsRecords()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgProductsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, Grid.NewRowIndex, 0)
+                       ClickCell(Grid, Grid.NewRowIndex, 2)
+                       Press(Grid, Keys.Home)
+                       For Each Typed As String In {"Lost reaction", "4", "Biphenyl", "2"}
+                           Grid.BeginEdit(True)
+                           Grid.EditingControl.Text = Typed
+                           Press(Grid, If(Typed = "2", Keys.Return, Keys.Tab))
+                       Next
+                       Press(Grid, Keys.Home)
+                       ClickCell(Grid, Grid.NewRowIndex, 2)
+                       Grid.BeginEdit(True)
+                       Grid.EditingControl.Text = "Naphthalene"
+                       Press(Grid, Keys.Tab)
+                       form.cmdUpdate.Focus()
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(5L, Execute("SELECT COUNT(*) FROM Products", True))
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Products WHERE [Reaction Name] = 'Lost reaction' AND [Prod Name] = 'Biphenyl'", True))
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Products WHERE [Prod Name] = 'Naphthalene'", True))
+    End Sub
+
     <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
