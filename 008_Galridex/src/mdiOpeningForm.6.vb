@@ -520,7 +520,7 @@ Partial Public Class mdiOpeningForm
         ' application exits. Metafiles are cloned and passed to ClipboardMetafileHelper with this
         ' form's handle. Any other image type copies nothing.
         If ScalableImage.GetType.Name = "Bitmap" Then
-            Clipboard.SetDataObject(ScalableImage, True)
+            Clipboard.SetDataObject(New DataObject(ScalableImage), True)
         ElseIf ScalableImage.GetType.Name = "Metafile" Then
             Dim SI As Imaging.Metafile = CType(ScalableImage, Imaging.Metafile)
             Dim tempmeta As Imaging.Metafile = CType(SI.Clone(), Imaging.Metafile)
@@ -539,7 +539,7 @@ Partial Public Class mdiOpeningForm
         ' application exits. Metafiles are cloned and passed to ClipboardMetafileHelper with this
         ' form's handle. Any other image type copies nothing.
         If ScalableImage.GetType.Name = "Bitmap" Then
-            Clipboard.SetDataObject(ScalableImage, True)
+            Clipboard.SetDataObject(New DataObject(ScalableImage), True)
         ElseIf ScalableImage.GetType.Name = "Metafile" Then
             Dim SI As Imaging.Metafile = CType(ScalableImage, Imaging.Metafile)
             Dim tempmeta As Imaging.Metafile = CType(SI.Clone(), Imaging.Metafile)

@@ -4,6 +4,26 @@ Imports Galridex
 ' Each test opens its own database through File > Open Database and adds a record to it.
 Public Class ExperimentalJobsTests
 
+    ' First of the class by name, so no picture page's copy has yet put a bitmap on the clipboard in this process (after
+    ' one, Mono's clipboard takes a bare bitmap too).
+    <Fact>
+    Public Sub AfterEditCopyGraphic_TheReactionPagePastesTheRecordsGraphic()
+        Dim W As mdiOpeningForm = MainWindow()
+        OpenDatabase("ExpCopyGraphic") : AddRecord("ExpCopyGraphic")
+        Using Graphic As New Bitmap(25, 35), Stream As New MemoryStream()
+            Graphic.Save(Stream, Imaging.ImageFormat.Bmp)
+            Sql("ExpCopyGraphic", "UPDATE Reactions SET Graphic_Picture = @p0", Stream.ToArray())
+        End Using
+        OpenDatabase("ExpCopyGraphic")
+        OnUiThread(Sub()
+                       Clipboard.Clear()
+                       W.mnsEditCopyGraphic.PerformClick()
+                       W.mnsViewReaction.PerformClick()
+                       GraphicStrForm.mnsEditPastePicture.PerformClick()
+                       Assert.Equal(New Size(25, 35), GraphicStrForm.picStructure.Image.Size)
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub ExperimentalPage_TextAndLiveFieldsAreSavedWithTheRecordAndShownAgain()
         Dim W As mdiOpeningForm = MainWindow()

@@ -249,14 +249,20 @@ Friend Module GalridexTestSupport
         Return Rows
     End Function
 
-    ''' <summary>Runs SQL on a database of the SQL Server stand-in (its SQLite file in the data folder); returns the first column.</summary>
-    Public Function Sql(ByVal name As String, ByVal text As String) As List(Of String)
+    ''' <summary>Runs SQL on a database of the SQL Server stand-in (its SQLite file in the data folder), values bound to @p0, @p1…; returns the first column.</summary>
+    Public Function Sql(ByVal name As String, ByVal text As String, ByVal ParamArray arguments() As Object) As List(Of String)
         Dim SqliteConnection As Type = Assembly.Load("Mono.Data.Sqlite, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756").GetType("Mono.Data.Sqlite.SqliteConnection")
         Dim Values As New List(Of String)
         Using Connection As Data.Common.DbConnection = CType(Activator.CreateInstance(SqliteConnection, "Data Source=" & Path.Combine(DataFolder, name & ".mdf")), Data.Common.DbConnection)
             Connection.Open()
             Using Command As Data.Common.DbCommand = Connection.CreateCommand()
                 Command.CommandText = text
+                For Each Argument As Object In arguments
+                    Dim Parameter As Data.Common.DbParameter = Command.CreateParameter()
+                    Parameter.ParameterName = "@p" & Command.Parameters.Count
+                    Parameter.Value = Argument
+                    Command.Parameters.Add(Parameter)
+                Next
                 Using Reader As Data.Common.DbDataReader = Command.ExecuteReader()
                     While Reader.Read()
                         Values.Add(Convert.ToString(Reader(0)))
