@@ -68,6 +68,7 @@ Partial Public Class mdiOpeningForm
                 ' The open moves to the last record through the binding source, so it is bound first.
                 ReactionsBindingSource1.DataSource = DataSetSQL_Reactions.Reactions
                 OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
+                If Not ReactionData.CannotOpenDatabase Then mnsFileSystemDefaults_Click(sender, e)
             End If
 
             UpdateFileNameList()

@@ -603,6 +603,7 @@ Partial Public Class mdiOpeningForm
         If ReactionData.CurrentDatabaseName = "No Database Selected" Then DataChanged = False : Exit Sub
 
         OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
+        If Not ReactionData.CannotOpenDatabase Then mnsFileSystemDefaults_Click(Nothing, Nothing)
 
         cmdRestore_Click(Nothing, Nothing)
     End Sub

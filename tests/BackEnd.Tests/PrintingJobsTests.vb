@@ -52,6 +52,25 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
+    Public Sub J15_PrintPreview_AfterAnOpenFromTheRecentList_HoldsTheRecord()
+        Dim W As mdiOpeningForm = NewRecord("PjRecent")
+        Try
+            ' The print options as a start holds them before any configuration is applied.
+            With ConfigurationValuesToSave
+                .PrintOrderNameDate = 0 : .PrintOrderGraphic_Structure = 0 : .PrintOrderReactants = 0
+                .PrintOrderProducts = 0 : .PrintOrderExperimental = 0 : .PrintOrderGraphic_OLE = 0
+            End With
+            Answering(Sub() W.mnsFileNameList1.PerformClick())
+            PreviewPages(W, Sub(P)
+                            End Sub)
+            Assert.StartsWith("PjRecent", W.rtbPrintLayout.Text)
+            Assert.Contains(vbLf & "1.  C6H6 ", W.rtbPrintLayout.Text)
+        Finally
+            PrintDefaults()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub J15_PreviewButtons_PrinterSetupAndEditPrint_TheEditedLayoutIsPreviewedAgain()
         Dim W As mdiOpeningForm = NewRecord("PjEdit")
         Dim Dialogs As New List(Of String)
