@@ -439,10 +439,11 @@ Partial Public Class mdiOpeningForm
 
         ChangingPosition = False
 
-        ' Both flags are reset whether or not the move took place, so a cancelled update does not
-        ' carry over to the next move.
+        ' The flags are reset whether or not the move took place, so a cancelled update does not
+        ' carry over to the next move and an edit of the record's boxes after it counts as a change.
         CancelUpdate = False
         DataChanged = False
+        MoveButtonClicked = False
 
     End Sub
 

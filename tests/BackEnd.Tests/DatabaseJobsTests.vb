@@ -168,6 +168,20 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
+    Public Sub J20_Navigate_WithNoReactantOrProductPage_AnEditOfTheRecordsBoxesIsSaved()
+        Dim Window As mdiOpeningForm = OpenWithRecords("J20NoPage", "One", "Two")
+        Run(Sub()
+                ReactantPages(0).Close()
+                ProductPages(0).Close()
+                Window.cmdMovePrev.PerformClick()
+                TypeInto(Window, Window.etbNotebookNumber, "NB-7")
+                Window.cmdUpdate.PerformClick()
+            End Sub, MessageLater("Update Database?", "Yes"))
+        Assert.Equal({"NB-7"}, Sql("J20NoPage", "SELECT [Notebook Number] FROM Reactions WHERE [Reaction Name] = 'One'"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
     Public Sub J21_GoToRecordNumber_RefusesANumberOutOfRange()
         Dim Window As mdiOpeningForm = OpenWithRecords("J21GoTo", "One", "Two", "Three")
         Messages.Clear()
