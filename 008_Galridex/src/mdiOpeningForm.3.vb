@@ -68,6 +68,7 @@ Partial Public Class mdiOpeningForm
                 ' The open moves to the last record through the binding source, so it is bound first.
                 ReactionsBindingSource1.DataSource = DataSetSQL_Reactions.Reactions
                 OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
+                If Not ReactionData.CannotOpenDatabase Then mnsFileSystemDefaults_Click(sender, e)
             End If
 
             UpdateFileNameList()
@@ -438,10 +439,11 @@ Partial Public Class mdiOpeningForm
 
         ChangingPosition = False
 
-        ' Both flags are reset whether or not the move took place, so a cancelled update does not
-        ' carry over to the next move.
+        ' The flags are reset whether or not the move took place, so a cancelled update does not
+        ' carry over to the next move and an edit of the record's boxes after it counts as a change.
         CancelUpdate = False
         DataChanged = False
+        MoveButtonClicked = False
 
     End Sub
 
