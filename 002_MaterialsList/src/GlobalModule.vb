@@ -548,8 +548,11 @@ Module GlobalModule
 
             ' The count is read after binding, so it reflects the filter.
             .lblNoOfItems.Text = CStr(.lstMatList.Items.Count)
-            ' As after an edit, rows an import overwrote reach the detail boxes.
+            ' As after an edit, rows an import overwrote reach the detail boxes. Mono's Refresh fills
+            ' the list again, which leaves a list of more than one item with no selected item; the
+            ' current row is selected again.
             CType(.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
+            .lstMatList.SelectedIndex = .BindingContext(FilteredMatListDataView).Position
         End With
 
     End Sub  '  ConnectMatList

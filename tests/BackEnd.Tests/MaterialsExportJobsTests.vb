@@ -80,6 +80,36 @@ Public Class MaterialsExportJobsTests
         Assert.Equal(New String() {"1|Ethanol|Ethanol|0.79"}, Sql(Name, "SELECT PrimaryKey || '|' || [Reactant Name] || '|' || [Alpha Reactant Name] || '|' || Density FROM [Materials List]"))
     End Sub
 
+    ''' <summary>
+    ''' Edit Material takes the material the list opens on, not clicked: in the list Use List fills
+    ''' with no name, and in the list of a name shown whole by View List All. Yes changes its row,
+    ''' which closing the list writes to the database.
+    ''' </summary>
+    <Theory>
+    <InlineData("")>
+    <InlineData("Benzene")>
+    Public Sub EditMaterial_OnTheItemTheListOpensOn_WritesItsRow(ByVal reactant As String)
+        Dim Name As String = NewDatabase("MatEditFirst" & reactant)
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        OpenDatabase(Name)
+        Dim Failure As Exception = Nothing
+        OnUiThread(Sub() EnterReactantName(reactant))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d) If reactant <> "" Then ClickButton(d, "cmdViewAll"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  FormAnswer("AddToMatListForm", Sub(d)
+                                                     d.Controls.Find("txtDensConcWt", True)(0).Text = "0.881"
+                                                     Try
+                                                         ClickButton(d, "cmdYes")
+                                                     Catch ex As Exception
+                                                         Failure = ex
+                                                         ClickButton(d, "cmdNo")
+                                                     End Try
+                                                 End Sub))
+        Assert.Null(Failure)
+        Assert.Equal(New String() {"Benzene|0.881", "Toluene|0.867"}, Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
+    End Sub
+
     <Fact>
     Public Sub Import_AddsTheOtherDatabasesMaterialsAndAsksBeforeOverwriting()
         Dim Source As String = NewDatabase("MatImportFrom")
