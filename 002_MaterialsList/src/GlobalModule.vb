@@ -441,8 +441,10 @@ Module GlobalModule
 
         End Try
         ' Mono's CurrencyManager does not push a changed current row to the detail boxes, which would
-        ' write their old text back when the list closes; Refresh pushes it.
+        ' write their old text back when the list closes; Refresh pushes it. As in ConnectMatList,
+        ' the current row is selected again in the list the refresh fills again.
         CType(GlobalMatListForm.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
+        GlobalMatListForm.lstMatList.SelectedIndex = GlobalMatListForm.BindingContext(FilteredMatListDataView).Position
 
     End Sub    '  UpdateMatListData()
 

@@ -82,8 +82,8 @@ Public Class MaterialsExportJobsTests
 
     ''' <summary>
     ''' Edit Material takes the material the list opens on, not clicked: in the list Use List fills
-    ''' with no name, and in the list of a name shown whole by View List All. Yes changes its row,
-    ''' which closing the list writes to the database.
+    ''' with no name, and in the list of a name shown whole by View List All; again after that edit.
+    ''' Yes changes its row, which closing the list writes to the database.
     ''' </summary>
     <Theory>
     <InlineData("")>
@@ -94,11 +94,13 @@ Public Class MaterialsExportJobsTests
         AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
         OpenDatabase(Name)
         Dim Failure As Exception = Nothing
+        Dim Edits As Integer = 0
         OnUiThread(Sub() EnterReactantName(reactant))
         Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
-                  MatListAnswer(Sub(d) If reactant <> "" Then ClickButton(d, "cmdViewAll"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  MatListAnswer(Sub(d) If reactant <> "" Then ClickButton(d, "cmdViewAll"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
                   FormAnswer("AddToMatListForm", Sub(d)
-                                                     d.Controls.Find("txtDensConcWt", True)(0).Text = "0.881"
+                                                     Edits += 1
+                                                     d.Controls.Find("txtDensConcWt", True)(0).Text = "0.88" & Edits
                                                      Try
                                                          ClickButton(d, "cmdYes")
                                                      Catch ex As Exception
@@ -107,7 +109,7 @@ Public Class MaterialsExportJobsTests
                                                      End Try
                                                  End Sub))
         Assert.Null(Failure)
-        Assert.Equal(New String() {"Benzene|0.881", "Toluene|0.867"}, Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
+        Assert.Equal(New String() {"Benzene|0.882", "Toluene|0.867"}, Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
     End Sub
 
     <Fact>
