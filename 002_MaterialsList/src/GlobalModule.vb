@@ -440,6 +440,10 @@ Module GlobalModule
         Catch SqlExceptionObject As Exception
 
         End Try
+        ' Mono's CurrencyManager begins an edit of the first item it shows, which a detail box's text
+        ' taken back into it opens and only a move of the selection ends; until then the row's change
+        ' stays proposed and the database's update passes it by, so the edit is ended here.
+        TempDataRow.EndEdit()
         ' Mono's CurrencyManager does not push a changed current row to the detail boxes, which would
         ' write their old text back when the list closes; Refresh pushes it. As in ConnectMatList,
         ' the current row is selected again in the list the refresh fills again.

@@ -81,9 +81,10 @@ Public Class MaterialsExportJobsTests
     End Sub
 
     ''' <summary>
-    ''' Edit Material takes the material the list opens on, not clicked: in the list Use List fills
-    ''' with no name, and in the list of a name shown whole by View List All; again after that edit.
-    ''' Yes changes its row, which closing the list writes to the database.
+    ''' Edit Material takes the material the list opens on, not clicked, once the name box has been
+    ''' left: in the list Use List fills with no name, and in the list of a name shown whole by View
+    ''' List All; again after that edit. Yes changes its row, which closing the list writes to the
+    ''' database.
     ''' </summary>
     <Theory>
     <InlineData("")>
@@ -97,7 +98,10 @@ Public Class MaterialsExportJobsTests
         Dim Edits As Integer = 0
         OnUiThread(Sub() EnterReactantName(reactant))
         Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
-                  MatListAnswer(Sub(d) If reactant <> "" Then ClickButton(d, "cmdViewAll"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  MatListAnswer(Sub(d)
+                                    Raise(d.Controls.Find("txtReaProName", True)(0), "OnValidating", New ComponentModel.CancelEventArgs())
+                                    If reactant <> "" Then ClickButton(d, "cmdViewAll")
+                                End Sub, Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
                   FormAnswer("AddToMatListForm", Sub(d)
                                                      Edits += 1
                                                      d.Controls.Find("txtDensConcWt", True)(0).Text = "0.88" & Edits
