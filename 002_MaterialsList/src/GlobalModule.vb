@@ -541,8 +541,11 @@ Module GlobalModule
 
                 Dim TempDV As New DataView(TempMatListDataTable)
                 ' Without a filter, FilteredMatListDataView is replaced by a new view over the
-                ' whole table, unless the detail boxes are bound to it already (after an import).
-                If .txtReaProName.DataBindings.Count = 0 Then FilteredMatListDataView = TempDV
+                ' whole table, unless the list shows it already (after an import, or View List All,
+                ' which drops its filter: Mono's cleared bindings of the detail boxes stay on it and
+                ' would take their text into another view's row).
+                If .lstMatList.DataSource Is Nothing Then FilteredMatListDataView = TempDV
+                FilteredMatListDataView.RowFilter = ""
                 FilteredMatListDataView.Sort = "Alpha Reactant Name"
 
                 .lstMatList.DataSource = FilteredMatListDataView       ' Sorted

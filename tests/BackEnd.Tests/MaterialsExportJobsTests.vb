@@ -116,6 +116,31 @@ Public Class MaterialsExportJobsTests
         Assert.Equal(New String() {"Benzene|0.882", "Toluene|0.867"}, Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
     End Sub
 
+    ''' <summary>
+    ''' After View List All another material is chosen and the name box left; the next list's first
+    ''' material, edited with Yes, keeps its own name.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewListAll_ThenAnotherMaterial_LeavesTheFilteredMaterialsName()
+        Dim Name As String = NewDatabase("MatViewAllPick")
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        OpenDatabase(Name)
+        OnUiThread(Sub() EnterReactantName("Benzene"))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d)
+                                    ClickButton(d, "cmdViewAll")
+                                    CType(d.Controls.Find("lstMatList", True)(0), ComboBox).SelectedIndex = 1
+                                    Raise(d.Controls.Find("txtReaProName", True)(0), "OnValidating", New ComponentModel.CancelEventArgs())
+                                    ClickButton(d, "cmdCancel")
+                                End Sub))
+        OnUiThread(Sub() EnterReactantName(""))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  FormAnswer("AddToMatListForm", Sub(d) ClickButton(d, "cmdYes")))
+        Assert.Equal(New String() {"Benzene|Benzene", "Toluene|Toluene"}, Sql(Name, "SELECT [Reactant Name] || '|' || [Alpha Reactant Name] FROM [Materials List] ORDER BY PrimaryKey"))
+    End Sub
+
     <Fact>
     Public Sub Import_AddsTheOtherDatabasesMaterialsAndAsksBeforeOverwriting()
         Dim Source As String = NewDatabase("MatImportFrom")
