@@ -429,6 +429,9 @@ Public Class MatListForm
             ' Only the first matching row is deleted when names repeat. The change stays in the
             ' DataSet until it is saved elsewhere.
             DeleteFromDataView(0).Delete()
+            ' As in ConnectMatList, Mono fills the list again with no selected item; the row now
+            ' current is selected again.
+            lstMatList.SelectedIndex = BindingContext(FilteredMatListDataView).Position
             MatListDataChanged = True
         End If
 

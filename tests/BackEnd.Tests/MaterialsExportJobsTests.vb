@@ -81,18 +81,20 @@ Public Class MaterialsExportJobsTests
     End Sub
 
     ''' <summary>
-    ''' Edit Material takes the material the list opens on, not clicked, once the name box has been
-    ''' left: in the list Use List fills with no name, and in the list of a name shown whole by View
-    ''' List All; again after that edit. Yes changes its row, which closing the list writes to the
-    ''' database.
+    ''' Edit Material takes the material the list shows, not clicked, once the name box has been
+    ''' left: in the list Use List fills with no name, in the list of a name shown whole by View
+    ''' List All, and after Delete; again after that edit. Yes changes its row, which closing the
+    ''' list writes to the database.
     ''' </summary>
     <Theory>
-    <InlineData("")>
-    <InlineData("Benzene")>
-    Public Sub EditMaterial_OnTheItemTheListOpensOn_WritesItsRow(ByVal reactant As String)
-        Dim Name As String = NewDatabase("MatEditFirst" & reactant)
+    <InlineData("", "", "Benzene|0.882,Toluene|0.867,Xylene|0.861")>
+    <InlineData("Benzene", "cmdViewAll", "Benzene|0.882,Toluene|0.867,Xylene|0.861")>
+    <InlineData("", "cmdDelete", "Toluene|0.882,Xylene|0.861")>
+    Public Sub EditMaterial_OnTheItemTheListShows_WritesItsRow(ByVal reactant As String, ByVal button As String, ByVal expected As String)
+        Dim Name As String = NewDatabase("MatEditFirst" & reactant & button)
         AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
         AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        AddMaterial(Name, 3, "Xylene", "0.861", 106.17)
         OpenDatabase(Name)
         Dim Failure As Exception = Nothing
         Dim Edits As Integer = 0
@@ -100,7 +102,7 @@ Public Class MaterialsExportJobsTests
         Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
                   MatListAnswer(Sub(d)
                                     Raise(d.Controls.Find("txtReaProName", True)(0), "OnValidating", New ComponentModel.CancelEventArgs())
-                                    If reactant <> "" Then ClickButton(d, "cmdViewAll")
+                                    If button <> "" Then ClickButton(d, button)
                                 End Sub, Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
                   FormAnswer("AddToMatListForm", Sub(d)
                                                      Edits += 1
@@ -113,7 +115,7 @@ Public Class MaterialsExportJobsTests
                                                      End Try
                                                  End Sub))
         Assert.Null(Failure)
-        Assert.Equal(New String() {"Benzene|0.882", "Toluene|0.867"}, Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
+        Assert.Equal(expected.Split(","c), Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
     End Sub
 
     ''' <summary>
