@@ -440,9 +440,15 @@ Module GlobalModule
         Catch SqlExceptionObject As Exception
 
         End Try
+        ' Mono's CurrencyManager begins an edit of the first item it shows, which a detail box's text
+        ' taken back into it opens and only a move of the selection ends; until then the row's change
+        ' stays proposed and the database's update passes it by, so the edit is ended here.
+        TempDataRow.EndEdit()
         ' Mono's CurrencyManager does not push a changed current row to the detail boxes, which would
-        ' write their old text back when the list closes; Refresh pushes it.
+        ' write their old text back when the list closes; Refresh pushes it. As in ConnectMatList,
+        ' the current row is selected again in the list the refresh fills again.
         CType(GlobalMatListForm.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
+        GlobalMatListForm.lstMatList.SelectedIndex = GlobalMatListForm.BindingContext(FilteredMatListDataView).Position
 
     End Sub    '  UpdateMatListData()
 
@@ -535,8 +541,11 @@ Module GlobalModule
 
                 Dim TempDV As New DataView(TempMatListDataTable)
                 ' Without a filter, FilteredMatListDataView is replaced by a new view over the
-                ' whole table, unless the detail boxes are bound to it already (after an import).
-                If .txtReaProName.DataBindings.Count = 0 Then FilteredMatListDataView = TempDV
+                ' whole table, unless the list shows it already (after an import, or View List All,
+                ' which drops its filter: Mono's cleared bindings of the detail boxes stay on it and
+                ' would take their text into another view's row).
+                If .lstMatList.DataSource Is Nothing Then FilteredMatListDataView = TempDV
+                FilteredMatListDataView.RowFilter = ""
                 FilteredMatListDataView.Sort = "Alpha Reactant Name"
 
                 .lstMatList.DataSource = FilteredMatListDataView       ' Sorted
@@ -548,8 +557,11 @@ Module GlobalModule
 
             ' The count is read after binding, so it reflects the filter.
             .lblNoOfItems.Text = CStr(.lstMatList.Items.Count)
-            ' As after an edit, rows an import overwrote reach the detail boxes.
+            ' As after an edit, rows an import overwrote reach the detail boxes. Mono's Refresh fills
+            ' the list again, which leaves a list of more than one item with no selected item; the
+            ' current row is selected again.
             CType(.BindingContext(FilteredMatListDataView), CurrencyManager).Refresh()
+            .lstMatList.SelectedIndex = .BindingContext(FilteredMatListDataView).Position
         End With
 
     End Sub  '  ConnectMatList

@@ -80,6 +80,69 @@ Public Class MaterialsExportJobsTests
         Assert.Equal(New String() {"1|Ethanol|Ethanol|0.79"}, Sql(Name, "SELECT PrimaryKey || '|' || [Reactant Name] || '|' || [Alpha Reactant Name] || '|' || Density FROM [Materials List]"))
     End Sub
 
+    ''' <summary>
+    ''' Edit Material takes the material the list shows, not clicked, once the name box has been
+    ''' left: in the list Use List fills with no name, in the list of a name shown whole by View
+    ''' List All, and after Delete; again after that edit. Yes changes its row, which closing the
+    ''' list writes to the database.
+    ''' </summary>
+    <Theory>
+    <InlineData("", "", "Benzene|0.882,Toluene|0.867,Xylene|0.861")>
+    <InlineData("Benzene", "cmdViewAll", "Benzene|0.882,Toluene|0.867,Xylene|0.861")>
+    <InlineData("", "cmdDelete", "Toluene|0.882,Xylene|0.861")>
+    Public Sub EditMaterial_OnTheItemTheListShows_WritesItsRow(ByVal reactant As String, ByVal button As String, ByVal expected As String)
+        Dim Name As String = NewDatabase("MatEditFirst" & reactant & button)
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        AddMaterial(Name, 3, "Xylene", "0.861", 106.17)
+        OpenDatabase(Name)
+        Dim Failure As Exception = Nothing
+        Dim Edits As Integer = 0
+        OnUiThread(Sub() EnterReactantName(reactant))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d)
+                                    Raise(d.Controls.Find("txtReaProName", True)(0), "OnValidating", New ComponentModel.CancelEventArgs())
+                                    If button <> "" Then ClickButton(d, button)
+                                End Sub, Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  FormAnswer("AddToMatListForm", Sub(d)
+                                                     Edits += 1
+                                                     d.Controls.Find("txtDensConcWt", True)(0).Text = "0.88" & Edits
+                                                     Try
+                                                         ClickButton(d, "cmdYes")
+                                                     Catch ex As Exception
+                                                         Failure = ex
+                                                         ClickButton(d, "cmdNo")
+                                                     End Try
+                                                 End Sub))
+        Assert.Null(Failure)
+        Assert.Equal(expected.Split(","c), Sql(Name, "SELECT [Reactant Name] || '|' || Density FROM [Materials List] ORDER BY PrimaryKey"))
+    End Sub
+
+    ''' <summary>
+    ''' After View List All another material is chosen and the name box left; the next list's first
+    ''' material, edited with Yes, keeps its own name.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewListAll_ThenAnotherMaterial_LeavesTheFilteredMaterialsName()
+        Dim Name As String = NewDatabase("MatViewAllPick")
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        OpenDatabase(Name)
+        OnUiThread(Sub() EnterReactantName("Benzene"))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d)
+                                    ClickButton(d, "cmdViewAll")
+                                    CType(d.Controls.Find("lstMatList", True)(0), ComboBox).SelectedIndex = 1
+                                    Raise(d.Controls.Find("txtReaProName", True)(0), "OnValidating", New ComponentModel.CancelEventArgs())
+                                    ClickButton(d, "cmdCancel")
+                                End Sub))
+        OnUiThread(Sub() EnterReactantName(""))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  FormAnswer("AddToMatListForm", Sub(d) ClickButton(d, "cmdYes")))
+        Assert.Equal(New String() {"Benzene|Benzene", "Toluene|Toluene"}, Sql(Name, "SELECT [Reactant Name] || '|' || [Alpha Reactant Name] FROM [Materials List] ORDER BY PrimaryKey"))
+    End Sub
+
     <Fact>
     Public Sub Import_AddsTheOtherDatabasesMaterialsAndAsksBeforeOverwriting()
         Dim Source As String = NewDatabase("MatImportFrom")
