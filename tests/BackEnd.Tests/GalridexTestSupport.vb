@@ -292,7 +292,25 @@ End Module
 Friend Class GalridexTestResetAttribute
     Inherits Xunit.Sdk.BeforeAfterTestAttribute
 
+    Private Shared Watchdog As Threading.Timer
+
+    ' A test still running after five minutes (the longest takes seconds) waits on a dialog no answer closes, or the
+    ' like: the run ends there, naming the test and its open forms, rather than hanging.
+    Public Overrides Sub Before(ByVal methodUnderTest As MethodInfo)
+        Dim Name As String = methodUnderTest.DeclaringType.Name & "." & methodUnderTest.Name
+        Watchdog = New Threading.Timer(Sub(state)
+                                           Dim Forms As String = ""
+                                           Try
+                                               Forms = String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name & " " & f.Name & " (" & MessageText(f) & ")"))
+                                           Catch
+                                           End Try
+                                           Console.Error.WriteLine("Hung test: " & Name & "; open forms: " & Forms)
+                                           Environment.FailFast("Hung test: " & Name)
+                                       End Sub, Nothing, 300000, Threading.Timeout.Infinite)
+    End Sub
+
     Public Overrides Sub After(ByVal methodUnderTest As MethodInfo)
+        Watchdog.Dispose()
         If Not Application.OpenForms.OfType(Of Galridex.mdiOpeningForm)().Any() Then Return
         Galridex.PublicVariablesModule.DataChanged = False
         Galridex.PublicVariablesModule.ReactionNameChanged = False
