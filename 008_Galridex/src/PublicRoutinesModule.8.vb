@@ -494,7 +494,7 @@ Partial Module PublicRoutinesModule
 
                     ' An invalid date is reported and cleared, so the row gets no date and
                     ' DateValue becomes Nothing.
-                    If Not IsDate(.txtDateFormated.Text) Or .txtDateFormated.Text < "1/1/1800" Then
+                    If Not IsDate(.txtDateFormated.Text) OrElse CDate(.txtDateFormated.Text) < #1/1/1800# Then
                         Dim message As String
 
                         message = "Enter a valid date in the Date box"

@@ -182,6 +182,22 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
+    Public Sub J23_Update_KeepsADateWithLeadingZerosAndRefusesNoDate()
+        Dim Window As mdiOpeningForm = OpenWithRecords("J23Date", "One", "Two")
+        Messages.Clear()
+        For Each Typed As String In {"03/01/2026", "abc"}
+            Run(Sub()
+                    If Typed = "abc" Then Window.cmdMovePrev.PerformClick()
+                    Window.txtDateFormated.Text = Typed
+                    Window.cmdUpdate.PerformClick()
+                End Sub, MessageLater("Update Database?", "Yes"), MessageLater("Enter a valid date", "OK"))
+        Next
+        Assert.Equal({"One ", "Two 2026-03-01 00:00:00"}, Sql("J23Date", "SELECT [Reaction Name] || ' ' || IFNULL([Date], '') FROM Reactions ORDER BY PrimaryKey"))
+        Assert.Equal({"Update Database?", "Update Database?", "Enter a valid date in the Date box"}, Messages)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
     Public Sub J21_GoToRecordNumber_RefusesANumberOutOfRange()
         Dim Window As mdiOpeningForm = OpenWithRecords("J21GoTo", "One", "Two", "Three")
         Messages.Clear()
