@@ -324,8 +324,10 @@ Module GlobalModule
             Dim HighestPrimaryKey As Integer = 0
             Try
                 For Each Row As DataRow In MatListDataSet.Tables("Materials List").Rows
-                    If HighestPrimaryKey < Row("PrimaryKey") Then
-                        HighestPrimaryKey = CInt(Row("PrimaryKey"))     ' Update HighestPrimaryKey
+                    ' A deleted row's key is read from its original values.
+                    Dim Version As DataRowVersion = If(Row.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Default)
+                    If HighestPrimaryKey < Row("PrimaryKey", Version) Then
+                        HighestPrimaryKey = CInt(Row("PrimaryKey", Version))     ' Update HighestPrimaryKey
                     End If
                 Next
 

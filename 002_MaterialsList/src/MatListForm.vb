@@ -372,6 +372,12 @@ Public Class MatListForm
         EditButtonClicked = True
         NewFormType = AddToMatListFormType.EditMaterial
         MatListUpdate_Type = MatListUpdateType.EditMaterial
+        ' After a Delete or an Add the values can be another material's (a Delete leaves the position, which
+        ' Mono's formula box does not report, and an Add leaves them those of the added material): they are
+        ' taken again from the material the list shows.
+        ReaProNameProp = txtReaProName.Text : EmpFormulaRTFProp = stbMolFormula.RTF
+        lblMoleWt_TextChanged(sender, e) : lblDensConcWt_TextChanged(sender, e) : lblDensOfSol_TextChanged(sender, e)
+        lblMP_TextChanged(sender, e) : lblBP_TextChanged(sender, e) : lblPress_TextChanged(sender, e) : txtMiscInfo_TextChanged(sender, e)
 
         ReaProNameChangedTo = ReaProNameProp
         OldReaProNameProp = ReaProNameProp

@@ -143,6 +143,52 @@ Public Class MaterialsExportJobsTests
         Assert.Equal(New String() {"Benzene|Benzene", "Toluene|Toluene"}, Sql(Name, "SELECT [Reactant Name] || '|' || [Alpha Reactant Name] FROM [Materials List] ORDER BY PrimaryKey"))
     End Sub
 
+    ''' <summary>
+    ''' Methanol deleted, Edit Material on Toluene, then shown, and Yes; then Add Material NaCl and again
+    ''' Edit Material on Toluene and Yes. Toluene keeps its own formula, weight and density, and the
+    ''' Delete and the Add reach the database when the list closes.
+    ''' </summary>
+    <Fact>
+    Public Sub EditMaterial_AfterADeleteAndAnAdd_WritesTheShownMaterialsOwnValues()
+        Dim Name As String = NewDatabase("MatDeleteAdd")
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11, "C6H6")
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14, "C7H8")
+        AddMaterial(Name, 3, "Methanol", "0.791", 32.04, "CH4O")
+        OpenDatabase(Name)
+        Dim Failure As Exception = Nothing
+        OnUiThread(Sub() EnterReactantName(""))
+        Answering(Sub() MainWindow().mnsMaterialsUseList.PerformClick(),
+                  MatListAnswer(Sub(d)
+                                    CType(d.Controls.Find("lstMatList", True)(0), ComboBox).SelectedIndex = 1
+                                    ClickButton(d, "cmdDelete")
+                                End Sub, Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdAdd"), Sub(d) ClickButton(d, "cmdEdit"), Sub(d) ClickButton(d, "cmdCancel")),
+                  FormAnswer("AddToMatListForm", Sub(d)
+                                                     Try
+                                                         If d.Text = "Add Material" Then
+                                                             EnterBox(d.Controls.Find("txtReaProName", True)(0))
+                                                             d.Controls.Find("txtReaProName", True)(0).Text = "NaCl"
+                                                             LeaveBox(d.Controls.Find("txtReaProName", True)(0))
+                                                             Dim Formula As ScriptTextBox.ScriptTextBox = CType(d.Controls.Find("stbMoleFormula", True)(0), ScriptTextBox.ScriptTextBox)
+                                                             Formula.Text = "NaCl"
+                                                             LeaveBox(Formula)
+                                                             d.Controls.Find("txtDensConcWt", True)(0).Text = "2.165"
+                                                             ClickButton(d, "cmdRefreshDisplay")
+                                                         End If
+                                                         ClickButton(d, "cmdYes")
+                                                     Catch ex As Exception
+                                                         Failure = ex
+                                                         ClickButton(d, "cmdNo")
+                                                     End Try
+                                                 End Sub))
+        Assert.Null(Failure)
+        Dim Rows As New List(Of String)
+        For Each Row As String In Sql(Name, "SELECT [Alpha Reactant Name] || '|' || IFNULL([Mole Weight], '') || '|' || IFNULL(Density, '') || '|' || IFNULL([Emp FormulaRTF], '') FROM [Materials List] ORDER BY PrimaryKey")
+            Dim Parts() As String = Row.Split("|"c)
+            Rows.Add(String.Join("|", Parts(0), Parts(1), Parts(2), New RichTextBox With {.Rtf = Parts(3)}.Text.Trim()))
+        Next
+        Assert.Equal(New String() {"Benzene|78.11|0.876|C6H6", "Toluene|92.14|0.867|C7H8", "NaCl|58.44|2.165|NaCl"}, Rows)
+    End Sub
+
     <Fact>
     Public Sub Import_AddsTheOtherDatabasesMaterialsAndAsksBeforeOverwriting()
         Dim Source As String = NewDatabase("MatImportFrom")
@@ -352,9 +398,10 @@ Public Class MaterialsExportJobsTests
                End Function
     End Function
 
-    Private Shared Sub AddMaterial(ByVal name As String, ByVal key As Integer, ByVal material As String, ByVal density As String, ByVal moleWeight As Double)
+    Private Shared Sub AddMaterial(ByVal name As String, ByVal key As Integer, ByVal material As String, ByVal density As String, ByVal moleWeight As Double, Optional ByVal formula As String = "")
         Sql(name, "INSERT INTO [Materials List] (PrimaryKey, [Reactant Name], [Alpha Reactant Name], [Emp FormulaRTF], Density, [Dens Conc Wt], [Mole Weight]) VALUES (" &
-            key & ", '" & material & "', '" & material & "', '', '" & density & "', 0, " & moleWeight.ToString(Globalization.CultureInfo.InvariantCulture) & ")")
+            key & ", '" & material & "', '" & material & "', @p0, '" & density & "', 0, " & moleWeight.ToString(Globalization.CultureInfo.InvariantCulture) & ")",
+            If(formula = "", "", New RichTextBox With {.Text = formula}.Rtf))
     End Sub
 
 #End Region
