@@ -25,6 +25,10 @@ Public Class RepairGridView
         ' A move along the new-record row while it holds its added record: Mono cancels that record, takes the row out
         ' and then enters a cell of the row it took out, which failed. The record stays, as on the other rows.
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso CurrentCell.RowIndex = rowIndex AndAlso columnIndex <> CurrentCell.ColumnIndex AndAlso Not IsCurrentCellInEditMode Then NewRowEditing.SetValue(Me, False)
+        ' The cell leaves the new-record row that holds its added record while the delete of another row is under way (the
+        ' grid still shows that row): Mono cancelled the record at the position the delete had moved, another one, so a
+        ' later move added the record to the table (the last row deleted, it took out a wrong row). It is cancelled first.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me)) AndAlso NewRowIndex = BindingContext(DataSource).Count AndAlso NewRowIndex > 0 AndAlso CType(DataSource, DataView)(NewRowIndex - 1).IsNew Then CType(DataSource, DataView)(NewRowIndex - 1).CancelEdit()
         MoveDepth += 1
         Try
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)

@@ -258,6 +258,21 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
+    Public Sub NewRecordRowWithNothingTyped_ThenAnotherRowDeleted_AddsNoRecord()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactionsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, Grid.NewRowIndex, 0)
+                       ClickCell(Grid, 0, -1)   ' the first row's header
+                       Press(Grid, Keys.Delete)
+                       Assert.Equal(2, Grid.RowCount)
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Reactions", True))
+    End Sub
+
+    <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
         RunProgram(Sub(form)
