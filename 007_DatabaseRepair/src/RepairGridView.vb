@@ -12,6 +12,7 @@ Public Class RepairGridView
     Inherits DataGridView
 
     Private MoveDepth As Integer
+    Private RefusedOnNewRow As Boolean
     Private Shared ReadOnly NewRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
 
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
@@ -51,6 +52,25 @@ Public Class RepairGridView
         End If
         MyBase.OnUserAddedRow(e)
     End Sub
+
+    ' A value refused on the new-record row that holds its added record: Mono's EndEdit then ends the record's edit all
+    ' the same, which added it empty to the table. The grid finds no currency manager for that step (its next look at
+    ' BindingContext), so the record stays open, as a row does on the other lines.
+    Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+        MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+        RefusedOnNewRow = Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me))
+    End Sub
+
+    Public Overrides Property BindingContext As BindingContext
+        Get
+            If Not RefusedOnNewRow Then Return MyBase.BindingContext
+            RefusedOnNewRow = False
+            Return Nothing
+        End Get
+        Set(ByVal value As BindingContext)
+            MyBase.BindingContext = value
+        End Set
+    End Property
 
 End Class
 

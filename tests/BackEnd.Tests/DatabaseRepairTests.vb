@@ -273,6 +273,25 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
+    Public Sub TextRefusedInAnIntegerCellOfTheNewRecordRow_AddsNoRecord_AndTheRowTakesAValueAfter()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactionsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, Grid.NewRowIndex, 1)   ' Reaction No
+                       Grid.BeginEdit(True)
+                       Grid.EditingControl.Text = "Rxn C"
+                       Press(Grid, Keys.Tab)
+                       form.mnsFileUpdateDatabase.PerformClick()
+                       Assert.Equal(2L, Execute("SELECT COUNT(*) FROM Reactions", True))
+                       Grid.EditingControl.Text = "3"
+                       Press(Grid, Keys.Tab)
+                       form.mnsFileUpdateDatabase.PerformClick()
+                   End Sub)
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Reactions WHERE [Reaction No] = 3", True))
+    End Sub
+
+    <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
         RunProgram(Sub(form)
