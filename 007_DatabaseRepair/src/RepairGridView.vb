@@ -30,6 +30,9 @@ Public Class RepairGridView
         ' grid still shows that row): Mono cancelled the record at the position the delete had moved, another one, so a
         ' later move added the record to the table (the last row deleted, it took out a wrong row). It is cancelled first.
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me)) AndAlso NewRowIndex = BindingContext(DataSource).Count AndAlso NewRowIndex > 0 AndAlso CType(DataSource, DataView)(NewRowIndex - 1).IsNew Then CType(DataSource, DataView)(NewRowIndex - 1).CancelEdit()
+        ' A click on the new-record row's current cell opened its editor, and leaving it untouched added the record to the
+        ' table (empty strings). The editor opens on the first key typed instead, which Mono then passes on to it.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso CurrentCell.RowIndex = rowIndex AndAlso CurrentCell.ColumnIndex = columnIndex Then throughMouseClick = False
         MoveDepth += 1
         Try
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)

@@ -258,12 +258,13 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
-    Public Sub NewRecordRowWithNothingTyped_ThenAnotherRowDeleted_AddsNoRecord()
+    Public Sub NewRecordRowClickedTwiceWithNothingTyped_ThenAnotherRowDeleted_AddsNoRecord()
         QueueOpenAtStart()
         RunProgram(Sub(form)
                        Dim Grid As DataGridView = form.dbgReactionsGrid
                        Grid.Focus()
                        ClickCell(Grid, Grid.NewRowIndex, 0)
+                       ClickCell(Grid, Grid.NewRowIndex, 0)   ' its current cell again
                        ClickCell(Grid, 0, -1)   ' the first row's header
                        Press(Grid, Keys.Delete)
                        Assert.Equal(2, Grid.RowCount)
