@@ -27,8 +27,8 @@ Public Class RepairGridView
         ' and then enters a cell of the row it took out, which failed. The record stays, as on the other rows.
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso CurrentCell.RowIndex = rowIndex AndAlso columnIndex <> CurrentCell.ColumnIndex AndAlso Not IsCurrentCellInEditMode Then NewRowEditing.SetValue(Me, False)
         ' The cell leaves the new-record row that holds its added record while the delete of another row is under way (the
-        ' grid still shows that row): Mono cancelled the record at the position the delete had moved, another one, so a
-        ' later move added the record to the table (the last row deleted, it took out a wrong row). It is cancelled first.
+        ' grid still shows that row): Mono cancelled the record at the position the delete had moved, another one, so a later
+        ' move added the record to the table, or (the last row deleted) took a wrong row out of the grid. It is cancelled first.
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me)) AndAlso NewRowIndex = BindingContext(DataSource).Count AndAlso NewRowIndex > 0 AndAlso CType(DataSource, DataView)(NewRowIndex - 1).IsNew Then CType(DataSource, DataView)(NewRowIndex - 1).CancelEdit()
         ' A click on the new-record row's current cell opened its editor, and leaving it untouched added the record to the
         ' table (empty strings). The editor opens on the first key typed instead, which Mono then passes on to it.
@@ -58,10 +58,10 @@ Public Class RepairGridView
 
     ' A value refused on the new-record row that holds its added record: Mono's EndEdit then ends the record's edit all
     ' the same, which added it empty to the table. The grid finds no currency manager for that step (its next look at
-    ' BindingContext), so the record stays open, as a row does on the other lines.
+    ' BindingContext): the record stays open, the cell in its editor as on the other rows.
     Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
         MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
-        RefusedOnNewRow = Type.GetType("Mono.Runtime") IsNot Nothing AndAlso e.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me))
+        RefusedOnNewRow = Type.GetType("Mono.Runtime") IsNot Nothing AndAlso DataSource IsNot Nothing AndAlso e.RowIndex = NewRowIndex AndAlso CBool(NewRowEditing.GetValue(Me))
     End Sub
 
     Public Overrides Property BindingContext As BindingContext
