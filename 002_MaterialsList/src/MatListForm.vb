@@ -372,12 +372,6 @@ Public Class MatListForm
         EditButtonClicked = True
         NewFormType = AddToMatListFormType.EditMaterial
         MatListUpdate_Type = MatListUpdateType.EditMaterial
-        ' After a Delete or an Add the values can be another material's (a Delete leaves the position, which
-        ' Mono's formula box does not report, and an Add leaves them those of the added material): they are
-        ' taken again from the material the list shows.
-        ReaProNameProp = txtReaProName.Text : EmpFormulaRTFProp = stbMolFormula.RTF
-        lblMoleWt_TextChanged(sender, e) : lblDensConcWt_TextChanged(sender, e) : lblDensOfSol_TextChanged(sender, e)
-        lblMP_TextChanged(sender, e) : lblBP_TextChanged(sender, e) : lblPress_TextChanged(sender, e) : txtMiscInfo_TextChanged(sender, e)
 
         ReaProNameChangedTo = ReaProNameProp
         OldReaProNameProp = ReaProNameProp
@@ -408,8 +402,9 @@ Public Class MatListForm
         'Show the EditForm
         EditForm.ShowDialog()
 
-        ' After the dialog closes, the name is taken back from the currently bound row.
-        ReaProNameProp = txtReaProName.Text
+        ' After the dialog closes, the values are taken back from the currently bound row (its Yes left them
+        ' those of the added material).
+        TakeShownValues()
         AddForm = Nothing
 
     End Sub
@@ -438,9 +433,21 @@ Public Class MatListForm
             ' As in ConnectMatList, Mono fills the list again with no selected item; the row now
             ' current is selected again.
             lstMatList.SelectedIndex = BindingContext(FilteredMatListDataView).Position
+            TakeShownValues()
             MatListDataChanged = True
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Takes the values of the material the list shows from its bound boxes again: after a Delete the next
+    ''' material takes the same position (Mono's formula box reports no change there), and the Add dialog's
+    ''' Yes leaves them those of the added material.
+    ''' </summary>
+    Private Sub TakeShownValues()
+        ReaProNameProp = txtReaProName.Text : EmpFormulaRTFProp = stbMolFormula.RTF
+        lblMoleWt_TextChanged(Me, EventArgs.Empty) : lblDensConcWt_TextChanged(Me, EventArgs.Empty) : lblDensOfSol_TextChanged(Me, EventArgs.Empty)
+        lblMP_TextChanged(Me, EventArgs.Empty) : lblBP_TextChanged(Me, EventArgs.Empty) : lblPress_TextChanged(Me, EventArgs.Empty) : txtMiscInfo_TextChanged(Me, EventArgs.Empty)
     End Sub
 
     Private Sub cmdViewAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdViewAll.Click
