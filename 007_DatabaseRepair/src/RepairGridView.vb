@@ -23,6 +23,7 @@ Public Class RepairGridView
             rowIndex = BindingContext(DataSource).Count - 1
             If rowIndex < 0 Then columnIndex = -1
         End If
+        If CancelUntouchedNewRowEditor() Then Focus()
         ' A move along the new-record row while it holds its added record: Mono cancels that record, takes the row out
         ' and then enters a cell of the row it took out, which failed. The record stays, as on the other rows.
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex = NewRowIndex AndAlso CurrentCell.RowIndex = rowIndex AndAlso columnIndex <> CurrentCell.ColumnIndex AndAlso Not IsCurrentCellInEditMode Then NewRowEditing.SetValue(Me, False)
@@ -55,6 +56,33 @@ Public Class RepairGridView
         End If
         MyBase.OnUserAddedRow(e)
     End Sub
+
+    ' F2 opens the editor of a cell of the new-record row, and Mono's EndEdit commits even an untouched editor, which kept
+    ' the record added there (empty strings). Before a move of the cell, a click, Return or the focus ends it, an untouched
+    ' editor there is cancelled with the record nothing was typed into, as after a click. CancelEdit leaves the focus in
+    ' the editor it takes out, so after a move or Return the grid takes it back.
+    Private Function CancelUntouchedNewRowEditor() As Boolean
+        If Type.GetType("Mono.Runtime") Is Nothing OrElse Not IsCurrentCellInEditMode OrElse CurrentCell.RowIndex <> NewRowIndex OrElse Not CBool(NewRowEditing.GetValue(Me)) OrElse CType(EditingControl, IDataGridViewEditingControl).EditingControlValueChanged Then Return False
+        Return CancelEdit()
+    End Function
+
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        CancelUntouchedNewRowEditor()
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+        CancelUntouchedNewRowEditor()
+        MyBase.OnLeave(e)
+    End Sub
+
+    ' Escape in a cell's editor: Mono's CancelEdit takes the editor out of the grid but leaves the focus in it, so no key
+    ' reached the program again. The grid takes the focus back, as at the end of an edit. Return: see above.
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+        If e.KeyCode = Keys.Return AndAlso CancelUntouchedNewRowEditor() Then Focus()
+        ProcessDataGridViewKey = MyBase.ProcessDataGridViewKey(e)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso ProcessDataGridViewKey AndAlso e.KeyCode = Keys.Escape Then Focus()   ' an edit was cancelled
+    End Function
 
     ' A value refused on the new-record row that holds its added record: Mono's EndEdit then ends the record's edit all
     ' the same, which added it empty to the table. The grid finds no currency manager for that step (its next look at

@@ -230,6 +230,15 @@ Public Class DatabaseRepairTests
         GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Cell.X + 5, Cell.Y + 5, 0)})
     End Sub
 
+    ' Types characters as the keyboard does: each goes to the control that holds the focus (Mono's XplatUI.GetFocus).
+    Private Shared Sub TypeKeys(ByVal text As String)
+        Dim GetFocus As MethodInfo = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("GetFocus", BindingFlags.Static Or BindingFlags.NonPublic)
+        For Each Typed As Char In text
+            Dim Focused As Control = Control.FromHandle(CType(GetFocus.Invoke(Nothing, Nothing), IntPtr))
+            GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Focused, New Object() {Message.Create(Focused.Handle, &H102, New IntPtr(AscW(Typed)), IntPtr.Zero)})
+        Next
+    End Sub
+
     <Fact>
     Public Sub MovesAlongTheNewRecordRow_BeforeTypingAndAfterACommittedRow_KeepItsRecords()
         QueueOpenAtStart()
@@ -290,6 +299,47 @@ Public Class DatabaseRepairTests
                        form.mnsFileUpdateDatabase.PerformClick()
                    End Sub)
         Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Reactions WHERE [Reaction No] = 3", True))
+    End Sub
+
+    <Fact>
+    Public Sub F2OnTheNewRecordRow_LeftUntouchedByAClickAKeyOrTheFocus_AddsNoRecord()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactionsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, Grid.NewRowIndex, 2)   ' Subject
+                       Press(Grid, Keys.F2)
+                       ClickCell(Grid, 1, 2)   ' a click
+                       ClickCell(Grid, Grid.NewRowIndex, 0)
+                       Press(Grid, Keys.F2)
+                       Press(Grid, Keys.Up)   ' a move
+                       ClickCell(Grid, Grid.NewRowIndex, 0)
+                       Press(Grid, Keys.F2)
+                       Press(Grid, Keys.Return)
+                       Press(Grid, Keys.F2)
+                       form.cmdUpdate.Focus()   ' the focus leaves
+                       ClickCell(Grid, 0, 0)
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal(2L, Execute("SELECT COUNT(*) FROM Reactions", True))
+    End Sub
+
+    <Fact>
+    Public Sub EscapeInAnEditor_KeepsTheOldValue_AndTheKeysTypedAfterReachTheGrid()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactantsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, 2, 5)   ' Benzene's Emp Formula
+                       Press(Grid, Keys.F2)
+                       Grid.EditingControl.Text = "C7H8"
+                       Press(Grid, Keys.Escape)
+                       Assert.Equal(DBNull.Value, Grid.Rows(2).Cells(5).Value)
+                       TypeKeys("C6H6")
+                       Press(Grid, Keys.Tab)
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal("C6H6", Execute("SELECT [Emp Formula] FROM Reactants WHERE [Reactant Name] = 'Benzene'", True))
     End Sub
 
     <Fact>
