@@ -22,7 +22,9 @@ Public Class ElementalAnalysis
 
         ' The formula is kept as RTF (for its subscripts); its plain text is what MolWtCtrl reads.
         If MolFormulaRTFString IsNot Nothing AndAlso MolFormulaRTFString.StartsWith("{\rtf") Then
-            rtbMolFormula.Rtf = MolFormulaRTFString
+            ' The final paragraph end is left out, as ScriptTextBox.RTF does: Mono's one-line box keeps it as a
+            ' character and measures it alone, which libgdiplus does past the end of its buffer.
+            rtbMolFormula.Rtf = System.Text.RegularExpressions.Regex.Replace(MolFormulaRTFString, "\\par\b(?=[^\\]*$)", "")
         Else
             rtbMolFormula.Text = MolFormulaRTFString
         End If

@@ -47,11 +47,11 @@ Public Class ToolsJobsTests
                       MainWindow().mnsToolsElementalAnalysis.PerformClick()
                   End Sub, FormAnswer("ElementalAnalysis", Sub(D)
                                                                Dim F As ElementalAnalysis = CType(D, ElementalAnalysis)
-                                                               Title = F.Text & "|" & F.lblName.Text & "|" & F.lblMolWeight.Text
+                                                               Title = F.Text & "|" & F.lblName.Text & "|" & F.lblMolWeight.Text & "|" & F.rtbMolFormula.Text
                                                                Rows = String.Join(";", F.lvwElements.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(0).Text & "," & i.SubItems(1).Text & "," & i.SubItems(2).Text))
                                                                F.cmdClose.PerformClick()
                                                            End Sub))
-        Assert.Equal("Elemental Analysis - Reactant 1|Glucose|180.16", Title)
+        Assert.Equal("Elemental Analysis - Reactant 1|Glucose|180.16|C6H12O6", Title)
         Assert.Equal("C,6,40.00;H,12,6.71;O,6,53.28", Rows)
     End Sub
 
