@@ -108,19 +108,36 @@ End Class
 ''' <summary>
 ''' The repair grids' view of a table. Mono's DataView reports a record added by AddNew a second
 ''' time (ItemAdded) when it is committed, and Mono's grid then shows it twice; that second report
-''' is passed on as ItemChanged.
+''' is passed on as ItemChanged. Mono's grid adds and cancels records of its own (a commit by a
+''' click, Escape on the new-record row): a cancelled record gives its key back, so the next
+''' record takes the key the database gives it.
 ''' </summary>
 Public Class RepairDataView
     Inherits DataView
 
     Private LastCount As Integer
+    Private Added As DataRowView
+    Private AddedValues As Object()
+    Private Shared ReadOnly AutoIncrementCurrent As Reflection.PropertyInfo = GetType(DataColumn).GetProperty("AutoIncrementCurrent", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
 
     Public Sub New(ByVal Table As DataTable)
         MyBase.New(Table)
     End Sub
 
+    Public Overrides Function AddNew() As DataRowView
+        Added = MyBase.AddNew()
+        AddedValues = Added.Row.ItemArray
+        Return Added
+    End Function
+
     Protected Overrides Sub OnListChanged(ByVal e As ListChangedEventArgs)
         If e.ListChangedType = ListChangedType.ItemAdded AndAlso Count = LastCount Then e = New ListChangedEventArgs(ListChangedType.ItemChanged, e.NewIndex)
+        If Added IsNot Nothing AndAlso Not Added.IsNew Then   ' the record added was committed or cancelled
+            For Each Column As DataColumn In Table.Columns
+                If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Added.Row.RowState = DataRowState.Detached AndAlso Column.AutoIncrement AndAlso CLng(AutoIncrementCurrent.GetValue(Column)) = CLng(AddedValues(Column.Ordinal)) + Column.AutoIncrementStep Then AutoIncrementCurrent.SetValue(Column, AddedValues(Column.Ordinal))
+            Next
+            Added = Nothing
+        End If
         LastCount = Count
         MyBase.OnListChanged(e)
     End Sub

@@ -342,6 +342,45 @@ Public Class DatabaseRepairTests
         Assert.Equal("C6H6", Execute("SELECT [Emp Formula] FROM Reactants WHERE [Reactant Name] = 'Benzene'", True))
     End Sub
 
+    ' A row committed by a click, then a row begun by a click into the new-record row (or typed after a value refused
+    ' there and Escape): the row takes the key the database writes, so an edit of it before a Refresh is written.
+    <Fact>
+    Public Sub RowsBegunByAClickOrAfterEscape_TakeTheDatabasesKeys_AndTheirEditIsWritten()
+        QueueOpenAtStart()
+        RunProgram(Sub(form)
+                       Dim Grid As DataGridView = form.dbgReactionsGrid
+                       Grid.Focus()
+                       For Each Typed As String In {"Rxn F", "Rxn H"}
+                           ClickCell(Grid, Grid.NewRowIndex, 0)
+                           TypeKeys(Typed)
+                           ClickCell(Grid, 1, 1)
+                       Next
+                       form.cmdUpdate.PerformClick()
+                       ClickCell(Grid, 3, 2)   ' Rxn H's Subject
+                       TypeKeys("Lab 5")
+                       ClickCell(Grid, 1, 1)
+                       form.cmdUpdate.PerformClick()
+                       Grid = form.dbgReactantsGrid
+                       Grid.Focus()
+                       ClickCell(Grid, Grid.NewRowIndex, 1)   ' Reaction PrimaryKey
+                       TypeKeys("Rxn C")
+                       Press(Grid, Keys.Tab)
+                       Press(Grid, Keys.Escape)
+                       For Each Typed As String In {"7", "Anisole", "4"}
+                           TypeKeys(Typed)
+                           Press(Grid, Keys.Tab)
+                       Next
+                       ClickCell(Grid, 1, 1)
+                       form.cmdUpdate.PerformClick()
+                       ClickCell(Grid, 5, 2)   ' Anisole
+                       TypeKeys("Phenol")
+                       ClickCell(Grid, 1, 1)
+                       form.cmdUpdate.PerformClick()
+                   End Sub)
+        Assert.Equal("Lab 5", Execute("SELECT Subject FROM Reactions WHERE [Reaction Name] = 'Rxn H'", True))
+        Assert.Equal(1L, Execute("SELECT COUNT(*) FROM Reactants WHERE [Reactant Name] = 'Phenol' AND [Reaction PrimaryKey] = 7 AND [Reactant Number] = 4", True))
+    End Sub
+
     <Fact>
     Public Sub CheckForMissingReactions_ShowsTheOrphansAndFindsNoneOnceTheyAreDeleted()
         QueueOpenAtStart()
