@@ -133,9 +133,11 @@ Public Class RepairDataView
     Protected Overrides Sub OnListChanged(ByVal e As ListChangedEventArgs)
         If e.ListChangedType = ListChangedType.ItemAdded AndAlso Count = LastCount Then e = New ListChangedEventArgs(ListChangedType.ItemChanged, e.NewIndex)
         If Added IsNot Nothing AndAlso Not Added.IsNew Then   ' the record added was committed or cancelled
-            For Each Column As DataColumn In Table.Columns
-                If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Added.Row.RowState = DataRowState.Detached AndAlso Column.AutoIncrement AndAlso CLng(AutoIncrementCurrent.GetValue(Column)) = CLng(AddedValues(Column.Ordinal)) + Column.AutoIncrementStep Then AutoIncrementCurrent.SetValue(Column, AddedValues(Column.Ordinal))
-            Next
+            If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Added.Row.RowState = DataRowState.Detached Then   ' cancelled
+                For Each Column As DataColumn In Table.Columns
+                    If Column.AutoIncrement AndAlso CLng(AutoIncrementCurrent.GetValue(Column)) = CLng(AddedValues(Column.Ordinal)) + Column.AutoIncrementStep Then AutoIncrementCurrent.SetValue(Column, AddedValues(Column.Ordinal))
+                Next
+            End If
             Added = Nothing
         End If
         LastCount = Count
