@@ -54,6 +54,8 @@ Partial Friend Class BoxExpanderForm
             Me.BoxLengthRectangle.X = Me.txtBoxValue.Left
 
             boxLengthGraphics.DrawRectangle(aPen, BoxLengthRectangle)
+            boxLengthGraphics.Dispose()
+            aPen.Dispose()
 
             Me.lbl_LengthOfBox.Visible = True
         End If
