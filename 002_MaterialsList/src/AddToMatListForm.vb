@@ -81,7 +81,7 @@ Public Class AddToMatListForm
     Private Sub txtAlphaName_txtReaProName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAlphaName.Leave, txtReaProName.Leave
 
         ' Have RefreshDisplay just return without executing any of its code if it has already been run.
-        TextBoxLeave = True
+        TextBoxLeave = (Me.ActiveControl Is cmdRefreshDisplay)
         RefreshButtonClick_LeaveTxtBox()
 
     End Sub
