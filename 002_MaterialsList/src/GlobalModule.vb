@@ -52,10 +52,11 @@ Module GlobalModule
 
             If TempDataViewCount = 0 Then
                 ReaProNameExists = False
+                AlphaNameExistingRecord = Nothing
             Else
                 ReaProNameExists = True
-                ' PrimaryKeyValue and AlphaNameExistingRecord change only when a match exists.
-                ' Otherwise they keep the values from the previous call.
+                ' PrimaryKeyValue changes only when a match exists. Otherwise it keeps the value
+                ' from the previous call, while AlphaNameExistingRecord is cleared.
                 PrimaryKeyValue = CLng(TempDataView(0)("PrimaryKey"))
                 AlphaNameExistingRecord = CStr(TempDataView(0)("Alpha Reactant Name"))
             End If
@@ -75,8 +76,8 @@ Module GlobalModule
 
                 ' The alphabetic name is a duplicate only if it differs from the alphabetic name
                 ' of the record matched by reactant name. This lets a record being edited keep its
-                ' own alphabetic name. Both sides are compared after HandleQuotes.
-                If TempDataViewCount <> 0 And AlphaNameExistingRecord <> AlphaName1.Trim Then
+                ' own alphabetic name. Both sides are compared as entered, without HandleQuotes.
+                If TempDataViewCount <> 0 And AlphaNameExistingRecord <> EditForm.txtAlphaName.Text.Trim Then
                     Dim AlphaNameMessage As String = "The Alphabetic Name " & EditForm.txtAlphaName.Text & " exists. Use a different Alphabetic Name."
                     MessageBox.Show(AlphaNameMessage, "Galridex Materials List", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     AlphaCharTF = True
@@ -700,7 +701,11 @@ Module GlobalModule
             ImportDatabaseWaitForm.Close()
             Cursor.Current = Cursors.Default
         Catch sqlEx As Exception
+            ImportDatabaseWaitForm.Close()
+            Cursor.Current = Cursors.Default
             MessageBox.Show(sqlEx.Message + vbCr + CStr(Err.Number) + vbCrLf + sqlEx.ToString)
+        Finally
+            OverWriteQuestion.Dispose()
         End Try
     End Sub
 
