@@ -22,6 +22,7 @@ Public Class ImportDatabaseWait
         Dim oPen As New Pen(Color.Black, 5)
         ' The form has no border, so this 5-pixel black frame is its only visible edge.
         oGraphic.DrawRectangle(oPen, 0, 0, Me.Width, Me.Height)
+        oPen.Dispose()
 
         'Create font and brush.
         Dim drawFont As New Font(FontFamily.GenericSansSerif, 10)
@@ -30,6 +31,9 @@ Public Class ImportDatabaseWait
         Dim drawBrush As New SolidBrush(Color.Black)
 
         oGraphic.DrawString(m_FormText, drawFont1, drawBrush, 50, 50)
+        drawBrush.Dispose()
+        drawFont1.Dispose()
+        drawFont.Dispose()
     End Sub
 
 End Class
