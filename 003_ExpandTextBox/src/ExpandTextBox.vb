@@ -71,6 +71,7 @@ Public Class ExpandTextBox
             picDataIndicator.Visible = False
             m_DataIndicatorVisible = False
         End If
+        gr.Dispose()
         ' Setting the same state again raises nothing. Hosts hear only of shown-to-hidden or
         ' hidden-to-shown.
         If tempDataInidicatorVisible <> m_DataIndicatorVisible Then
@@ -262,6 +263,7 @@ Public Class ExpandTextBox
         NewPicLocation.X = txtTextBox.Left + txtTextBox.Width - picDataIndicator.Width
         NewPicLocation.Y = txtTextBox.Top + txtTextBox.Height - picDataIndicator.Height
         picDataIndicator.Location = NewPicLocation
+        MyBase.OnResize(e)
 
     End Sub
     ''' <summary>
@@ -270,6 +272,7 @@ Public Class ExpandTextBox
     ''' </summary>
     Protected Overrides Sub onforecolorchanged(ByVal e As System.EventArgs)
         txtTextBox.ForeColor = MyBase.ForeColor
+        MyBase.OnForeColorChanged(e)
     End Sub
     Public ControlLoading As Boolean
     Private Sub ExpBoxCtrl_Load(ByVal sender As Object, _
