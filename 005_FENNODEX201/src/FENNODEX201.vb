@@ -78,12 +78,16 @@ Public Class FENNODEX201
         ' Character codes 48 to 57 are the digits 0 to 9. Every other character is reset so the
         ' subscript does not carry on.
         If 48 <= intKeyCharASCValue And intKeyCharASCValue <= 57 Then
-            m_RTFTextBox.SelectionFont = New Font(m_RTFTextBox.Font.Name, m_SubscriptFontSize)
+            Using fntSubscript As New Font(m_RTFTextBox.Font.Name, m_SubscriptFontSize)
+                m_RTFTextBox.SelectionFont = fntSubscript
+            End Using
             m_RTFTextBox.SelectionCharOffset = m_SubscriptFontOffset
         Else
             ' Only the box's font name and size are used, so bold or italic on that character is
             ' not kept.
-            m_RTFTextBox.SelectionFont = New Font(m_RTFTextBox.Font.Name, m_RTFTextBox.Font.Size)
+            Using fntNormal As New Font(m_RTFTextBox.Font.Name, m_RTFTextBox.Font.Size)
+                m_RTFTextBox.SelectionFont = fntNormal
+            End Using
             m_RTFTextBox.SelectionCharOffset = 0
         End If
 
