@@ -32,9 +32,9 @@ Public Class StringRoutinesClass
             If Asc(CharacterString) >= 49 And Asc(CharacterString) <= 57 Then
                 ' Only 1 to 9 start this branch; a leading 0 goes through the word branch. The
                 ' locant up to the first "-" is skipped before GetPrefix looks for a second
-                ' prefix. With no "-", this becomes 1 and the name comes back trimmed but not
-                ' reordered.
-                PrefixStartInt1 = InStr(PrefixStartInt1, TempReagentName, "-") + 1
+                ' prefix. With no "-", it stays where it is, so a name that starts with a digit
+                ' comes back trimmed but not reordered.
+                If InStr(PrefixStartInt1, TempReagentName, "-") > 0 Then PrefixStartInt1 = InStr(PrefixStartInt1, TempReagentName, "-") + 1
 
                 'Call GetPrefix to get any text before the subsequent "-" ie, ", n,N,..-"
                 pref = GetPrefix(TempReagentName, PrefixStartInt1, ParenDetectedInt)
