@@ -285,6 +285,7 @@ Public Class ScriptTextBox
         ' fires only when visibility actually flips.
         DataIndicatorVisibleStatus = m_DataIndicatorVisible
         dimTextBoxWidth = MyGraphics.MeasureString(txtTextBox.Text, txtTextBox.Font).Width
+        MyGraphics.Dispose()
         ' The flag shows only when the box is no wider than the adjusted text width. A larger
         ' m_SubscriptWidthAdjust therefore delays the flag.
         If txtTextBox.Width <= dimTextBoxWidth - DataIndicatorAdjustVisGoneWidth Then
@@ -349,7 +350,7 @@ Public Class ScriptTextBox
         Next
         ' When RTFBox is txtTextBox, the caret ends just after the range: start 3 and length 4
         ' format positions 3 to 6 and leave the caret at 7.
-        txtTextBox.SelectionStart += 1
+        If intSelectionLength > 0 Then txtTextBox.SelectionStart += 1
         txtTextBox.SelectionLength = 0
     End Sub
     Private Sub SubscriptNumbers(ByVal intKeyCharASCValue As Integer, ByVal RTFBox As System.Windows.Forms.RichTextBox)
@@ -395,12 +396,14 @@ Public Class ScriptTextBox
         Me.picDataIndicator.Location = DataIndicatorLocation
         ' A width change can change whether the text overflows, so the flag is re-evaluated.
         txtTextBox_TextChanged(txtTextBox, e)
+        MyBase.OnResize(e)
     End Sub
 
     ''' <summary>
     ''' This keeps the inner box's ForeColor matching the base ForeColor.
     ''' </summary>
     Protected Overrides Sub OnForeColorChanged(ByVal e As System.EventArgs)
+        MyBase.OnForeColorChanged(e)
         txtTextBox.ForeColor = MyBase.ForeColor
     End Sub
     Public ControlLoading As Boolean
