@@ -154,7 +154,7 @@ Partial Public Class DatabaseRepairForm
 
             ' found is True only when every reactant matched a reaction, because the outer loop
             ' exits as soon as one fails.
-            If found = True Then
+            If found = True OrElse DS_GalridexDataset.Tables("Reactants").Rows.Count = 0 Then
                 'No missing reaction was found so a message is displayed to inform the user.
                 MessageBox.Show("No missing Reactions found.", "Missing Reactions Search", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
@@ -171,10 +171,12 @@ Partial Public Class DatabaseRepairForm
             FillDataset(strSQL, "Products", False)
             RefreshNumberOfRecordsLabels(TableType.All)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Missing Reactions Search", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
-        ' This runs after a search that found a missing reaction, even if that search raised an
-        ' error, because the Catch is empty. The Exit Sub above skips it when nothing is missing.
+        ' This runs after a search that found a missing reaction. The Exit Sub statements above
+        ' skip it when nothing is missing or the search raised an error.
         ShowInstructions(InstructionsForm.Check_FixToolType.CheckForMissingReactions)
 
 
