@@ -38,8 +38,9 @@ Public Class OpeningDataBase
     End Property
     Private m_LeftPosition As Integer
     Private Sub OpeningDataBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Only Top is applied here.
+        ' Top and Left are applied here.
         Me.Top = m_TopPosition
+        Me.Left = m_LeftPosition
     End Sub
 
     Private Sub OpeningDataBase_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
@@ -53,5 +54,9 @@ Public Class OpeningDataBase
         Dim brush As New SolidBrush(Color.Black)
         ' Text drawn from a point does not wrap, so a long FormText can run past the 424 px width.
         g.DrawString(m_FormText, fnt, brush, 50, 50)
+        brush.Dispose()
+        fnt.Dispose()
+        pointFont.Dispose()
+        pen.Dispose()
     End Sub
 End Class
