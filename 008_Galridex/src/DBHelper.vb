@@ -101,25 +101,29 @@ Public Class DBHelper
             Case 7
                 ' Bitmap e.g. GIF
 
-                Return Image.FromHbitmap(handle)
+                Dim bmp = Image.FromHbitmap(handle)
+                Marshal.Release(ptrPic)
+                Return bmp
 
             ' GDI+ wraps only enhanced metafile handles, so the Windows metafile is rebuilt from
             ' the raw bytes instead.
             Case 9
                 ' Windows metafile
 
+                Marshal.Release(ptrPic)
                 Return MetafileFromWMFBlob(blobBytes)
 
             Case 13
                 ' Enhanced metafile
 
-                Dim mf As New Metafile(handle, False)
+                Dim mf As New Metafile(CopyEnhMetaFile(handle, Nothing), True)
 
                 Marshal.Release(ptrPic)
                 Return (mf)
         End Select
 
         ' Any other picture type, such as an icon, yields Nothing.
+        Marshal.Release(ptrPic)
         Return Nothing
     End Function
 
