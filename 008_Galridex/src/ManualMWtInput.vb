@@ -103,6 +103,7 @@ Public Class ManualMWtInput
       CType(ReactantPages.MWtLabels(m_ReaProClicked), ExpandLabel.ExpandLabel).Text = OriginalMWt
       CType(ReactantPages.MolFormulaSTXBox(m_ReaProClicked), _
             ScriptTextBox.ScriptTextBox).RTF = OriginalMolFormulaRTF
+      If Reactants(m_ReaProClicked - 1) IsNot Nothing Then Reactants(m_ReaProClicked - 1).ManualMWInput = OrigianlManualInput
     ElseIf m_CurrentParentForm = ParentFormType.ProductPageForm Then
       If OrigianlManualInput Then
         CType(ProductPages.MFTitleLabel(m_ReaProClicked), Label).ForeColor = ManualInputMWColor
@@ -114,6 +115,28 @@ Public Class ManualMWtInput
       CType(ProductPages.MWtLabels(m_ReaProClicked), ExpandLabel.ExpandLabel).Text = OriginalMWt
       CType(ProductPages.MolFormulaSTXBox(m_ReaProClicked), _
             ScriptTextBox.ScriptTextBox).RTF = OriginalMolFormulaRTF
+      If Products(m_ReaProClicked - 1) IsNot Nothing Then Products(m_ReaProClicked - 1).ManualMWInput = OrigianlManualInput
+    ElseIf m_CurrentParentForm = ParentFormType.SolutionByDilution Then
+      If OrigianlManualInput Then
+        SolutionByDilution.SolutionByDilutionForm.lblMF1.ForeColor = ManualInputMWColor
+        SolutionByDilution.SolutionByDilutionForm.lblMF1.Text = "MI"
+      Else
+        SolutionByDilution.SolutionByDilutionForm.lblMF1.ForeColor = ClickableLabelColor
+        SolutionByDilution.SolutionByDilutionForm.lblMF1.Text = "MF"
+      End If
+      SolutionByDilution.SolutionByDilutionForm.elbMWtRea1.Text = OriginalMWt
+      SolutionByDilution.SolutionByDilutionForm.stbEmpFormula1.RTF = OriginalMolFormulaRTF
+      SolutionByDilution.ManualMWtInput = OrigianlManualInput
+    ElseIf m_CurrentParentForm = ParentFormType.SolutionFromScratch Then
+      If OrigianlManualInput Then
+        SolutionFromScratch.SolutionFromScratchForm.lblMF1.ForeColor = ManualInputMWColor
+        SolutionFromScratch.SolutionFromScratchForm.lblMF1.Text = "MI"
+      Else
+        SolutionFromScratch.SolutionFromScratchForm.lblMF1.ForeColor = ClickableLabelColor
+        SolutionFromScratch.SolutionFromScratchForm.lblMF1.Text = "MF"
+      End If
+      SolutionFromScratch.SolutionFromScratchForm.elbMWtRea1.Text = OriginalMWt
+      SolutionFromScratch.SolutionFromScratchForm.stbEmpFormula1.RTF = OriginalMolFormulaRTF
     End If
     Me.DialogResult = Windows.Forms.DialogResult.Cancel
     Me.Close()
@@ -129,7 +152,7 @@ Public Class ManualMWtInput
 
     Dim LineBlack As New Pen(Color.FromArgb(255, 0, 0, 0), 3) 'create a black pen that is 3 pixels wide.
     Dim PageGraphics As Graphics
-    PageGraphics = CreateGraphics()
+    PageGraphics = e.Graphics
 
     BoxLengthRectangle.Height = 3
     BoxLengthRectangle.X = txtMWtInput.Left
@@ -141,6 +164,7 @@ Public Class ManualMWtInput
 
 
     PageGraphics.DrawRectangle(LineBlack, BoxLengthRectangle)
+    LineBlack.Dispose()
 
   End Sub
 
@@ -154,18 +178,18 @@ Public Class ManualMWtInput
       If m_CurrentParentForm = ParentFormType.ReactantPageForm Then
         ' The label text "MI" or "MF" is the only marker read for the parent's input mode. These
         ' strings must match the ones written elsewhere in this class.
-        If CType(ReactantPages.MFTitleLabel(m_ReaProClicked), Label).Text = "MI" Then OrigianlManualInput = True
+        OrigianlManualInput = (CType(ReactantPages.MFTitleLabel(m_ReaProClicked), Label).Text = "MI")
         OriginalMolFormulaRTF = CType(ReactantPages.MolFormulaSTXBox(m_ReaProClicked), _
                                       ScriptTextBox.ScriptTextBox).RTF
       ElseIf m_CurrentParentForm = ParentFormType.ProductPageForm Then
-        If CType(ProductPages.MFTitleLabel(m_ReaProClicked), Label).Text = "MI" Then OrigianlManualInput = True
+        OrigianlManualInput = (CType(ProductPages.MFTitleLabel(m_ReaProClicked), Label).Text = "MI")
         OriginalMolFormulaRTF = CType(ProductPages.MolFormulaSTXBox(m_ReaProClicked), _
                                                ScriptTextBox.ScriptTextBox).RTF
       ElseIf m_CurrentParentForm = ParentFormType.SolutionByDilution Then
-        If SolutionByDilution.SolutionByDilutionForm.lblMF1.Text = "MI" Then OrigianlManualInput = True
+        OrigianlManualInput = (SolutionByDilution.SolutionByDilutionForm.lblMF1.Text = "MI")
         OriginalMolFormulaRTF = SolutionByDilution.SolutionByDilutionForm.stbEmpFormula1.RTF
       ElseIf m_CurrentParentForm = ParentFormType.SolutionFromScratch Then
-        If SolutionFromScratch.SolutionFromScratchForm.lblMF1.Text = "MI" Then OrigianlManualInput = True
+        OrigianlManualInput = (SolutionFromScratch.SolutionFromScratchForm.lblMF1.Text = "MI")
         OriginalMolFormulaRTF = SolutionFromScratch.SolutionFromScratchForm.stbEmpFormula1.RTF
       End If
       OriginalMWt = m_MWtInput
