@@ -315,7 +315,7 @@ Partial Module PublicRoutinesModule
 
                 'change the values in the form
 
-                Dim TempReaProNo As Integer
+                Dim TempReaProNo As Integer = -1
                 If CurrentControl.ControlParentForm.GetType.Name <> "ProductsFormBase" Then        'reactant data needs to be assigned
                     '   True for Reactants, false for Products
                     If Reactants(intReaProNo - 1) Is Nothing Then   'for case when products are modified but the Reactants array is empty or has not the last value filled
@@ -323,9 +323,10 @@ Partial Module PublicRoutinesModule
                         ' of intReaProNo - 1.
                         Reactants.AddNewReactant()
                         Reactants(Reactants.Count - 1).Number = intReaProNo - 1
+                        TempReaProNo = Reactants.Count - 1
                     Else
                         ' List position need not equal Number, so the position is found by
-                        ' matching Number. TempReaProNo stays 0 when none matches.
+                        ' matching Number. TempReaProNo stays -1 when none matches.
                         For i = 0 To Reactants.Count - 1 'For case where all 6 reactants are input in the Material form
                             If intReaProNo - 1 = Reactants(i).Number Then TempReaProNo = i : Exit For          'intReaProNo - 1 is to adjust for array index which begins with 0
                         Next
@@ -374,6 +375,7 @@ Partial Module PublicRoutinesModule
                     If Products(intReaProNo - 1) Is Nothing Then    'for case when products are modified but the Products array is empty 
                         Products.AddNewProduct()
                         Products(Products.Count - 1).Number = intReaProNo - 1
+                        TempReaProNo = Products.Count - 1
                     Else
                         For i = 0 To Products.Count - 1
                             If intReaProNo - 1 = Products(i).Number Then TempReaProNo = i : Exit For          'intReaProNo - 1 is to adjust for array index which begins with 0
