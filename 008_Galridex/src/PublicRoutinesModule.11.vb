@@ -48,7 +48,7 @@ LoopPoint:
                 ' A "[" before the closing "]" drops the outer "[" and the scan starts over from
                 ' Pos3Text.
                 If Pos3Text < Pos2Text And Pos3Text <> 0 Then
-                    StartPosText = Pos3Text
+                    StartPosText = Pos3Text - 1
                     GoTo LoopPoint
                 End If
                 ' Takes the text between the brackets: for "ab[Rea1]", Pos1Text is 3 and Pos2Text
@@ -56,9 +56,9 @@ LoopPoint:
                 FieldName = TextWithFields.Substring(Pos1Text, Pos2Text - Pos1Text - 1)
                 FieldName = FieldName.ToLower
                 ' FieldSearchTextAddField reads these module fields to shift the saved cursor
-                ' after an insert; FieldCodeLength is always set to 1 here.
+                ' after an insert; FieldCodeLength is set to the length of the bracketed code.
                 FieldCodePosition = Pos1Text
-                FieldCodeLength = 1
+                FieldCodeLength = Pos2Text - Pos1Text + 1
             End With
         Catch ex As Exception
             Call GeneralErrorRoutine(ex, "FieldSearchText")
@@ -89,7 +89,10 @@ LoopPoint:
                 Call .Save(RTFText, TXTextControl.StringStreamType.RichTextFormat)
 
                 'Replace the field codes w/the new text
-                RTFText = RTFText.Substring(0, Pos1 - 1) & TextToAdd & RTFText.Substring(Pos2, RTFText.Length - (Pos2 - 1))
+                .Selection.Start = Pos1 - 1
+                .Selection.Length = Pos2 - Pos1 + 1
+                .Selection.Text = TextToAdd
+                Call .Save(RTFText, TXTextControl.StringStreamType.RichTextFormat)
 
                 Call .Load(RTFText, TXTextControl.StringStreamType.RichTextFormat)
                 Dim NewField As New TXTextControl.TextField
@@ -109,7 +112,7 @@ LoopPoint:
                 End With
             Else
                 StartText = TextToSearch.Substring(0, Pos1 - 1)
-                EndText = TextToSearch.Substring(Pos2, Len(TextToSearch) - (Pos2 - 1))
+                EndText = TextToSearch.Substring(Pos2, Len(TextToSearch) - Pos2)
                 TextToSearch = StartText & TextToAdd & EndText
             End If
         End With
@@ -447,9 +450,9 @@ L1:
     'Modified 10/18/11
     'Modified 11/28/11 'add back in notebook-page no.
     Function GetNotebookNo_PageNo_Data() As String
-        ' Both numbers must be set; Nothing in either throws. The +1 counts the hyphen: "NB12" and
+        ' Nothing in either counts as an empty string. The +1 counts the hyphen: "NB12" and
         ' "045" give 4 + 3 + 1 = 8.
-        TextFieldsTextLength = ReactionData.NotebookNumber.Length + ReactionData.PageNumber.Length + 1
+        TextFieldsTextLength = Len(ReactionData.NotebookNumber) + Len(ReactionData.PageNumber) + 1
         Return ReactionData.NotebookNumber & "-" & ReactionData.PageNumber
     End Function
 
