@@ -105,10 +105,14 @@ Partial Module PublicRoutinesModule
             ConfigurationValuesToSave.ExperimentalPageWindowState = .ExperimentalPageWindowState
             '
             If ConfigurationValuesToSave.ExperimentalPageVisible = True Then
-                ' Unlike the structure and picture forms, an open experimental form is left open
+                ' As with the structure and picture forms, an open experimental form is closed
                 ' when the saved layout has it hidden.
                 MainForm.mnsViewExperimental_Click(x, y)
                 ExperimentalForm.MoveResizeForm(SectionName)
+            Else
+                If ExperimentalForm.Visible = True Then
+                    ExperimentalForm.Close()
+                End If
             End If
             '
             'Set printing options
