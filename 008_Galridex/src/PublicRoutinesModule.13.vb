@@ -196,8 +196,9 @@ Partial Module PublicRoutinesModule
                     MessageBox.Show(msg)
 
                 Catch ex As Exception
-                    ' This catch does not set CannotOpenDatabase, so after the message is shown
-                    ' the open carries on.
+                    ' This catch also sets CannotOpenDatabase, so after the message is shown
+                    ' the open stops.
+                    ReactionData.CannotOpenDatabase = True
                     MessageBox.Show(ex.Message)
 
                 End Try
@@ -233,12 +234,13 @@ Partial Module PublicRoutinesModule
                 ' This fill is both the attach check and the load of the import materials list.
                 DataTableAdapterSQL_MaterialsListImport.Fill(DataSetSQL_MaterialsListImport.Materials_List)
             Catch ex As SqlException
-                Dim msg As String = "Cannot Open database """ & ReactionData.CurrentDatabaseName & """ This database is not attached to the current SQL Server."
+                Dim msg As String = "Cannot Open database """ & ReactionData.CurrentDatabaseImportMatListName & """ This database is not attached to the current SQL Server."
                 ReactionData.CannotOpenDatabase = True
                 MessageBox.Show(msg)
                 ReactionData.CannotOpenDatabase = True
             Catch ex As Exception
-                ' As in the main branch, non-SQL errors are only shown and the open continues.
+                ' As in the main branch, a non-SQL error also stops the open.
+                ReactionData.CannotOpenDatabase = True
                 MessageBox.Show(ex.Message)
             End Try
 
@@ -291,7 +293,9 @@ Partial Module PublicRoutinesModule
                 LoadDataSetSQL(ExportForm.DataSetSQL_ExportDB.Reactions, ExportForm.DataTableAdapterSQL_ExportDB.Adapter)
 
             Catch ex As OutOfMemoryException
-                ' Do nothing as this selects all records at this point.
+                ' The Reactions table could not be loaded whole, so the export stops.
+                MessageBox.Show(ex.Message)
+                ReactionData.CannotOpenDatabase = True
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
@@ -399,6 +403,7 @@ Partial Module PublicRoutinesModule
             SqlConnection1.Open()
             DataTableAdapterSQL_HeaderFooter.Connection = SqlConnection1
             DataTableAdapterSQL_HeaderFooter.Fill(DataSetSQL_HeaderFooter.HeaderFooter)
+            SqlConnection1.Close()
             Dim hdftxtdefnotfound As Boolean = False
             Dim k As Int32
             k = DataSetSQL_HeaderFooter.HeaderFooter.Rows.Count
