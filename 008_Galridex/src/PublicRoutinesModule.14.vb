@@ -323,7 +323,9 @@ Partial Module PublicRoutinesModule
                         If c.ColumnName <> "PrimaryKey" Then
                             ' Picture columns bypass the blank-string check and are copied as they
                             ' are, DBNull included.
-                            If c.ColumnName = "Graphic" Or c.ColumnName = "Graphic_Picture" Then
+                            If c.ColumnName = "Reaction Name" AndAlso AddEdit <> ExportAddEdit.Add Then
+                                ' On Edit the export row keeps its reaction name
+                            ElseIf c.ColumnName = "Graphic" Or c.ColumnName = "Graphic_Picture" Then
                                 DataRowDestination(c.ToString) = DataRowSource(c.ToString())
                             ElseIf DataRowSource(c.ToString) Is System.DBNull.Value Then
                                 DataRowDestination(c.ToString) = DBNull.Value
@@ -442,6 +444,7 @@ Finish:
 
         With ExportRecordsForm
 
+            Try
             ' Open the destination database connections
             .DataTableAdapterSQL_ExportMaterialsList.Connection.ConnectionString = ConnString
             .DataTableAdapterSQL_ExportMaterialsList.Connection.Open()
@@ -476,7 +479,7 @@ Finish:
                 Dim Deleted As New dsExportDB_SQL_504_Dataset.Materials_ListDataTable
                 ' GetChanges returns a copy, or Nothing when no row is deleted, hence the check.
                 ' Update works on that copy, so the rows in the table itself stay in the Deleted
-                ' state. A failure here is swallowed and the export carries on adding rows.
+                ' state. A failure here is reported and the export stops.
                 Deleted = CType(.DataSetSQL_ExportDB.Materials_List.GetChanges(DataRowState.Deleted), _
                                 dsExportDB_SQL_504_Dataset.Materials_ListDataTable)
                 Try
@@ -485,7 +488,8 @@ Finish:
                     End If
                 Catch ex As Exception
                     If Deleted IsNot Nothing Then Deleted.Dispose()
-
+                    GeneralErrorRoutine(ex, "ExportMatListTableSQL")
+                    Exit Sub
                 End Try
 
                 .DataSetSQL_ExportDB.Materials_List.PrimaryKeyColumn.AutoIncrementSeed = PK
@@ -526,6 +530,10 @@ Finish:
             Else
                 NoOfCurrentMatListRecords = 0
             End If
+            Finally
+                DataTableAdapterSQL_MaterialsList.Connection.Close()
+                .DataTableAdapterSQL_ExportMaterialsList.Connection.Close()
+            End Try
         End With
 
     End Sub
@@ -600,8 +608,8 @@ Finish:
                 For NoOfGalridexExportDBMatListRecords = NoOfGalridexExportDBMatListRecords To NoOfCurrentMatListRecords - 1
                     ExportMListMsg(NoOfGalridexExportDBMatListRecords, NoOfCurrentMatListRecords)
                     .ExportMatListBindingSource1.AddNew()
-                    inx = .ExportMatListBindingSource1.Position - 1
-                    RowClassExport = .DataSetSQL_ExportDB.Materials_List.Item(inx)
+                    inx = .ExportMatListBindingSource1.Position
+                    RowClassExport = CType(CType(.ExportMatListBindingSource1.Current, DataRowView).Row, dsExportDB_SQL_504_Dataset.Materials_ListRow)
                     DataRowCurrent = DataSetSQL_MaterialsList.Tables("Materials List").Rows(NoOfGalridexExportDBMatListRecords)
 
                     RowClassExport.BeginEdit()
@@ -614,6 +622,8 @@ Finish:
             RowClassExport = Nothing
             DataRowCurrent = Nothing
             RowMatList = Nothing
+            DataTableAdapterSQL_MaterialsList.Connection.Close()
+            .DataTableAdapterSQL_ExportMaterialsList.Connection.Close()
         End With
 
     End Sub
@@ -671,9 +681,8 @@ Finish:
         ' Load the HeaderFooter table in the Current database to the GalridexExportDB database
         CmdSQL.CommandType = CommandType.Text
         CmdSQL.Connection = ConnSQL
-        ' The source adapter's select command uses ConnSQL, whose connection string is the export
-        ' database's. The source fill below therefore reads through that connection, not
-        ' GlobalConnectionString.
+        ' The source adapter's select command uses ConnSQL, whose connection string is the loaded
+        ' database's. The source fill below therefore reads through GlobalConnectionString.
         DataTableAdapterSQL_HeaderFooter.Adapter.SelectCommand = CmdSQL
         ' LIKE '%' matches every non-null description, so HeaderFooter rows whose
         ' HeaderFooterDescription is NULL are not read.
@@ -681,7 +690,7 @@ Finish:
 
 
         ' Open connections to both Databases
-        ConnSQL.ConnectionString = ConnString
+        ConnSQL.ConnectionString = GlobalConnectionString
         ConnSQL.Open()
 
 
@@ -693,11 +702,11 @@ Finish:
         Dim count As Integer = DataSetSQL_HeaderFooter.HeaderFooter.Rows.Count
 
 
-        ' The bound is evaluated once, before count is reused as the index. Only rows after the
-        ' first are appended to the export table.
+        ' The bound is evaluated once, before count is reused as the index. The first row updates
+        ' the export table's first row when it has one; the others are appended.
         For count = 0 To count - 1
-            If count = 0 Then
-                NewHeadFootRow = DataSetSQL_HeaderFooter.HeaderFooter(0)
+            If count = 0 AndAlso ExportRecordsForm.DataSetSQL_ExportDB.HeaderFooter.Rows.Count > 0 Then
+                NewHeadFootRow = ExportRecordsForm.DataSetSQL_ExportDB.HeaderFooter(0)
                 NewHeadFootRow.BeginEdit()
                 FillRows(NewHeadFootRow, DataSetSQL_HeaderFooter.HeaderFooter(count), "HeaderFooter")
                 NewHeadFootRow.EndEdit()
@@ -709,6 +718,7 @@ Finish:
 
         Next
         ExportRecordsForm.DataTableAdapterSQL_ExportHeaderFooter.Update(ExportRecordsForm.DataSetSQL_ExportDB.HeaderFooter)
+        ConnSQL.Close()
 
 
     End Sub
