@@ -290,13 +290,14 @@ Partial Module PublicRoutinesModule
             If ReactantData = True Then
                 For i As Integer = 0 To ReactionData.NoOfReactants - 1
 
-                    If BaseValue.Index = 1 And BaseValue.BaseValueVolNotWeight = False Then
+                    If BaseValue.Index - 1 = i And BaseValue.BaseValueVolNotWeight = False Then
                         AmountStr = BaseValue.Amount.Trim
                     Else : AmountStr = RoundToSigFig(Reactants.Item(i).WeightAmount, ReactantSigFig)
 
                     End If
 
 
+                    StrLen = AmountStr.Length
                     If StrLen > WeightColWidth Then WeightColWidth = StrLen
 
 
@@ -389,7 +390,7 @@ Partial Module PublicRoutinesModule
                 IncludeReaName = ConfigurationValuesToSave.CopyIncludeReaName
                 IncludeReaDate = ConfigurationValuesToSave.CopyIncludeReaDate
                 StrLen = WeightMolesVolumeStr.Length
-                RxD_Mol1Len = MolesLabelText.Length
+                RxD_Mol1Len = VolumeWtDescriptionStr.Length
 
                 ' CopiedData is still empty here, so only the name and date header comes back.
                 DataToCopy = PrintCopyIncRecNameDate(IncludeReaName, IncludeReaDate, CopiedData)
@@ -399,7 +400,7 @@ Partial Module PublicRoutinesModule
                 ' Right-aligns the weight heading within its column. With WeightColWidth 7 and a
                 ' 2-character label, this gives 7 - 2 + 3 = 8 spaces.
                 ReaSpaceFirstCol = Spaces(WeightColWidth - StrLen + DataIntervalSpaces)
-                ReaSpaceSecondCol = Spaces(MolesColWidth - RxD_Mol1Len)
+                ReaSpaceSecondCol = Spaces(MolesColWidth - RxD_Mol1Len + DataIntervalSpaces)
                 ' The 5 is the length of "Equiv", which keeps that heading right-aligned over its
                 ' values.
                 ReaSpaceFifthCol = Spaces(EquivColWidth - 5 + DataIntervalSpaces)
@@ -492,7 +493,7 @@ Partial Module PublicRoutinesModule
                     ReaSpaceFirstCol = Spaces(NRR_ColWidth - MolFormulaLen)
                     DataToCopy1 = DataToCopy1 + IonicFormulaStr + ReaSpaceFirstCol
 
-                    If Reactants.Item(i).MolWeight = 0.001 Then
+                    If Reactants.Item(i).MolWeight = 0.1 Then
                         AmountStr = "Error"
                     ElseIf CalcTempVal = 0 Then
                         AmountStr = ""
@@ -766,7 +767,7 @@ Partial Module PublicRoutinesModule
                     CalcTempVal = Products.Item(i).MolWeight
                     ' TempBool marks a product whose molecular weight is flagged "Error". Its
                     ' moles and theoretical yield are then printed blank.
-                    If Products.Item(i).MolWeight = 0.001 Then
+                    If Products.Item(i).MolWeight = 0.1 Then
                         AmountStr = "Error"
                         TempBool = True
                     ElseIf CalcTempVal = 0 Then
@@ -847,7 +848,7 @@ Partial Module PublicRoutinesModule
                     DataTocopy2 = DataTocopy2 + vbCrLf
 
                     If IonicFormulaLen > 16 Then
-                        If ConfigurationValuesToSave.CopyIncludeReaNos = True Then
+                        If ConfigurationValuesToSave.CopyIncludeProNos = True Then
 
                             DataTocopy2 = DataTocopy2 + "   " + IonicPrintStr
                             DataTocopy2 = DataTocopy2 + vbCrLf
@@ -881,7 +882,7 @@ Partial Module PublicRoutinesModule
                     DataTocopy2 = DataTocopy2 + vbCrLf
 
                 Next
-                CopiedData = DataTocopy2
+                If ReactionData.NoOfProducts > 0 Then CopiedData = DataTocopy2
             End If
 
             ' Clipboard.SetText raises an exception for Nothing or empty text, for example when
