@@ -87,7 +87,7 @@ Partial Module PublicRoutinesModule
             Dim FontNo As String
 
             'Find the index of the beginning of the "\fs" in the superscript
-            Do
+            Do While trGoo <> " "
                 pFoo = InStr(suSup, trGoo, "\fs")
 
                 'Find the index of the end of the "\fs"
