@@ -639,7 +639,7 @@ Partial Module PublicRoutinesModule
                 'Assign array size based on number of lines in the text file.
                 'Array sizing in VB.NET includes the 0 element so 
                 ' if array is 15 the above lin is (N - 1).
-                Dim sr As StreamReader = File.OpenText(FileName)
+                Using sr As StreamReader = File.OpenText(FileName)
                 ' ListIndex 0 loads the main find list, and any other value loads
                 ' SearchRecordsLists(ListIndex).
                 If ListIndex = 0 Then
@@ -674,7 +674,7 @@ Partial Module PublicRoutinesModule
                     i += 1
                     line = sr.ReadLine()
                 End While
-                sr.Close()
+                End Using
             End With
 
         Catch myException As Exception
@@ -737,6 +737,7 @@ Partial Module PublicRoutinesModule
                 DataSetSQL_Reactions.AcceptChanges()
 
             Catch df As DBConcurrencyException
+                GeneralErrorRoutine(df, "WriteSearchListNumbersFromFileToDB")
 
             Catch ex As Exception
                 GeneralErrorRoutine(ex, "Transfer to Main Form")
