@@ -123,7 +123,7 @@ Partial Module PublicRoutinesModule
                                         ' line that is exactly "= = = = = =". AppendLine leaves a
                                         ' line break after every collected line, including the
                                         ' last one.
-                                        Do While Line <> "= = = = = ="
+                                        Do While Line IsNot Nothing AndAlso Line <> "= = = = = ="
 
                                             MolecularFormulaRTFText.AppendLine(Line)
                                             Line = swFile.ReadLine
@@ -220,7 +220,7 @@ Partial Module PublicRoutinesModule
 
                                 If InStr(PropertyType, "String") > 0 Then
                                     If FieldName = "MolFormulaRTF" Then
-                                        Do While Line <> "= = = = = ="
+                                        Do While Line IsNot Nothing AndAlso Line <> "= = = = = ="
 
                                             MolecularFormulaRTFTextPrd.AppendLine(Line)
                                             Line = swFile.ReadLine
@@ -273,10 +273,13 @@ Partial Module PublicRoutinesModule
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReactionData.NoOfReactants = Reactants.Count
+            ReactionData.NoOfProducts = Products.Count
+            Exit Sub
         End Try
 
-        ' These lines also run after the Catch above. Reactants and Products are then replaced by
-        ' whatever was parsed before the failure, and ReactionName may be Nothing.
+        ' These lines run only when every backup file was read without an exception, so Reactants
+        ' and Products are replaced only by completely read data.
         Reactants = tempRctants
         Products = tempPrds
 
@@ -711,6 +714,8 @@ Partial Module PublicRoutinesModule
                     .mnsDataCon.Visible = False
                     mDataControlMenu = False
                 End If
+
+                mMaterialsMenu = (ControlMenuVisibilityConstant And MenuMaterialsListConst) = MenuMaterialsListConst
 
                 If (ControlMenuVisibilityConstant And MenuSearchConst) = MenuSearchConst Then
                     .mnsToolsQueryBuilder.Visible = True
