@@ -16,9 +16,12 @@ Partial Module PublicRoutinesModule
         Dim s1 As String
 
         With ScriptTextBox
-            ' Blank or whitespace text returns before MolControl is touched, so the weight label
-            ' keeps its old text.
-            If .Text.Trim = "" Then Exit Sub
+            ' Blank or whitespace text returns before MolControl is touched, after the weight label
+            ' is emptied.
+            If .Text.Trim = "" Then
+                MWtLabel.Text = ""
+                Exit Sub
+            End If
             MolControl.MolecularFormula = ScriptTextBox.Text
 
             ' The box takes MolControl's rewritten formula before the length is taken, so the
@@ -58,6 +61,7 @@ Partial Module PublicRoutinesModule
                         ConfigurationValuesToSave.MessageMFAmbAtoms = False
                     End If
                 End With
+                frm.Dispose()
             End If
         End With
     End Sub
@@ -312,7 +316,7 @@ Partial Module PublicRoutinesModule
                         End If
                     Next
                 End If
-                tReaSolventVolWtOfLabels = ReactantPages.SolventVolWtOfLabels(i)
+                tReaSolventVolWtOfLabels = ReactantPages.SolventVolWtOfLabels(PasteToIndex)
                 varSolventVolWtOf = Reactant.SolventVolWt 'SolventsOf.SolventVolWt
                 With CType(ReactantPages.SolventBinding(PasteToIndex), SolventBindingClass)
                     .BindSolvent = Reactant.BindSolvent
