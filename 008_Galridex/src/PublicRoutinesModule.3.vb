@@ -261,6 +261,8 @@ Partial Module PublicRoutinesModule
 
 			CType(ReactantPages.MolesAmountLabel.Item(i + 1), Label).Text = _
 			CType(ReactantPages.MolesAmountLabel.Item(i), Label).Text
+			CType(ReactantPages.WeightAmountLabel.Item(i + 1), Label).Text = _
+			CType(ReactantPages.WeightAmountLabel.Item(i), Label).Text
 			CType(ReactantPages.SolventAmtLabel.Item(i + 1), Label).Text = _
 			CType(ReactantPages.SolventAmtLabel.Item(i), Label).Text
 			CType(ReactantPages.VolumeWtAmountLabel.Item(i + 1), Label).Text = _
