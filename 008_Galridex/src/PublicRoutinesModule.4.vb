@@ -498,9 +498,9 @@ Partial Module PublicRoutinesModule
                 AdjustVolumeLabelsForDensity()
                 AdjustVolumeLabelsForConcentration()
 
-            ' On a weight-percent row, any call that is not a solvent volume/weight label click is
-            ' passed to ChangeWeightLabels as a click and returns. That cycles the weight unit and
-            ' skips everything below.
+            ' On a weight-percent row, a menu pick sets the chosen volume unit. Any other label
+            ' click is passed to ChangeWeightLabels as a click and returns. That cycles the weight
+            ' unit and skips everything below.
             Case DensConcWtLabelClass.DensConcWtPerLabelTypes.weight_percent
                 If SoventVolWtOfLabrlClicked Then
                     lblSender = sender
@@ -509,6 +509,12 @@ Partial Module PublicRoutinesModule
                     NewVolumeLabel = ReactionData.VolumeLabel + 1 ' switch the labels
                     If NewVolumeLabel = 3 Then NewVolumeLabel = 0  ' if its 3 change back it to 0
                     ReactionData.VolumeLabel = NewVolumeLabel
+
+                    AdjustVolumeLabelsForDensity()
+                    AdjustVolumeLabelsForConcentration()
+                ElseIf Not IsLabelClicked Then
+                    NewVolumeLabel = MenuItemSelected  '    switch to the label chosen from the menu
+                    ReactionData.VolumeLabel = MenuItemSelected
 
                     AdjustVolumeLabelsForDensity()
                     AdjustVolumeLabelsForConcentration()
