@@ -82,7 +82,7 @@ Partial Module PublicRoutinesModule
                         ProductSheet.MolFormula = ProductPages.MolFormulaSTXBox(Matno).Text
                         ProductSheet.MolFormulaRTF = ProductPages.MolFormulaSTXBox(Matno).RTF
                     Else
-                        ProductSheet.MolWeight = ProductPages.MWtLabels(Matno).Text
+                        ProductSheet.MolWeight = Val(ProductPages.MWtLabels(Matno).Text)
                         ProductSheet.MolFormula = ProductPages.MolFormulaSTXBox(Matno).Text
                         ProductSheet.MolFormulaRTF = ProductPages.MolFormulaSTXBox(Matno).RTF
                     End If
@@ -321,8 +321,10 @@ Partial Module PublicRoutinesModule
                 ElseIf TypeOf RxnUserControl Is ProductsFormBase Then
                     ProductSheet = SetProductItem(Matno)
                     If TstReaction.Text.Trim = "" Then
+                        ProductSheet.MolFormula = Nothing
                         ProductSheet.MolFormulaRTF = Nothing
                     Else
+                        ProductSheet.MolFormula = TstReaction.Text
                         ProductSheet.MolFormulaRTF = TstReaction.RTF
                     End If
                     DataChanged = True
@@ -365,7 +367,7 @@ Partial Module PublicRoutinesModule
         For i = 0 To MatNo - 1
             If Reactants(i) Is Nothing Then
                 Reactants.AddNewReactant()
-                Reactants(Reactants.Count - 1).Number = MatNo - 1
+                Reactants(Reactants.Count - 1).Number = i
             End If
         Next
 
@@ -382,7 +384,7 @@ Partial Module PublicRoutinesModule
         For i = 0 To MatNo - 1
             If Products(i) Is Nothing Then
                 Products.AddNewProduct()
-                Products(Products.Count - 1).Number = MatNo - 1
+                Products(Products.Count - 1).Number = i
             End If
         Next
 
@@ -440,10 +442,10 @@ Partial Module PublicRoutinesModule
             ' As in ManualMWtChange, records are never created here. The label text is assigned
             ' straight to MolWeight.
             If Reactants.Count < MatNo Then Exit Sub
-            Reactants(MatNo - 1).MolWeight = ReactantPages.MWtLabels(MatNo).Text
+            Reactants(MatNo - 1).MolWeight = Val(ReactantPages.MWtLabels(MatNo).Text)
         Else
             If Products.Count < MatNo Then Exit Sub
-            Products(MatNo - 1).MolWeight = ProductPages.MWtLabels(MatNo).Text
+            Products(MatNo - 1).MolWeight = Val(ProductPages.MWtLabels(MatNo).Text)
         End If
     End Sub
 
