@@ -56,7 +56,7 @@ Public Class ExportRecords
             End If
         Next
 
-        UpdateExportDatabase()
+        If Not UpdateExportDatabase() Then lblTable.Text = "" : Exit Sub
         ExportMatListTableSQL()
         DataTableAdapterSQL_ExportHeaderFooter.Connection.ConnectionString = SetDBConnectionStringSQL(OpenExportDB, ReactionData.ServerNameInstanceExportRecordsName)
         ExportHeaderFooterTableSQL()

@@ -11,7 +11,7 @@ Partial Module PublicRoutinesModule
 #Region " Save Structure to Database"
 
 
-    Public Sub UpdateExportDatabase(Optional ByVal ReactionsOnly As Boolean = False)
+    Public Function UpdateExportDatabase(Optional ByVal ReactionsOnly As Boolean = False) As Boolean
 
         Dim DataSetExport As New dsExportDB
         Dim dtExportReactants As dsExportDB_SQL_504_Dataset.ReactantsDataTable
@@ -77,12 +77,13 @@ Partial Module PublicRoutinesModule
                     If dtExportProducts_3 IsNot Nothing Then .DataTableAdapterSQL_ExportProducts.Update(dtExportProducts_3)
 
                     ' This is only reached when every update succeeded. After an error the data
-                    ' set keeps its pending changes, and the exception is not passed back to the
-                    ' caller.
+                    ' set keeps its pending changes, and False tells the caller that the export
+                    ' stopped.
                     .DataSetSQL_ExportDB.AcceptChanges()
 
                 Catch ex As Exception
                     MessageBox.Show("An error occured during the Update process")
+                    Return False
                 Finally
                     If dtExportReactants IsNot Nothing Then dtExportReactants.Dispose()
                     If dtExportReactants_2 IsNot Nothing Then dtExportReactants_2.Dispose()
@@ -101,11 +102,13 @@ Partial Module PublicRoutinesModule
                 End If
 
                 .DataTableAdapterSQL_ExportDB.Connection.Close()
+                Return True
             Catch ex As Exception
                 GeneralErrorRoutine(ex, "UpdateExportDatabase")
             End Try
         End With
-    End Sub
+        Return False
+    End Function
 
     Public Function SaveStructureToDB(ByVal StrPictureBox As PictureBox) As Byte()
         ' Procedure takes the image and bytestream the image
@@ -133,7 +136,7 @@ Partial Module PublicRoutinesModule
 
                     ' Read the stream to a byte array.
                     Dim RegPic As Byte() = _
-                        New Byte(CInt(imgstream.Length)) {}
+                        New Byte(CInt(imgstream.Length) - 1) {}
 
                     imgstream.Read(RegPic, 0, CInt(imgstream.Length))
 
@@ -420,9 +423,9 @@ Partial Module PublicRoutinesModule
                         End If
                         ' The base row has had its own calculation above. IntC is moved on so the
                         ' next row is handled in this same pass, and Next then moves past that row
-                        ' too. Exit For stops at the end of the page.
+                        ' too. Exit For stops at the end of the page or after the last material.
                         IntC = IntC + 1
-                        If IntC > (IndexStart + 5) Then Exit For
+                        If IntC > Rows Then Exit For
                     End If
 
                     CalculateMoles_WeightsAmounts(IntC, ReaProForm)
