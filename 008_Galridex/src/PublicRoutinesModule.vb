@@ -237,26 +237,26 @@ Partial Module PublicRoutinesModule
     Public Sub Copy_CutRoutineGen(ByVal IsCopy As Boolean)
 
         Select Case CurrentControl.ControlType
-            ' Cut on this box clears all of its text after the selection is placed on the
+            ' Cut on this box removes the selected text after it is placed on the
             ' clipboard.
             Case GalridexControlTypes.ScriptTextBox : Dim CurrentSTB As ScriptTextBox.ScriptTextBox = CurrentControl.ControlObject
                 Clipboard.SetDataObject(CurrentSTB.SelectedText)
-                If Not IsCopy Then CurrentSTB.Text = ""
+                If Not IsCopy Then CurrentSTB.SelectedText = ""
             Case GalridexControlTypes.ExpandTextBox
                 Try
                     Dim CurrentETB As ExpandTextBox.ExpandTextBox = CurrentControl.ControlObject
                     ' Clipboard.SetText throws on an empty string, so with nothing selected the
                     ' Catch skips the clear and Cut leaves the box unchanged. With a selection,
-                    ' Cut clears the whole box, not only the selected text.
+                    ' Cut removes only the selected text.
                     Clipboard.SetText(CurrentETB.SelectedText)
-                    If Not IsCopy Then CurrentETB.Text = ""
+                    If Not IsCopy Then CurrentETB.SelectedText = ""
                 Catch EX As Exception
                 End Try
             Case GalridexControlTypes.TextBox
                 Try
                     Dim CurrentTextbox As TextBox = CurrentControl.ControlObject
                     Clipboard.SetText(CurrentTextbox.SelectedText)
-                    If Not IsCopy Then CurrentTextbox.Text = ""
+                    If Not IsCopy Then CurrentTextbox.SelectedText = ""
                 Catch EX As Exception
                 End Try
             Case GalridexControlTypes.RTFBox        ' the write-up
