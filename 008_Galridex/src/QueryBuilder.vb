@@ -592,6 +592,7 @@ Public Class QueryBuilder
             Galridex.MainForm.lblzFind_SearchListDescrition.Text = FindSearchListGeneralDescription
         End If
         Opening.Hide()
+        Opening.Dispose()
     End Sub
     Private Sub cmdAddFieldOperator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddFieldOperator.Click
 
@@ -659,7 +660,7 @@ Public Class QueryBuilder
             Dim SaveFileName As String = .FileName
             ' CreateText overwrites an existing file of that name.
             Dim FileStream As System.IO.StreamWriter = System.IO.File.CreateText(SaveFileName)
-            FileStream.WriteLine(SaveQueryString)
+            FileStream.WriteLine(txtQueryString.Text)
             FileStream.Close()
 
         End With
@@ -737,9 +738,8 @@ Public Class QueryBuilder
         Dim DatePattern As String = "(0?[1-9]|1[012])[- /](0?[1-9]|[12][0-9]|3[01])[- /](19|20)?\d\d"
         Dim BasicDates As String = "\[Date\] *(<[>=]?|>=|=[<>]?|>) *" & DatePattern
         Dim BetweenDates As String = "Between *" & DatePattern & " *AND *" & DatePattern & " *"
-        ' This has no anchor and ignores case, so it matches from the first "in" anywhere in the
-        ' query up to the end of the line.
-        Dim InDates As String = "In *(.*) *"
+        ' This ignores case and matches the word In followed by its parenthesised list.
+        Dim InDates As String = "\bIn *\([^)]*\)"
         Dim r As New Regex(BasicDates, RegExOptions)
         Dim r2 As New Regex(BetweenDates, RegExOptions)
         Dim r3 As New Regex(InDates, RegExOptions)
@@ -750,8 +750,10 @@ Public Class QueryBuilder
         Dim Matches2 As MatchCollection
         DateError = False
         st = ConvertDateInString(st, Matches, DatePattern, DateError)
+        If DateError Then Return st
         Matches2 = r2.Matches(st)
         st = ConvertDateInString(st, Matches2, DatePattern, DateError)
+        If DateError Then Return st
         Matches2 = r3.Matches(st)
         st = ConvertDateInString(st, Matches2, DatePattern, DateError)
         Return st
@@ -765,15 +767,18 @@ Public Class QueryBuilder
     Private Function ConvertDateInString(ByVal Input As String, ByVal Matches As MatchCollection, ByVal DatePattern As String, ByRef DateError As Boolean) As String
         Dim CoolString, ErrorMessageString As String
         Dim Numbers As Integer = Matches.Count - 1
+        Dim Offset As Integer = 0
         For i As Integer = 0 To Numbers
             Dim mc As System.Text.RegularExpressions.MatchCollection = System.Text.RegularExpressions.Regex.Matches(Matches(i).Value, DatePattern)
             Dim Numbers2 As Integer = mc.Count - 1
             For ii As Integer = 0 To Numbers2
                 CoolString = System.Text.RegularExpressions.Regex.Match(mc(ii).Value, DatePattern).Value
                 If IsDate(CoolString) Then
-                    ' Replace acts on every place this text occurs in the whole query, not only
-                    ' inside the current match.
-                    Input = Input.Replace(CoolString, "'" & CDate(CoolString) & "'")
+                    ' Only this occurrence is rewritten, at its own position inside the current match.
+                    Dim DatePos As Integer = Matches(i).Index + mc(ii).Index + Offset
+                    Dim Quoted As String = "'" & CDate(CoolString) & "'"
+                    Input = Input.Remove(DatePos, CoolString.Length).Insert(DatePos, Quoted)
+                    Offset += Quoted.Length - CoolString.Length
                     DateError = False
                 Else
                     DateError = True
