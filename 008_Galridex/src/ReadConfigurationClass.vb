@@ -68,7 +68,7 @@ Public Class ReadConfigurationClass
         'This routine has been modified for to be used with the INI files by other classes, but the XML 
         'Structure has not yet been changed.
 
-        Dim mConfigXMLReader As XmlTextReader
+        Dim mConfigXMLReader As XmlTextReader = Nothing
         Dim mSettingsFileExists As Boolean
 
         Dim mSettingName As String
@@ -145,6 +145,7 @@ Public Class ReadConfigurationClass
             MsgBox(strmsg, MsgBoxStyle.Exclamation, "GALRIDEX Configuration")
             ReadError = True
         Finally
+            If mConfigXMLReader IsNot Nothing Then mConfigXMLReader.Close()
         End Try
     End Sub
 
@@ -225,7 +226,9 @@ Public Class ReadConfigurationClass
         mFileName = mFilePath + "\galridex.ini"
 
         If System.IO.File.Exists(mFileName) = True Then
-            ConfigurationSettingsHashTable = Read(mFileName)
+            Dim htSettings As Hashtable = Read(mFileName)
+            If htSettings Is Nothing Then Return False
+            ConfigurationSettingsHashTable = htSettings
             Return True
         Else
             Return False
@@ -239,6 +242,7 @@ Public Class ReadConfigurationClass
         Dim sValue As String
         Dim sINIFileSection As String = ""
         Dim iDelimPos As Integer
+        Dim sr As StreamReader = Nothing
 
         Try
 
@@ -250,7 +254,7 @@ Public Class ReadConfigurationClass
                 Return Nothing
             End If
 
-            Dim sr As New StreamReader(INIFileName) ' open file
+            sr = New StreamReader(INIFileName) ' open file
             'Read in first section
             Dim iSectionPos As Integer = 1
 
@@ -277,8 +281,13 @@ Public Class ReadConfigurationClass
                     Dim ReactantScreen1Visible As Integer = 0
                     Dim ProductVisible As Integer = 0
                     Do
+                        If Line Is Nothing Then Exit Do
+                        If Line.Trim().Length = 0 Then
+                            Line = sr.ReadLine
+                            Continue Do
+                        End If
                         iDelimPos = Line.IndexOf("=") + 1
-                        ' Every line up to the next section must contain "="; without it iDelimPos
+                        ' Every non-blank line up to the next section must contain "="; without it iDelimPos
                         ' is 0, Substring gets length -1 and raises, and the Catch reports the
                         ' section and line. Only the first "=" splits, so a value may itself
                         ' contain "=".
@@ -378,6 +387,8 @@ Public Class ReadConfigurationClass
             Dim strMsg As String = "The file could not be read:" + vbCrLf & exp.Message & _
             "Section: " + sINIFileSection & vbCrLf + "Line: " + Line + vbCrLf + sb.ToString
             MessageBox.Show(strMsg)
+        Finally
+            If sr IsNot Nothing Then sr.Close()
         End Try
 
         Return Nothing
