@@ -186,7 +186,7 @@ Public Class SetConfigurationClass
     ''' through this object land in the caller's table.
     ''' </summary>
     Sub New(Optional CfgHashTable As Hashtable = Nothing, Optional CurSectionName As String = "")
-        mConfigHashTable = CfgHashTable
+        If CfgHashTable IsNot Nothing Then mConfigHashTable = CfgHashTable
         mSectionName = CurSectionName
         mSectionName = FileNameToSectionName(mSectionName)
 
