@@ -13,8 +13,7 @@ Partial Public Class SetConfigurationForm
     Private WithEvents LabelMenuLabelArray As ArrayLabelAppConfigClass
     Private WithEvents LabelFullPathArray As ArrayLabelAppConfigClass
     ''' <summary>
-    ''' Holds the number of launch rows the form knows of. After saving, it becomes the count of
-    ''' complete pairs.
+    ''' Holds the number of launch rows the form knows of.
     ''' </summary>
     Private NoOfLaunchAppItems As Integer
     Private ItemNoToAdd As Integer  'index of next item to add - starts at 1
@@ -165,6 +164,7 @@ Partial Public Class SetConfigurationForm
         g.DrawLine(penBlack, 125, 188, 228, 188)    'points and connects to Products CB
         'line #9
         g.DrawLine(penBlack, 125, 236, 228, 236)    'points and connects to Experimental CB
+        penBlack.Dispose()
 
 
     End Sub
@@ -371,6 +371,7 @@ Partial Public Class SetConfigurationForm
     Private Sub cmdSaveConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveConfig.Click
         Dim strFilePath As String = Nothing
         Dim strConfigSectionName As String = "" 'this is the current database name)
+        Dim blnChosenFileWritten As Boolean = True
         ' The main configuration lives beside the executable. The A File check below refuses any
         ' name containing this file name.
         Dim strSaveConfigFilePath As String = Application.StartupPath & "\GalridexConfiguration.xml"
@@ -430,7 +431,9 @@ Partial Public Class SetConfigurationForm
 
             Call PublicRoutinesModule.SaveConfigurationToHashTable() 'save final values in config file for this config
             'write the values for the current database to the file indicated by strFilePath
+            PublicVariablesModule.ConfigWrittenToFile = False
             Call PublicRoutinesModule.WriteConfigurationToFile(strFilePath, strConfigSectionName)
+            blnChosenFileWritten = PublicVariablesModule.ConfigWrittenToFile
 
         End If
 
@@ -438,11 +441,12 @@ Partial Public Class SetConfigurationForm
         strConfigSectionName = ""
         ' The main file in the startup folder is written with an empty section name, whether or
         ' not a separate file was chosen.
+        PublicVariablesModule.ConfigWrittenToFile = False
         Call PublicRoutinesModule.WriteConfigurationToFile(strSaveConfigFilePath, strConfigSectionName)
         Dim myTitle As String
-        ' Success is reported from the flag that WriteConfigurationToFile leaves, so only this
-        ' last write decides the message.
-        If PublicVariablesModule.ConfigWrittenToFile Then
+        ' Success is reported from the flags that WriteConfigurationToFile leaves, so both
+        ' writes decide the message.
+        If PublicVariablesModule.ConfigWrittenToFile AndAlso blnChosenFileWritten Then
             myTitle = "GALRIDEX Configuration"
             Dim strText1 = "Configuration Values Saved Successfuly."
             MessageBox.Show(strText1, myTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -548,7 +552,7 @@ Partial Public Class SetConfigurationForm
         ' Stays set to Application__Specific, which is also the section in effect for the final
         ' SaveConfigurationToHashTable call below.
         SetConfig.SectionName = strCurrentDatabaseName
-        ' Compacts the launch rows and resets NoOfLaunchAppItems to the saved count before
+        ' Compacts the launch rows and stores the saved count before
         ' LaunchAppsMenuSet rebuilds the menu.
         Call SaveLaunchAppsConfigValues()
 
@@ -993,9 +997,8 @@ Partial Public Class SetConfigurationForm
                 End With
             End If
         Next indx
-        'now that all values have been saved to the array reset NoOfLaunchAppItems to the value of I + 1
-        NoOfLaunchAppItems = I + 1
-        PublicVariablesModule.ConfigurationValuesToSave.NoOfLaunchApps = NoOfLaunchAppItems
+        'now that all values have been saved to the array store the saved count, I + 1
+        PublicVariablesModule.ConfigurationValuesToSave.NoOfLaunchApps = I + 1
 
 
     End Sub
