@@ -382,7 +382,7 @@ Public Class ShowTotalVolWt
          lblGreenChemMessage.Text = AllMessage
          ' The product header goes 50 px below the last solvent row, and the product rows start 30
          ' px below the header.
-         pnlHeaderProducts.Top = LabelArraySolNames(ReactionData.NoOfReactants - 1).Top + 50
+         pnlHeaderProducts.Top = (CheckBoxReaTop - CheckBoxSolIncrement) + (ReactionData.NoOfReactants * 2 * CheckBoxSolIncrement) + 50
          ProductBoxTop = pnlHeaderProducts.Top + 30
 
          ProductTotalWeightAmount = 0
@@ -644,7 +644,7 @@ Public Class ShowTotalVolWt
       ' Tag is read as a one-based row number, and subtracting one gives the array index.
       Dim TempIndex As Integer = CType(CType(sender, Label).Tag, Integer) - 1
       ' Toggling the box raises CheckedChanged, which recalculates the totals.
-      If Not LabelArrayReaNames(TempIndex).Enabled Then Exit Sub
+      If Not CheckBoxArrayReaNames(TempIndex).Enabled Then Exit Sub
       If CheckBoxArrayReaNames(TempIndex).Checked Then
          CheckBoxArrayReaNames(TempIndex).Checked = False
       Else
@@ -655,6 +655,7 @@ Public Class ShowTotalVolWt
    Private Sub LabelArraySolAmountsSolLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelArraySolNames.Click, LabelArraySolAmounts.Click, LabelArraySolLabel.Click
       ' Clicking a solvent name, amount or "Solvent:" label toggles that row's solvent box.
       Dim TempIndex As Integer = CType(CType(sender, Label).Tag, Integer) - 1
+      If Not CheckBoxArraySolNames(TempIndex).Enabled Then Exit Sub
       If CheckBoxArraySolNames(TempIndex).Checked Then
          CheckBoxArraySolNames(TempIndex).Checked = False
       Else
