@@ -1004,7 +1004,7 @@ Public Class Solver
                 If opAdjWtOfProd.Checked Then
                     opAdjWtEqOfBaseVal.Checked = True
                     SolverAdjustedValueLabelText = opAdjWtEqOfBaseVal.Text
-                    SolverAdjustValues = SolverAdjustValuesType.EqOfBaseVal
+                    SolverAdjustValuesForBaseValue()
 
                 End If
 
@@ -1170,7 +1170,23 @@ Public Class Solver
 
             NewLineOutput = NewLineOutput & opAdjWtEqOfBaseValuePro.Text
 
-            SolverAdjustValues = SolverAdjustValuesType.EqOfBaseVal
+            ' On product dialogs this button carries the base value's weight or volume.
+            If TypeOf (ClickedControl.ControlParentForm) Is frOpeningformBase Then
+                SolverAdjustValues = SolverAdjustValuesType.EqOfBaseVal
+            Else
+                SolverAdjustValuesForBaseValue()
+            End If
+
+        ElseIf opAdjEqOfReaPro.Checked Then
+            SolverAdjustedValueLabelText = opAdjEqOfReaPro.Text
+
+            NewLineOutput = NewLineOutput & opAdjEqOfReaPro.Text
+
+            If TypeOf (ClickedControl.ControlParentForm) Is frOpeningformBase Then
+                SolverAdjustValues = SolverAdjustValuesType.EqOfRea
+            Else
+                SolverAdjustValues = SolverAdjustValuesType.EqOfPro
+            End If
 
         ElseIf opAdjWtOfProd.Checked Then
             SolverAdjustedValueLabelText = opAdjWtOfProd.Text
