@@ -38,7 +38,9 @@ Public Class SolverAdjustedValue
         ' toggle the number format between exponential and 0.###. format
         If (txtSolverAdjustedValue.Text).Contains("e") Or (txtSolverAdjustedValue.Text).Contains("E") Then
             ' change to 0.###. format
-            txtSolverAdjustedValue.Text = RoundToSigFig(CSng(txtSolverAdjustedValue.Text), SigFig.Weight_Moles)
+            Dim sngAdjVal As Single
+            If Not Single.TryParse(txtSolverAdjustedValue.Text, sngAdjVal) Then Exit Sub
+            txtSolverAdjustedValue.Text = RoundToSigFig(sngAdjVal, SigFig.Weight_Moles)
         Else
             ' change to exponential format
             txtSolverAdjustedValue.Text = Val(txtSolverAdjustedValue.Text).ToString("0.#######E+00")
