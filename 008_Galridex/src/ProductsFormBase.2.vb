@@ -352,7 +352,9 @@ Partial Public Class ProductsFormBase
             Dim SolveBox As Solver
             SolveBox = New Solver
             SolveBox.ShowDialog()
+            SolveBox.Dispose()
         End If
+        IndirectInputMessageBox.Dispose()
     End Sub
 
     Private Sub WeightLabelGen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAmt.Click, lblTheoYield.Click

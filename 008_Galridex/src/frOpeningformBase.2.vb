@@ -451,7 +451,7 @@ Partial Public Class frOpeningformBase
         SetClickedControl(sender, GalridexControlTypes.Label, Me, GalridexControlSubTypes.Unspecified, lblWt.Text)
 
         ClickedControl.ControlIndex = GetReaProNumber(Tag, lblWt.Tag)
-        If Val(Reactants(ClickedControl.ControlIndex - 1).DensOfSolution) = 0 Then
+        If Not IsReactantPresent(ClickedControl.ControlIndex) OrElse Val(Reactants(ClickedControl.ControlIndex - 1).DensOfSolution) = 0 Then
             Dim errormsg As String = _
         "A Density of Solution value is required before a value can be set in this box."
 
@@ -500,9 +500,11 @@ Partial Public Class frOpeningformBase
             If dlgResult = System.Windows.Forms.DialogResult.OK Then
                 Dim newSol As New Solver
                 newSol.ShowDialog()
+                newSol.Dispose()
             End If
 
         End With
+        indmsg.Dispose()
 
     End Sub
 
