@@ -554,7 +554,7 @@ Partial Public Class mdiOpeningForm
             DataTableAdapterSQL_MaterialsList.Update(DataSetSQL_MaterialsList)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Update Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
