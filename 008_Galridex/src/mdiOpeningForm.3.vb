@@ -339,7 +339,7 @@ Partial Public Class mdiOpeningForm
             Select Case ControlObject.Name
                 Case "txtDateFormated"
                     FieldType = ExperimentalFieldsDataTypes.record_date
-                Case "txtPageNumber" : FieldType = ExperimentalFieldsDataTypes.record_page
+                Case "txtPgeNumberFormated" : FieldType = ExperimentalFieldsDataTypes.record_page
             End Select
 
             AvoidedCharatersSearch(ControlObject.Text, FieldType, 0)
