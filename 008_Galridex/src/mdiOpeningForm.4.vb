@@ -421,7 +421,7 @@ Partial Public Class mdiOpeningForm
         Catch ex As Exception
           Call GeneralErrorRoutine(ex, "DsRxnsReasPros1_Reactions_PositionChanged")
         End Try
-        Dim iSolventVolWtOfSolLabel As Int16
+        Dim iSolventVolWtOfSolLabel As Int16 = 0
         Try
           ' If the column is null, the Int16 keeps its initial 0, and that 0 is what gets cast to
           ' the label enum.
@@ -670,8 +670,8 @@ Partial Public Class mdiOpeningForm
 
       End If
       Me.Cursor = Cursors.Default
-      ' These flags are reset only after a normal pass, so the load itself does not count as an
-      ' edit.
+      ' These flags are reset after the load, and by the Finally after an error, so the load
+      ' itself does not count as an edit.
       ChangingPosition = False
       DataChanged = False
       FieldID = 0
@@ -693,6 +693,9 @@ Partial Public Class mdiOpeningForm
       Else
         Call GeneralErrorRoutine(ex, "DsRxnsReasPros1_Reactions_PositionChanged")
       End If
+    Finally
+      ChangingPosition = False
+      DataChanged = False
     End Try
   End Sub
 
