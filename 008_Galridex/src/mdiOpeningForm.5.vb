@@ -144,9 +144,7 @@ Partial Public Class mdiOpeningForm
         Dim Cancel_ClearData As Boolean
 
         Dim ControlMenuVisibility As New Control_MenuVisibilityClass
-        ' The AddNew menu visibility is set before either question is asked, so it applies even if
-        ' the user cancels.
-        ControlMenuVisibility.ControlMenuVisibility = Control_MenuVisibilityClass.ControlMenuVisibilityType.AddNew
+        ' The AddNew menu visibility is set only after the user has chosen not to cancel.
 
         If DataChanged Then
             dResult = MessageBox.Show("Save current changes before AddNew?", "Galridex Add New Record", _
@@ -181,6 +179,8 @@ Partial Public Class mdiOpeningForm
             ' The current data is snapshotted so the new record starts from it.
             SaveReactionDataForBeforeAddClick()
         End If
+
+        ControlMenuVisibility.ControlMenuVisibility = Control_MenuVisibilityClass.ControlMenuVisibilityType.AddNew
 
         AddNewClicked = True
 
@@ -495,7 +495,7 @@ Partial Public Class mdiOpeningForm
 
                 With TxtBox
                     ' Of the plain text boxes, only the grams yield boxes toggle.
-                    If .Name.Substring(0, 13) = "txtGramsYield" Then
+                    If .Name.StartsWith("txtGramsYield") Then
                         ToggleExponetialText(TxtBox)
                         ' Next needed because of the 'inline' programming required in SQL version.
                         ToggleExponetialButtonText(TxtBox)
@@ -543,11 +543,25 @@ Partial Public Class mdiOpeningForm
         DBOForm.Close()
         Dim dResult As DialogResult = OpenDatbaseMessage.ShowDialog
 
-        If dResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If dResult = Windows.Forms.DialogResult.Cancel Then
+            With ReactionData
+                .CurrentDatabaseName = .CurrentDatabaseNameTemp
+                .ServerNameInstance = .ServerNameInstanceTemp
+            End With
+            GlobalConnectionString = GlobalConnectionStringTemp
+            Exit Sub
+        End If
 
         If OpenSQLFor = OpenSQLFileFor.OpenDB Then
 
-            If ReactionData.CurrentDatabaseName.Trim = "" Then Exit Sub
+            If ReactionData.CurrentDatabaseName.Trim = "" Then
+                With ReactionData
+                    .CurrentDatabaseName = .CurrentDatabaseNameTemp
+                    .ServerNameInstance = .ServerNameInstanceTemp
+                End With
+                GlobalConnectionString = GlobalConnectionStringTemp
+                Exit Sub
+            End If
             OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
 
             If ReactionData.CannotOpenDatabase Then
@@ -686,6 +700,7 @@ Partial Public Class mdiOpeningForm
             Return
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Return
         End Try
 
         ' The attach message is shown only for a new file. An overwritten file keeps the name it
