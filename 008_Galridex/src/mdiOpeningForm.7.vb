@@ -299,11 +299,11 @@ Partial Public Class mdiOpeningForm
                 ExperimentalForm = New Experimental()
             End If
 
-            ExperimentalForm.Show()
-
             ' ExperimentalViewClicked is True only while Show runs the form's Load, and is cleared
             ' right after.
             ExperimentalViewClicked = True
+
+            ExperimentalForm.Show()
 
 
             ExperimentalForm.WindowState = Windows.Forms.FormWindowState.Normal
@@ -347,6 +347,7 @@ Partial Public Class mdiOpeningForm
             ' on success.
             ReactionData.Experimental = ""
             ReactionData.ExperimentalRTF = DefaultExpRTFString
+            ExperimentalForm.txConExp.Load(ReactionData.ExperimentalRTF, TXTextControl.StringStreamType.RichTextFormat)
             ExperimentalViewClicked = False
             DataChanged = SaveCurrentFileSaveStatus
 
