@@ -309,7 +309,7 @@ Partial Public Class mdiOpeningForm
                 Dim ErrorString As String
                 ErrorString = "The search string """ & SearchWantedText & """ is not a valid search string."
                 MessageBox.Show(ErrorString, "Search String Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
+                GoTo ExitFind
             End Try
             FindRecordIndex = 0
             Dim RecordCounter As Integer = -1
@@ -433,9 +433,13 @@ ExitFind:
                 End If
             Catch EserSQL As SqlException
                 MessageBox.Show("Search Error - Check the search statement, check the syntax.")
+                SearchConnection.Close()
+                SearchConnection.Dispose()
                 Exit Sub
             Catch Eser As Exception
                 MessageBox.Show(Eser.Message)
+                SearchConnection.Close()
+                SearchConnection.Dispose()
                 Exit Sub
             End Try
 
