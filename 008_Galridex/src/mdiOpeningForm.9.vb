@@ -155,7 +155,10 @@ Partial Public Class mdiOpeningForm
         UpdateDatabase(blnMoveToR2B4Update, False, False, False)
         ''==========================================
         '' Deal with any cancelled update
-        If CancelUpdate Then Exit Sub
+        If CancelUpdate Then
+            ChangingPosition = False
+            Exit Sub
+        End If
         ''==========================================
         ''       Find Requested Record Number
         Dim bytFindRecNum As Integer
@@ -169,7 +172,7 @@ Partial Public Class mdiOpeningForm
         End If
         ''==========================================
         '' Truncate the long string
-        If FindListsFormOpen Then strCmdFindRecChoice = strCmdFindRecChoice.Substring(0, 11)
+        If FindListsFormOpen AndAlso TypeOf sender Is System.Windows.Forms.Button Then strCmdFindRecChoice = strCmdFindRecChoice.Substring(0, 11)
 
         ''==========================================
         '' Now test against the possibles
