@@ -99,6 +99,10 @@ Public Class ControlLibrariesTests
         Dim names As New FENNODEX201.StringRoutinesClass()
         Assert.Equal("Butanol, 2-", names.GetAlphaName("2-Butanol"))
         Assert.Equal("Butanol, tert-", names.GetAlphaName("tert-Butanol"))
+        ' A digit after a prefix with no "-" later in the name: the scan must end.
+        Dim Spaced = Threading.Tasks.Task.Run(Function() names.GetAlphaName("tert-2 Butanol"))
+        Assert.True(Spaced.Wait(10000))
+        Assert.Equal("2 Butanol, tert-", Spaced.Result)
         Assert.Equal("O''Brien", New FENNODEX201.SearchRoutinesClass().HandleQuotes("O'Brien"))
     End Sub
 

@@ -402,6 +402,17 @@ Public Class DatabaseRepairTests
     End Sub
 
     <Fact>
+    Public Sub CheckForMissingReactions_FindsNoneWhereThereAreNoReactants()
+        Execute("DELETE FROM Reactants")
+        QueueOpenAtStart()
+        Answers.Enqueue(DialogResult.OK)
+        RunProgram(Sub(form)
+                       form.mnsToolsCheckforMissingReactions.PerformClick()
+                       Assert.Equal("No missing Reactions found.", Seen.Last())
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CheckForDuplicateReactants_ShowsTheReactionAndResumesThereOnceFixed()
         QueueOpenAtStart()
         RunProgram(Sub(form)

@@ -523,11 +523,13 @@ Public Class ReactionPagesTests
                       EnterBox(Page.etbName3)
                       Page.mnsEditSolver.PerformClick()
                       Assert.Equal("", Page.etbEquiv3.Text)
+                      ClickLabel(Page.lblWeightOfSolution4) ' a row with no reactant
                   End Sub, FormAnswer("Solver", Sub(Dialog)
                                                     CType(Dialog, Solver).txtInputValue.Text = "10"
                                                     ClickButton(Dialog, "OK")
-                                                End Sub))
+                                                End Sub), MessageAnswer("A Density of Solution value is required", "OK"))
         Assert.Contains("Cannot use Solver in this situation", Messages)
+        Assert.Contains("A Density of Solution value is required before a value can be set in this box.", Messages)
     End Sub
 
     ''' <summary>A new record with benzene (7.811 g, the base) and 1.1 equivalents of bromine, computed.</summary>

@@ -60,6 +60,9 @@ Public Class ToolsJobsTests
         Dim W As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = NewReaction("TjJ63")
         Answering(Sub()
+                      Dim Empty As ShowTotalVolWt = OpenTotals(W.mnsToolsGreenChemistry) ' no reactants yet
+                      Assert.Equal("0|0", Empty.lblTotalInputWeight.Text & "|" & Empty.lblProdWt.Text)
+                      Empty.Close()
                       Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbDens1, "0.874")
                       Row(Page.etbBaseValue, "7.811")
                       Row(Page.etbName2, "Bromine") : Row(Page.stbEmpFormula2, "Br2") : Row(Page.etbEquiv2, "1.1") : Row(Page.etbDens2, "3.1")
