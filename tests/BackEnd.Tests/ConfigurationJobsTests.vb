@@ -4,7 +4,7 @@ Imports Galridex
 Imports Galridex.PublicVariablesModule
 Imports Galridex.PublicRoutinesModule
 
-''' <summary>008's File-menu jobs for the configuration, backup/restore, repair, launching and exit (issue 19).</summary>
+''' <summary>008's File-menu jobs for the configuration, backup/restore, repair, launching and exit.</summary>
 Public Class ConfigurationJobsTests
 
     Private Shared ReadOnly Property ConfigurationFile As String

@@ -1,6 +1,6 @@
 Imports Galridex
 
-''' <summary>008's database and record jobs (issue 13): open, recent list, new folder, close, navigate, add, save, restore, delete, crash backup, record list.</summary>
+''' <summary>008's database and record jobs: open, recent list, new folder, close, navigate, add, save, restore, delete, crash backup, record list.</summary>
 Public Class DatabaseJobsTests
 
     Private Shared ReadOnly Answered As New HashSet(Of Form)
@@ -101,7 +101,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J01_OpenDatabase_ShowsNameInTitleAndLoadsRecords()
+    Public Sub OpenDatabase_ShowsNameInTitleAndLoadsRecords()
         Dim Window As mdiOpeningForm = OpenWithRecords("J01Open", "First", "Second")
         OnUiThread(Sub()
                        Assert.Equal("GALRIDEX - J01Open", Window.Text)
@@ -114,7 +114,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J01_OpenDatabase_NotAttachedOrNotGalridex_TellsAndKeepsTheOpenDatabase()
+    Public Sub OpenDatabase_NotAttachedOrNotGalridex_TellsAndKeepsTheOpenDatabase()
         Dim Window As mdiOpeningForm = OpenWithRecords("J01Kept", "Kept")
         NewDatabase("J01NoStatus")
         Sql("J01NoStatus", "DROP TABLE Status")
@@ -131,7 +131,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J04_CloseDatabase_LeavesNoDatabase()
+    Public Sub CloseDatabase_LeavesNoDatabase()
         Dim Window As mdiOpeningForm = OpenWithRecords("J04Close", "Closing")
         Run(Sub() Window.mnsFileCloseDatabase.PerformClick())
         OnUiThread(Sub()
@@ -151,7 +151,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J20_Navigate_ButtonsMenuAndKeys()
+    Public Sub Navigate_ButtonsMenuAndKeys()
         Dim Window As mdiOpeningForm = OpenWithRecords("J20Move", "One", "Two", "Three")
         Dim Shown As New List(Of String)
         Dim Note As Action = Sub() Shown.Add(Window.etbRxnName.Text & " " & Window.lblNavLocation.Text)
@@ -168,7 +168,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J20_Navigate_WithNoReactantOrProductPage_AnEditOfTheRecordsBoxesIsSaved()
+    Public Sub Navigate_WithNoReactantOrProductPage_AnEditOfTheRecordsBoxesIsSaved()
         Dim Window As mdiOpeningForm = OpenWithRecords("J20NoPage", "One", "Two")
         Run(Sub()
                 ReactantPages(0).Close()
@@ -182,7 +182,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J23_Update_KeepsADateWithLeadingZerosAndRefusesNoDate()
+    Public Sub Update_KeepsADateWithLeadingZerosAndRefusesNoDate()
         Dim Window As mdiOpeningForm = OpenWithRecords("J23Date", "One", "Two")
         Messages.Clear()
         For Each Typed As String In {"03/01/2026", "abc"}
@@ -198,7 +198,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J21_GoToRecordNumber_RefusesANumberOutOfRange()
+    Public Sub GoToRecordNumber_RefusesANumberOutOfRange()
         Dim Window As mdiOpeningForm = OpenWithRecords("J21GoTo", "One", "Two", "Three")
         Messages.Clear()
         Dim Entries As New Queue(Of String)({"7", "2"})
@@ -216,7 +216,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J27_ShowRecordList_ListsEveryRecord()
+    Public Sub ShowRecordList_ListsEveryRecord()
         Dim Window As mdiOpeningForm = OpenWithRecords("J27List", "One", "Two")
         OnUiThread(Sub()
                        Window.mnsDataConShowRecordList.PerformClick()
@@ -229,7 +229,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J22_AddNew_ClearsTheRecordInAddMode()
+    Public Sub AddNew_ClearsTheRecordInAddMode()
         Dim Window As mdiOpeningForm = OpenWithRecords("J22Add", "Existing")
         Run(Sub() Window.cmdAddNew.PerformClick(), MessageLater("Clear All Data?", "Yes"))
         OnUiThread(Sub()
@@ -241,7 +241,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J23_Update_WritesTheAddedRecordAndTheBackupFiles()
+    Public Sub Update_WritesTheAddedRecordAndTheBackupFiles()
         Dim Window As mdiOpeningForm = OpenWithRecords("J23Save", "Existing")
         Run(Sub()
                 Window.cmdAddNew.PerformClick()
@@ -264,7 +264,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J23_Update_FirstSaveOverwritesTheEnterNameRecordWithoutAsking()
+    Public Sub Update_FirstSaveOverwritesTheEnterNameRecordWithoutAsking()
         Dim Window As mdiOpeningForm = MainWindow()
         NewDatabase("J23First")
         OpenThroughMenu(Window, "J23First")
@@ -277,7 +277,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J23_Update_RenameAsksAddNewOrOverwrite()
+    Public Sub Update_RenameAsksAddNewOrOverwrite()
         Dim Window As mdiOpeningForm = OpenWithRecords("J23Rename", "One", "Two")
         Run(Sub()
                 TypeInto(Window, Window.etbRxnName, "Two renamed")
@@ -295,7 +295,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J24_Restore_DiscardsTheEdits()
+    Public Sub Restore_DiscardsTheEdits()
         Dim Window As mdiOpeningForm = OpenWithRecords("J24Restore", "One", "Two")
         Run(Sub()
                 TypeInto(Window, Window.etbSubject, "Changed subject")
@@ -307,7 +307,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J25_Delete_RemovesTheRecord()
+    Public Sub Delete_RemovesTheRecord()
         Dim Window As mdiOpeningForm = OpenWithRecords("J25Delete", "One", "Two", "Three")
         Run(Sub()
                 Window.cmdMovePrev.PerformClick()
@@ -324,7 +324,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J26_RestoreReactants_FromTheCrashBackupFiles()
+    Public Sub RestoreReactants_FromTheCrashBackupFiles()
         NewDatabase("J26Backup")
         Sql("J26Backup", "UPDATE Reactions SET [Reaction Name] = 'One', [Input Grams] = '4'")
         Sql("J26Backup", "INSERT INTO Reactions (PrimaryKey, [Reaction Name], [Reaction No]) VALUES (2, 'Two', 2)")
@@ -356,7 +356,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J25_Delete_AlsoRemovesTheReactantsOfTheRecord()
+    Public Sub Delete_AlsoRemovesTheReactantsOfTheRecord()
         NewDatabase("J25Children")
         Sql("J25Children", "UPDATE Reactions SET [Reaction Name] = 'One'")
         Sql("J25Children", "INSERT INTO Reactions (PrimaryKey, [Reaction Name], [Reaction No]) VALUES (2, 'Two', 2)")
@@ -387,7 +387,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J02_OpenRecent_ReopensADatabaseFromTheFileList()
+    Public Sub OpenRecent_ReopensADatabaseFromTheFileList()
         Dim Window As mdiOpeningForm = OpenWithRecords("J02First", "In first")
         OpenWithRecords("J02Second", "In second")
         OnUiThread(Sub()
@@ -404,7 +404,7 @@ Public Class DatabaseJobsTests
     End Sub
 
     <Fact>
-    Public Sub J03_NewDatabaseFolder_CopiesTheTemplateFiles()
+    Public Sub NewDatabaseFolder_CopiesTheTemplateFiles()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "J03_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Folder)

@@ -1,6 +1,6 @@
 Imports Galridex
 
-' 008's experimental page, symbols, spelling, picture pages, clipboard copies, clearing and the Edit menu (issue 17).
+' 008's experimental page, symbols, spelling, picture pages, clipboard copies, clearing and the Edit menu.
 ' Each test opens its own database through File > Open Database and adds a record to it.
 Public Class ExperimentalJobsTests
 

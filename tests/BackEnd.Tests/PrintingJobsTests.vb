@@ -2,11 +2,11 @@ Imports System.Drawing.Printing
 Imports BrariRen.Windows.Forms
 Imports Galridex
 
-' 008's printing: print preview, print and the print header and footer (issue 20, jobs J15-J17).
+' 008's printing: print preview, print and the print header and footer.
 Public Class PrintingJobsTests
 
     <Fact>
-    Public Sub J15_PrintPreview_ShowsTheRecordsPagesInPrintOrderNumbered_FirstLastAndGoToPage()
+    Public Sub PrintPreview_ShowsTheRecordsPagesInPrintOrderNumbered_FirstLastAndGoToPage()
         Dim W As mdiOpeningForm = NewRecord("PjJ15")
         SetHeaderFooter("Notebook [page]", "Footer [page]")
         Dim Count As Integer
@@ -33,7 +33,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J15_FormulasWithNoClosingParagraph_StayInThePrintLayoutAndTheFormattedCopy_OneRowALine()
+    Public Sub FormulasWithNoClosingParagraph_StayInThePrintLayoutAndTheFormattedCopy_OneRowALine()
         Dim W As mdiOpeningForm = NewRecord("PjFormulas")
         Dim Copied As New RichTextBox()
         OnUiThread(Sub()
@@ -52,7 +52,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J15_PrintPreview_AfterAnOpenFromTheRecentList_HoldsTheRecord()
+    Public Sub PrintPreview_AfterAnOpenFromTheRecentList_HoldsTheRecord()
         Dim W As mdiOpeningForm = NewRecord("PjRecent")
         Try
             ' The print options as a start holds them before any configuration is applied.
@@ -71,7 +71,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J15_PreviewButtons_PrinterSetupAndEditPrint_TheEditedLayoutIsPreviewedAgain()
+    Public Sub PreviewButtons_PrinterSetupAndEditPrint_TheEditedLayoutIsPreviewedAgain()
         Dim W As mdiOpeningForm = NewRecord("PjEdit")
         Dim Dialogs As New List(Of String)
         Dim Second As String = Nothing
@@ -109,7 +109,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J15_PreviewPrint_PrintsOnce_ClosingThePreviewLaterPrintsNothingMore()
+    Public Sub PreviewPrint_PrintsOnce_ClosingThePreviewLaterPrintsNothingMore()
         Dim W As mdiOpeningForm = NewRecord("PjOnce")
         Dim Printed As List(Of String) = PrintedPages(Sub() PreviewPages(W, Sub(P) ClickTool(P, "Print")))
         Dim Again As List(Of String) = PrintedPages(Sub() PreviewPages(W, Sub(P)
@@ -119,7 +119,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J16_Print_AnsweredOK_TheRecordsPagesGoToTheStandInPrinter_NoPrinterHere()
+    Public Sub Print_AnsweredOK_TheRecordsPagesGoToTheStandInPrinter_NoPrinterHere()
         Dim W As mdiOpeningForm = NewRecord("PjJ16")
         Dim Count As Integer
         PreviewPages(W, Sub(P) Count = P.PageCount)
@@ -131,7 +131,7 @@ Public Class PrintingJobsTests
     End Sub
 
     <Fact>
-    Public Sub J17_PrintHeader_SavedToTheDefaultRowAndUsedByTheNextPreview()
+    Public Sub PrintHeader_SavedToTheDefaultRowAndUsedByTheNextPreview()
         Dim W As mdiOpeningForm = NewRecord("PjJ17")
         SetHeaderFooter("Project X [page]", "Confidential")
         Assert.Contains(Messages, Function(m) m.StartsWith("Save a Header/Footer with the name ""Default"""))

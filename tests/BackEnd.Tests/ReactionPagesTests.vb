@@ -1,11 +1,11 @@
 Imports System.ComponentModel
 Imports Galridex
 
-' 008's reaction header, reactant and product pages and their calculations (issue 15, jobs J33-J47).
+' 008's reaction header, reactant and product pages and their calculations.
 Public Class ReactionPagesTests
 
     <Fact>
-    Public Sub J38_OK_ComputesMolesAndWeightsFromBaseAmountAndEquivalents()
+    Public Sub OK_ComputesMolesAndWeightsFromBaseAmountAndEquivalents()
         Dim Page As frOpeningformBase = NewReaction("RpJ38")
         Answering(Sub()
                       Row(Page.etbName1, "Benzene") : Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1")
@@ -21,7 +21,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J37_FormulaLeave_CapitalisesAndWeighs_ErrorForUnreadable_AskAboutAmbiguousCO()
+    Public Sub FormulaLeave_CapitalisesAndWeighs_ErrorForUnreadable_AskAboutAmbiguousCO()
         Dim Page As frOpeningformBase = NewReaction("RpJ37")
         Dim Ambiguity As String = Nothing
         Answering(Sub()
@@ -39,7 +39,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J37_FormulaSavedAndReloaded_ShowsOnlyItsText_TakesAClickAndAnEdit()
+    Public Sub FormulaSavedAndReloaded_ShowsOnlyItsText_TakesAClickAndAnEdit()
         Dim Page As frOpeningformBase = NewReaction("RpReload")
         Answering(Sub()
                       Row(Page.etbName1, "Bromobenzene") : Row(Page.stbEmpFormula1, "C6H5Br")
@@ -60,7 +60,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J38_DensityGivesVolume_MolarityGivesSolutionVolume_WeightPercentGivesSolutionWeight()
+    Public Sub DensityGivesVolume_MolarityGivesSolutionVolume_WeightPercentGivesSolutionWeight()
         Dim Page As frOpeningformBase = NewReaction("RpDens")
         Answering(Sub()
                       Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbBaseValue, "7.811")
@@ -105,7 +105,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J35_J36_ViewMenuAddsAndRemovesNumberedReactantAndProductPages()
+    Public Sub ViewMenuAddsAndRemovesNumberedReactantAndProductPages()
         Dim Window As mdiOpeningForm = MainWindow()
         NewReaction("RpPages")
         Answering(Sub()
@@ -123,7 +123,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J44_PageEditMenu_CopyPasteInsertAndClearRowsAndPage()
+    Public Sub PageEditMenu_CopyPasteInsertAndClearRowsAndPage()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = NewReaction("RpRows")
         Answering(Sub()
@@ -180,7 +180,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J33_TodayFillsTheRecordDate()
+    Public Sub TodayFillsTheRecordDate()
         Dim Window As mdiOpeningForm = MainWindow()
         NewReaction("RpJ33")
         Answering(Sub()
@@ -190,7 +190,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J45_WeightLabelClickChangesTheUnitAndTheShownWeights()
+    Public Sub WeightLabelClickChangesTheUnitAndTheShownWeights()
         Dim Page As frOpeningformBase = NewReaction("RpJ45")
         Answering(Sub()
                       Row(Page.stbEmpFormula1, "C6H6") : Row(Page.etbEquiv1, "1") : Row(Page.etbBaseValue, "7.811")
@@ -236,10 +236,8 @@ Public Class ReactionPagesTests
         Return Args.Cancel
     End Function
 
-    ' ==== J33 calendar, J34, J39-J43, J46, J47 (second helper) ====
-
     <Fact>
-    Public Sub J33_CalendarPutsTheChosenDateInTheRecordDate_CancelKeepsIt()
+    Public Sub CalendarPutsTheChosenDateInTheRecordDate_CancelKeepsIt()
         Dim Window As mdiOpeningForm = MainWindow()
         NewReaction("RpCal")
         Dim Chosen As New Date(2021, 3, 14)
@@ -258,7 +256,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J34_ExpandBox_EditedTextComesBackIntoTheField()
+    Public Sub ExpandBox_EditedTextComesBackIntoTheField()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = NewReaction("RpJ34")
         Answering(Sub()
@@ -274,7 +272,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J39_ClickingAnotherRowsWeightMovesTheBaseValueThere()
+    Public Sub ClickingAnotherRowsWeightMovesTheBaseValueThere()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ39")
         Answering(Sub()
                       ClickLabel(Page.lblGrams2)
@@ -288,7 +286,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J40_ReactantSolver_SetsAWeightByAdjustingItsEquivalents()
+    Public Sub ReactantSolver_SetsAWeightByAdjustingItsEquivalents()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40")
         Dim Statement As String = Nothing
         Answering(Sub()
@@ -307,7 +305,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J41_SolventAmountBoundToAReactantFollowsItsWeight()
+    Public Sub SolventAmountBoundToAReactantFollowsItsWeight()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ41")
         ' The OK pass recomputes bound solvents only for the record's saved reactants (ReactionData.NoOfReactants).
         Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
@@ -327,7 +325,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J41_SolventBoundToTheFirstReactant_IsSavedBoundToIt()
+    Public Sub SolventBoundToTheFirstReactant_IsSavedBoundToIt()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ41b")
         Answering(Sub() MainWindow().cmdUpdate.PerformClick(), MessageAnswer("Update Database?", "Yes"))
         Answering(Sub() ClickLabel(Page.lblSolventVolWt2),
@@ -344,7 +342,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J42_ManualMolecularWeightMarksTheRowMIAndIsUsed()
+    Public Sub ManualMolecularWeightMarksTheRowMIAndIsUsed()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ42")
         Answering(Sub()
                       ClickLabel(Page.elbMWtRea2.Controls("lblLabel"))
@@ -359,7 +357,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J43_ProductGramsGivePercentYieldOfTheTheoreticalYield()
+    Public Sub ProductGramsGivePercentYieldOfTheTheoreticalYield()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ43")
         Dim Product As ProductsFormBase = ProductPages(0)
         Answering(Sub()
@@ -374,7 +372,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J46_ToggleExponentialSwitchesTheCurrentBoxBothWays()
+    Public Sub ToggleExponentialSwitchesTheCurrentBoxBothWays()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ46")
         Answering(Sub()
@@ -392,7 +390,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J47_SignificantFiguresRoundTheComputedAmounts()
+    Public Sub SignificantFiguresRoundTheComputedAmounts()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ47")
         Answering(Sub()
@@ -411,7 +409,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J39_BaseValueQuestion_CancelKeepsTheBase_VolumeNeedsADensity()
+    Public Sub BaseValueQuestion_CancelKeepsTheBase_VolumeNeedsADensity()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ39b")
         Answering(Sub()
                       ClickLabel(Page.lblGrams2)
@@ -424,7 +422,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J39_J40_MolesLabelExplainsThenTheSolverSetsMolesByAdjustingEquivalents()
+    Public Sub MolesLabelExplainsThenTheSolverSetsMolesByAdjustingEquivalents()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpInd")
         Answering(Sub()
                       ClickLabel(Page.lblMoles2)
@@ -440,7 +438,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J40_ProductSolver_SetsTheTheoreticalYieldByAdjustingTheBaseWeight()
+    Public Sub ProductSolver_SetsTheTheoreticalYieldByAdjustingTheBaseWeight()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40p")
         Dim Product As ProductsFormBase = ProductPages(0)
         Answering(Sub()
@@ -459,7 +457,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J45_KilogramsAndBackKeepTheBaseAmount()
+    Public Sub KilogramsAndBackKeepTheBaseAmount()
         Dim Window As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpKg")
         Answering(Sub()
@@ -473,7 +471,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J45_VolumeLabelClickShowsLitres()
+    Public Sub VolumeLabelClickShowsLitres()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpVol")
         Answering(Sub()
                       Row(Page.etbDens2, "3.1")
@@ -486,7 +484,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J34_PageFieldMarkerOpensTheExpanderAndCancelLeavesTheField()
+    Public Sub PageFieldMarkerOpensTheExpanderAndCancelLeavesTheField()
         Dim Page As frOpeningformBase = NewReaction("RpJ34b")
         Dim LongName As String = String.Join(" ", Enumerable.Repeat("tetrakis(triphenylphosphine)palladium", 2)) ' within the column's 100 characters
         Answering(Sub()
@@ -501,7 +499,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J43_GramsYieldValidating_RejectsTextAfterTheNumber()
+    Public Sub GramsYieldValidating_RejectsTextAfterTheNumber()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ43v")
         Dim Product As ProductsFormBase = ProductPages(0)
         Messages.Clear()
@@ -515,7 +513,7 @@ Public Class ReactionPagesTests
     End Sub
 
     <Fact>
-    Public Sub J40_Solver_RefusesAReactantWithoutAMolecularWeight()
+    Public Sub Solver_RefusesAReactantWithoutAMolecularWeight()
         Dim Page As frOpeningformBase = BenzeneAndBromine("RpJ40x")
         Messages.Clear()
         Answering(Sub()

@@ -2,11 +2,11 @@ Imports System.ComponentModel
 Imports Galridex
 
 ' 008's Tools calculators: solution by dilution, solution from scratch, elemental analysis, total volume/weight
-' and green chemistry (issue 18, jobs J60-J63).
+' and green chemistry.
 Public Class ToolsJobsTests
 
     <Fact>
-    Public Sub J60_SolutionByDilution_CarriesTheReactantInAndGivesStockAndSolventVolumes()
+    Public Sub SolutionByDilution_CarriesTheReactantInAndGivesStockAndSolventVolumes()
         Dim Page As frOpeningformBase = HydrochloricAcid("TjJ60")
         Dim Carried, Result As String
         Answering(Sub() MainWindow().mnsToolsSolutionByDilutionToolStripMenuItem.PerformClick(),
@@ -23,7 +23,7 @@ Public Class ToolsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J61_SolutionFromScratch_GivesSoluteAndSolventWeights()
+    Public Sub SolutionFromScratch_GivesSoluteAndSolventWeights()
         HydrochloricAcid("TjJ61")
         Dim Result As String
         Answering(Sub() MainWindow().mnsToolsSolutionToolStripMenuItem.PerformClick(),
@@ -38,7 +38,7 @@ Public Class ToolsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J62_ElementalAnalysis_GivesEachElementsAtomsAndWeightPercent()
+    Public Sub ElementalAnalysis_GivesEachElementsAtomsAndWeightPercent()
         Dim Page As frOpeningformBase = NewReaction("TjJ62")
         Dim Title, Rows As String
         Answering(Sub()
@@ -56,7 +56,7 @@ Public Class ToolsJobsTests
     End Sub
 
     <Fact>
-    Public Sub J63_TotalVolumeWeightAndGreenChemistry_IncludeBoxesSavedToTheReactantRows()
+    Public Sub TotalVolumeWeightAndGreenChemistry_IncludeBoxesSavedToTheReactantRows()
         Dim W As mdiOpeningForm = MainWindow()
         Dim Page As frOpeningformBase = NewReaction("TjJ63")
         Answering(Sub()

@@ -2,7 +2,7 @@ Imports Galridex
 Imports Galridex.PublicVariablesModule
 Imports Galridex.PublicRoutinesModule
 
-''' <summary>008's Window and Help menu jobs (issue 21).</summary>
+''' <summary>008's Window and Help menu jobs.</summary>
 Public Class WindowHelpJobsTests
 
     <Fact>
