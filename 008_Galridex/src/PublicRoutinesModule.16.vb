@@ -25,10 +25,10 @@ Partial Module PublicRoutinesModule
         Dim atvProExp, ProExpAmount, ProExpLine, ColHeadingLine As String
         Dim WeightLabel, MolesLabel, VolumeLabel As String
         Dim Tabs() As Integer
-        Dim suSup As Integer
+        Dim FormulaSearchStart As Integer
         Dim ProExp As Double
         Dim WeightAmount, MolesAmount, Yield, TheoYield As String
-        Dim trGoo As String
+        Dim FormulaRTF As String
         Dim CurrentTabIncrease As Integer
 
         WeightLabel = Nothing
@@ -74,31 +74,31 @@ Partial Module PublicRoutinesModule
             End If
 
             'Initialize the position used for locating and processing superscripts
-            suSup = 1
+            FormulaSearchStart = 1
 
             'Get the string that will be searched for superscripts
-            trGoo = Products.Item(counter).MolFormulaRTF
+            FormulaRTF = Products.Item(counter).MolFormulaRTF
 
             ' A product with no formula RTF also ends the whole loop, not just this row.
             If Products.Item(counter).MolFormulaRTF Is Nothing Then Exit For
 
-            Dim pFoo As Integer
-            Dim pBar As Integer
+            Dim FsStart As Integer
+            Dim FsEnd As Integer
             Dim FontNo As String
 
             'Find the index of the beginning of the "\fs" in the superscript
-            Do While trGoo <> " "
-                pFoo = InStr(suSup, trGoo, "\fs")
+            Do While FormulaRTF <> " "
+                FsStart = InStr(FormulaSearchStart, FormulaRTF, "\fs")
 
                 'Find the index of the end of the "\fs"
-                pBar = InStr(pFoo, trGoo, " ")
+                FsEnd = InStr(FsStart, FormulaRTF, " ")
 
                 'Find the font number
-                FontNo = Mid(trGoo, pFoo + 3, pBar - pFoo - 3)
+                FontNo = Mid(FormulaRTF, FsStart + 3, FsEnd - FsStart - 3)
 
                 If IsNumeric(FontNo) = True Then Exit Do
 
-                suSup = pBar
+                FormulaSearchStart = FsEnd
             Loop
 
             Select Case ProExp
@@ -130,9 +130,9 @@ Partial Module PublicRoutinesModule
                                Yield & "\tab " & TheoYield
 
             ' A formula of a single space means there is no formula to insert.
-            If trGoo <> " " Then
+            If FormulaRTF <> " " Then
                 'Now put everything back together including the blanks, \Up0, 
-                trGoo = Mid(trGoo, 1, System.Text.RegularExpressions.Regex.Match(trGoo, "\\par\b(?![\s\S]*\\par\b)|}[^}]*$").Index) & "\up0" & "\fs" & FontNo & "  \ }"
+                FormulaRTF = Mid(FormulaRTF, 1, System.Text.RegularExpressions.Regex.Match(FormulaRTF, "\\par\b(?![\s\S]*\\par\b)|}[^}]*$").Index) & "\up0" & "\fs" & FontNo & "  \ }"
 
                 ' SelectedRtf replaces the current selection, so the selection is collapsed first
                 ' to make the formula an insertion. The RTF length is never shorter than the text
@@ -147,7 +147,7 @@ Partial Module PublicRoutinesModule
             If IncludeProNos = True Then RTFBox.AppendText(CStr(counter + 1) & ".  ")
 
             'Add the superscript text for the product
-            If trGoo <> " " Then RTFBox.SelectedRtf = trGoo
+            If FormulaRTF <> " " Then RTFBox.SelectedRtf = FormulaRTF
 
             RTFBox.AppendText(ProExpLine)
             'Find the end of the text in the rich text box

@@ -765,20 +765,20 @@ Public Class QueryBuilder
     ''' that is not valid shows a message and returns the text converted so far.
     ''' </summary>
     Private Function ConvertDateInString(ByVal Input As String, ByVal Matches As MatchCollection, ByVal DatePattern As String, ByRef DateError As Boolean) As String
-        Dim CoolString, ErrorMessageString As String
+        Dim DateText, ErrorMessageString As String
         Dim Numbers As Integer = Matches.Count - 1
         Dim Offset As Integer = 0
         For i As Integer = 0 To Numbers
             Dim mc As System.Text.RegularExpressions.MatchCollection = System.Text.RegularExpressions.Regex.Matches(Matches(i).Value, DatePattern)
             Dim Numbers2 As Integer = mc.Count - 1
             For ii As Integer = 0 To Numbers2
-                CoolString = System.Text.RegularExpressions.Regex.Match(mc(ii).Value, DatePattern).Value
-                If IsDate(CoolString) Then
+                DateText = System.Text.RegularExpressions.Regex.Match(mc(ii).Value, DatePattern).Value
+                If IsDate(DateText) Then
                     ' Only this occurrence is rewritten, at its own position inside the current match.
                     Dim DatePos As Integer = Matches(i).Index + mc(ii).Index + Offset
-                    Dim Quoted As String = "'" & CDate(CoolString) & "'"
-                    Input = Input.Remove(DatePos, CoolString.Length).Insert(DatePos, Quoted)
-                    Offset += Quoted.Length - CoolString.Length
+                    Dim Quoted As String = "'" & CDate(DateText) & "'"
+                    Input = Input.Remove(DatePos, DateText.Length).Insert(DatePos, Quoted)
+                    Offset += Quoted.Length - DateText.Length
                     DateError = False
                 Else
                     DateError = True
