@@ -151,8 +151,6 @@ Public Class ManualMWtInput
   Private Sub ManualMWtInput_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
 
     Dim LineBlack As New Pen(Color.FromArgb(255, 0, 0, 0), 3) 'create a black pen that is 3 pixels wide.
-    Dim PageGraphics As Graphics
-    PageGraphics = e.Graphics
 
     BoxLengthRectangle.Height = 3
     BoxLengthRectangle.X = txtMWtInput.Left
@@ -163,7 +161,7 @@ Public Class ManualMWtInput
     BoxLengthRectangle.Width = LabelLength
 
 
-    PageGraphics.DrawRectangle(LineBlack, BoxLengthRectangle)
+    e.Graphics.DrawRectangle(LineBlack, BoxLengthRectangle)
     LineBlack.Dispose()
 
   End Sub
