@@ -144,7 +144,6 @@ Partial Public Class mdiOpeningForm
         Dim Cancel_ClearData As Boolean
 
         Dim ControlMenuVisibility As New Control_MenuVisibilityClass
-        ' The AddNew menu visibility is set only after the user has chosen not to cancel.
 
         If DataChanged Then
             dResult = MessageBox.Show("Save current changes before AddNew?", "Galridex Add New Record", _
@@ -180,6 +179,7 @@ Partial Public Class mdiOpeningForm
             SaveReactionDataForBeforeAddClick()
         End If
 
+        ' The AddNew menu visibility is set only after the user has chosen not to cancel.
         ControlMenuVisibility.ControlMenuVisibility = Control_MenuVisibilityClass.ControlMenuVisibilityType.AddNew
 
         AddNewClicked = True
@@ -543,7 +543,8 @@ Partial Public Class mdiOpeningForm
         DBOForm.Close()
         Dim dResult As DialogResult = OpenDatbaseMessage.ShowDialog
 
-        If dResult = Windows.Forms.DialogResult.Cancel Then
+        ' A cancelled dialog or an empty database name puts back the database that was open.
+        If dResult = Windows.Forms.DialogResult.Cancel OrElse (OpenSQLFor = OpenSQLFileFor.OpenDB AndAlso ReactionData.CurrentDatabaseName.Trim = "") Then
             With ReactionData
                 .CurrentDatabaseName = .CurrentDatabaseNameTemp
                 .ServerNameInstance = .ServerNameInstanceTemp
@@ -554,14 +555,6 @@ Partial Public Class mdiOpeningForm
 
         If OpenSQLFor = OpenSQLFileFor.OpenDB Then
 
-            If ReactionData.CurrentDatabaseName.Trim = "" Then
-                With ReactionData
-                    .CurrentDatabaseName = .CurrentDatabaseNameTemp
-                    .ServerNameInstance = .ServerNameInstanceTemp
-                End With
-                GlobalConnectionString = GlobalConnectionStringTemp
-                Exit Sub
-            End If
             OpenDatabaseFile(OpenDBPurposeTypes.MainDatabase)
 
             If ReactionData.CannotOpenDatabase Then
