@@ -172,11 +172,11 @@ Partial Module PublicRoutinesModule
                     ReactionData.OrigReactionName = MainForm.etbRxnName.TextProp
                 End If
                 If diaResult = DialogResult.OK Then
+                    ' A duplicate name stops here, before the add-new flag, the wait cursor and
+                    ' the wait form are set or any row is built.
+                    If ReactionNameExists(MainForm.etbRxnName.TextProp) Then Exit Sub
                     AddNewRecord = True
                     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-                    ' A duplicate name stops here, before the wait form is shown or any row is
-                    ' built.
-                    If ReactionNameExists(MainForm.etbRxnName.TextProp) Then Exit Sub
                     OpeningDataBaseForm.Show()
                     OpeningDataBaseForm.Refresh()
 

@@ -279,6 +279,11 @@ Public Class DatabaseJobsTests
     <Fact>
     Public Sub Update_RenameAsksAddNewOrOverwrite()
         Dim Window As mdiOpeningForm = OpenWithRecords("J23Rename", "One", "Two")
+        ' Adding under a name already taken is refused, and the overwrite after it still overwrites.
+        Run(Sub()
+                TypeInto(Window, Window.etbRxnName, "One")
+                Window.cmdUpdate.PerformClick()
+            End Sub, FormAnswer("UpdateRecord", "cmdAddNew"))
         Run(Sub()
                 TypeInto(Window, Window.etbRxnName, "Two renamed")
                 Window.cmdUpdate.PerformClick()
