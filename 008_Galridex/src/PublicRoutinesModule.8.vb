@@ -649,7 +649,7 @@ Partial Module PublicRoutinesModule
     End Function
 
     ''' <summary>
-    ''' Same order as the reaction save: deletions, then all changes, then additions.
+    ''' Same order as the reaction save: deletions, then the modified rows, then additions.
     ''' </summary>
     Public Sub UpdateDataSourceMatListSQL(ChangedRows As dsMaterialsList_SQL_504_Dataset)
 
@@ -662,7 +662,13 @@ Partial Module PublicRoutinesModule
         If ProductsTableDeleted IsNot Nothing Then
             DataTableAdapterSQL_MaterialsList.Update(ProductsTableDeleted)
         End If
-        DataTableAdapterSQL_MaterialsList.Update(ChangedRows)
+        ' The deleted and added rows have their own copies, so only the modified rows of
+        ' ChangedRows are sent here.
+        Dim ProductsTableModified As dsMaterialsList_SQL_504_Dataset.Materials_ListDataTable
+        ProductsTableModified = ChangedRows.Materials_List.GetChanges(DataRowState.Modified)
+        If ProductsTableModified IsNot Nothing Then
+            DataTableAdapterSQL_MaterialsList.Update(ProductsTableModified)
+        End If
 
         If ProductsTableAdded IsNot Nothing Then
             DataTableAdapterSQL_MaterialsList.Update(ProductsTableAdded)

@@ -190,6 +190,28 @@ Public Class MaterialsExportJobsTests
     End Sub
 
     <Fact>
+    Public Sub SavingTheMaterialsList_WritesEachDeletionChangeAndAdditionOnce()
+        Dim Name As String = NewDatabase("MatSaveOnce")
+        AddMaterial(Name, 1, "Benzene", "0.876", 78.11)
+        AddMaterial(Name, 2, "Toluene", "0.867", 92.14)
+        OpenDatabase(Name)
+        OnUiThread(Sub()
+                       DataTableAdapterSQL_MaterialsList.Connection.ConnectionString = GlobalConnectionString
+                       Dim List As DataTable = DataSetSQL_MaterialsList.Tables(0)
+                       List.Clear()
+                       DataTableAdapterSQL_MaterialsList.Fill(DataSetSQL_MaterialsList.Materials_List)
+                       List.Rows(0).Delete()
+                       List.Rows(1)("Alpha Reactant Name") = "Toluene, dry"
+                       Dim Added As DataRow = List.NewRow()
+                       Added("PrimaryKey") = 3 : Added("Alpha Reactant Name") = "Water"
+                       List.Rows.Add(Added)
+                       UpdateDataSourceMatListSQL(CType(DataSetSQL_MaterialsList.GetChanges(), dsMaterialsList_SQL_504_Dataset))
+                       List.AcceptChanges()
+                   End Sub)
+        Assert.Equal({"Toluene, dry", "Water"}, Sql(Name, "SELECT [Alpha Reactant Name] FROM [Materials List] ORDER BY PrimaryKey"))
+    End Sub
+
+    <Fact>
     Public Sub Import_AddsTheOtherDatabasesMaterialsAndAsksBeforeOverwriting()
         Dim Source As String = NewDatabase("MatImportFrom")
         AddMaterial(Source, 5, "Water", "0.998", 18.02)
