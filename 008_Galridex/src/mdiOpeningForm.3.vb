@@ -32,7 +32,7 @@ Partial Public Class mdiOpeningForm
 
             ' These flags are set before any config or database work so that TextChanged events
             ' raised while fields are filled are not taken as user edits; SkipDataChangeOnLoading
-            ' is cleared again only at the end of a load that completes.
+            ' is cleared again when the load ends, also after an error.
             mdiOpeningFormLoading = True
             SkipDataChangeOnLoading = True
 
@@ -140,13 +140,12 @@ Partial Public Class mdiOpeningForm
 
             LaunchAppsMenuSet()
 
-            SkipDataChangeOnLoading = False
-
             ' set up the autoclose timer for the message form
             Dim MessageTimer As New TimerClass(6000)
             MessageTimer.StartTimer()
 
         Catch ex As NullReferenceException
+            GeneralErrorRoutine(ex, "mdiOpeningForm_Load")
         Catch ex As AccessViolationException
             Dim ErrMessage As String = "Error: Access Denied." & ControlChars.NewLine & ControlChars.NewLine & _
             "To Avoid this error right click on the GALRIDEX icon and select run as Administrator."
@@ -161,6 +160,8 @@ Partial Public Class mdiOpeningForm
             .FormText = "GALRIDEX: mdiOpeningForm_Load Error "}
             msg.ShowDialogForm()
 
+        Finally
+            SkipDataChangeOnLoading = False
         End Try
 
     End Sub
