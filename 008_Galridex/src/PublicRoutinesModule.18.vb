@@ -386,15 +386,15 @@ Partial Module PublicRoutinesModule
 	Public Sub WriteReactants_ProductsToFile()
 
 		'Open text file
-		Dim reaFilePath As String = Application.StartupPath & "\Reactants_Backup.txt"
-		Dim proFilePath As String = Application.StartupPath & "\Products_Backup.txt"
-		Dim expFilePath As String = Application.StartupPath & "\Experimental_Backup.txt"
-		Dim expRTFFilePath As String = Application.StartupPath & "\ExperimentalRTF_Backup.txt"
+		' The backups go to the user's documents folder, which a normal user can write to.
+		Dim docs As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+		Dim reaFilePath As String = docs & "\Reactants_Backup.txt"
+		Dim proFilePath As String = docs & "\Products_Backup.txt"
+		Dim expFilePath As String = docs & "\Experimental_Backup.txt"
+		Dim expRTFFilePath As String = docs & "\ExperimentalRTF_Backup.txt"
 
 		Dim outstring As New System.Text.StringBuilder
 		Dim outstringPro As New System.Text.StringBuilder
-
-		Dim docs As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
 		Dim rea As New ReactantClass.Reactant
 		Dim prop As New ProductClass.Product
@@ -452,8 +452,7 @@ Partial Module PublicRoutinesModule
 			Next
 
 		Next
-		' Each backup file sits in the application startup folder and is overwritten on every
-		' call.
+		' Each backup file sits in the documents folder and is overwritten on every call.
 		Using writer As New IO.StreamWriter(reaFilePath)
 			writer.Write(outstring.ToString)
 		End Using

@@ -17,10 +17,10 @@ Partial Module PublicRoutinesModule
 #Region "Public Routines"
 
     Public Sub ReadReactants_ProductsFromFile()
-        Dim Rcts_FilePath As String = Application.StartupPath + "\Reactants_Backup.txt"
-        Dim Prds_FilePath As String = Application.StartupPath + "\Products_Backup.txt"
-        Dim Expts_FilePath As String = Application.StartupPath + "\Experimental_Backup.txt"
-        Dim ExptsRTF_FilePath As String = Application.StartupPath + "\ExperimentalRTF_Backup.txt"
+        Dim Rcts_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Reactants_Backup.txt"
+        Dim Prds_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Products_Backup.txt"
+        Dim Expts_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Experimental_Backup.txt"
+        Dim ExptsRTF_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\ExperimentalRTF_Backup.txt"
 
         Dim Line As String
         Dim index = 0
@@ -302,7 +302,7 @@ Partial Module PublicRoutinesModule
     ''' CInt cannot convert, is swallowed and Nothing is returned.
     ''' </summary>
     Public Function ReadSavedReactionName() As String
-        Dim Rcts_FilePath As String = Application.StartupPath + "\Reactants_Backup.txt"
+        Dim Rcts_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Reactants_Backup.txt"
         Dim Line As String, NoCopies As Integer, BaseValueControl As String, BaseType As Boolean, BaseIndex As Integer,
             ReactionNameTemp As String
 

@@ -257,8 +257,8 @@ Public Class DatabaseJobsTests
                        Assert.Equal("Edit Mode", Window.lblAddEditMode.Text)
                        Assert.Equal("Added", Window.etbRxnName.Text)
                        Assert.Equal("2 of  2", Window.lblNavLocation.Text)
-                       Assert.True(File.GetLastWriteTime(Path.Combine(Application.StartupPath, "Reactants_Backup.txt")) > DateTime.Now.AddMinutes(-1))
-                       Assert.True(File.Exists(Path.Combine(Application.StartupPath, "Products_Backup.txt")))
+                       Assert.True(File.GetLastWriteTime(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Reactants_Backup.txt")) > DateTime.Now.AddMinutes(-1))
+                       Assert.True(File.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Products_Backup.txt")))
                        Assert.Empty(Errors)
                    End Sub)
     End Sub

@@ -116,9 +116,11 @@ Friend Module GalridexTestSupport
                 End If
             Next
             For Each FileName As String In New String() {"GalridexConfiguration.xml", "Reactants_Backup.txt", "Products_Backup.txt", "Experimental_Backup.txt", "ExperimentalRTF_Backup.txt"}
-                ' The test host's folder stands for the program folder: what an earlier run left there goes first.
-                File.Delete(Path.Combine(Application.StartupPath, FileName))
-                m_FilesMade.Add(Path.Combine(Application.StartupPath, FileName))
+                ' The test host's folder stands for the program folder (the backups go to the documents folder):
+                ' what an earlier run left there goes first.
+                Dim Made As String = Path.Combine(If(FileName.EndsWith("_Backup.txt"), Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Application.StartupPath), FileName)
+                File.Delete(Made)
+                m_FilesMade.Add(Made)
             Next
             AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf CleanUp
             Answering(Sub()
