@@ -613,9 +613,9 @@ Partial Module PublicRoutinesModule
                     End Select
             End Select
             'get the reactant number the solvent is currently bound to
-            Dim bindToReactant = reactant.BindToReactant + 1
+            Dim bindToReactant = If(ReacPro <= Reactants.Count, reactant.BindToReactant + 1, ReacPro)
             ' BindToReactant is stored 0-based, so one is added to get the page number shown in
-            ' the dialog.
+            ' the dialog. A row with no reactant record yet starts from its own reactant.
             Dim solventVolume As Single = Val(CType(ReactantPages.SolventAmtLabel(ReacPro), Label).Text)
             ' The dialog opens on Yes when the solvent is bound or its amount is zero. Otherwise
             ' it opens on No, bound to itself.

@@ -315,6 +315,8 @@ Public Class ReactionPagesTests
                       Row(Page.etbBaseValue, "15.622")
                       Page.cmdOK.PerformClick()
                       Assert.Equal("100", Page.lblSolventVolWt1.Text) ' solvent amounts: two figures
+                      ClickLabel(Page.lblSolventVolWt3) ' a row with no reactant record
+                      Assert.Equal("50", Page.lblSolventVolWt3.Text)
                   End Sub, FormAnswer("InputSolventVolume", Sub(Dialog)
                                                                 Dim Input As InputSolventVolume = CType(Dialog, InputSolventVolume)
                                                                 Input.txtInputSolvent.Text = "50"
