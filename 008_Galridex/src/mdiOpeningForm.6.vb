@@ -573,10 +573,10 @@ Partial Public Class mdiOpeningForm
             etbSubject.SelectedText = ProductPages.Item(0).etbName1.Text
 
         Else
-            ' Input that is not numeric cancels. The number is 1-based and is converted to a
-            ' 0-based index into Products.
+            ' Input that is not numeric, or no product's number, cancels. The number is 1-based
+            ' and is converted to a 0-based index into Products.
             Dim response As String = InputBox("Which Product#?", "GALRIDEX Paste Product", "1")
-            If Not IsNumeric(response) Then Exit Sub
+            If Not IsNumeric(response) OrElse Products(CInt(response) - 1) Is Nothing Then Exit Sub
             etbSubject.SelectedText = Products(CInt(response) - 1).Name
 
         End If

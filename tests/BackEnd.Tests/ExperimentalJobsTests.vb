@@ -330,6 +330,12 @@ Public Class ExperimentalJobsTests
                       W.mnsEditPasteProdInSubject.PerformClick()
                       Assert.Equal("Aspirin", W.etbSubject.Text)
                   End Sub, InputAnswer("Which Product#?", "1"))
+        Answering(Sub()
+                      Row(ProductPages.Item(0).etbName2, "Phenol")
+                      W.cmdUpdate.PerformClick()
+                  End Sub, MessageAnswer("Update Database?", "Yes"))
+        Answering(Sub() W.mnsEditPasteProdInSubject.PerformClick(), InputAnswer("Which Product#?", "3"))
+        OnUiThread(Sub() Assert.Equal("Aspirin", W.etbSubject.Text)) ' no product 3: nothing pasted
     End Sub
 
     <Fact>
