@@ -327,7 +327,7 @@ Partial Public Class mdiOpeningForm
             Dim ratio As Single = CSng(e.MarginBounds.Width) / CSng(c.Width)
             Dim r As Rectangle = e.MarginBounds
             r.Height = CInt(ratio * c.Height)
-            r.Width = CInt(ratio * r.Width)
+            r.Width = CInt(ratio * c.Width)
 
             ' Adjust the top of the rectangle if the control is to
             ' be printed at the bottom of the page.

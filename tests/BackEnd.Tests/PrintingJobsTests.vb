@@ -174,6 +174,27 @@ Public Class PrintingJobsTests
         Assert.Equal(First, Again)
     End Sub
 
+    <Fact>
+    Public Sub HeaderIsPrintedAcrossTheBodyWidth_WhateverTheMargins()
+        Dim W As mdiOpeningForm = NewRecord("PjWidth")
+        SetHeaderFooter(String.Join(" ", Enumerable.Repeat("Header", 40)), "")
+        Dim Folder As String = Path.Combine(DataFolder, "Printed_" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("BRARIREN_PRINT_FOLDER", Folder)
+        Try
+            ' A body 550 wide: the 750-wide header is printed at 550/750, reaching the right margin at 700.
+            ConfigurationValuesToSave.MarginLeft = 150 : ConfigurationValuesToSave.MarginRight = 150
+            Answering(Sub() W.mnsFilePrint.PerformClick(),
+                      Function(D) D.Text = "Print" AndAlso D.GetType().FullName.Contains("CommonDialog") AndAlso ClickButton(D, "OK"))
+            Using Page As New Bitmap(Path.Combine(Folder, "document-1.png"))
+                Assert.True(Enumerable.Range(600, 100).Any(Function(x) Enumerable.Range(10, 40).Any(Function(y) Page.GetPixel(x, y).GetBrightness() < 0.5)))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("BRARIREN_PRINT_FOLDER", Nothing)
+            If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+            PrintDefaults()
+        End Try
+    End Sub
+
     ' ---- helpers ----
 
     ''' <summary>
