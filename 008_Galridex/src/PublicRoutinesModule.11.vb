@@ -75,7 +75,7 @@ LoopPoint:
     'Modified 06/20/11 'made changes because of putting any type of data
     '   between the field must be a valid field at the time of generation
     '   moved the code to a new subroutine
-    Public Sub FieldSearchTextAddField(ByVal UseControl As Boolean, ByVal TextToSearch As String, _
+    Public Sub FieldSearchTextAddField(ByVal UseControl As Boolean, ByRef TextToSearch As String, _
                                        ByVal Pos1 As Integer, ByVal Pos2 As Integer, ByVal TextToAdd As String, _
                                        ByVal RTFControl As TXTextControl.TextControl, Optional ByVal ReaIndex As Integer = 0)
         On Error GoTo L1
