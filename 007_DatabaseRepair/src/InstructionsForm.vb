@@ -21,7 +21,7 @@ Public Class InstructionsForm
         ' Load reads the tool type once, so changing ToolType after the form is shown does not
         ' change the label.
         Select Case m_ToolType
-            Case Check_FixToolType.CheckForMissingReactions
+            Case Check_FixToolType.CheckForMissingReactions, Check_FixToolType.FixForMissingReactions
                 ShowDuplicateInstructions = False
                 MissingReactantText = "This tool will show orphaned Reactants and/or Products, " & _
                     "i.e., Reactants or Products that are not related to a Reaction record. To fix this either delete the orphaned Reactant and / or Product records, or Add a Reaction record. " & _
@@ -30,14 +30,14 @@ Public Class InstructionsForm
                     "Product tables. " & _
                     "Once the first missing reaction has been fixed, repeat the command to find additional " & _
                     "missing reactions."
-            Case Check_FixToolType.CheckForDuplicateReactants
-                ' Only the two duplicate checks set this flag; every other value shows
+            Case Check_FixToolType.CheckForDuplicateReactants, Check_FixToolType.FixForDuplicateReactants
+                ' Only the duplicate checks and fixes set this flag; every other value shows
                 ' MissingReactantText instead.
                 ShowDuplicateInstructions = True
                 ' DuplicateText is used both on its own and with "s" added, so it must be
                 ' singular: "Reactant" gives "duplicate Reactants".
                 DuplicateText = "Reactant"
-            Case Check_FixToolType.CheckForDuplicateProducts
+            Case Check_FixToolType.CheckForDuplicateProducts, Check_FixToolType.FixForDuplicateProducts
                 ShowDuplicateInstructions = True
                 DuplicateText = "Product"
             Case Check_FixToolType.InitialProgramInstructions
