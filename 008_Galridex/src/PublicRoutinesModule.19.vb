@@ -17,10 +17,11 @@ Partial Module PublicRoutinesModule
 #Region "Public Routines"
 
     Public Sub ReadReactants_ProductsFromFile()
-        Dim Rcts_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Reactants_Backup.txt"
-        Dim Prds_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Products_Backup.txt"
-        Dim Expts_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\Experimental_Backup.txt"
-        Dim ExptsRTF_FilePath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) + "\ExperimentalRTF_Backup.txt"
+        Dim docs As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim Rcts_FilePath As String = docs + "\Reactants_Backup.txt"
+        Dim Prds_FilePath As String = docs + "\Products_Backup.txt"
+        Dim Expts_FilePath As String = docs + "\Experimental_Backup.txt"
+        Dim ExptsRTF_FilePath As String = docs + "\ExperimentalRTF_Backup.txt"
 
         Dim Line As String
         Dim index = 0
